@@ -1,7 +1,7 @@
 Imports System.IO
 Imports System.Data.OleDb
 
-Public Class Patch2126
+Partial Public Class Patch2126
     Dim dirpath As String
     Dim pathVersion As String = "-==V.2.5.0.0=--"
     Dim v_conn As OleDbConnection
