@@ -2,7 +2,7 @@ Imports System.IO
 Imports Patch2
 
 Public Class PatchTests
-    ''' <summary>The Patch button: no folder chosen, a folder without valvilio.exe, and a real update.</summary>
+    ''' <summary>The Patch button: no folder chosen, a folder without valvilio.exe (chosen through Browse), and a real update.</summary>
     <Fact>
     Sub PatchButtonWarnsReportsOrCopies()
         Dim exeDir = Path.GetDirectoryName(GetType(Patch2126).Assembly.Location)
@@ -16,7 +16,8 @@ Public Class PatchTests
 
         Assert.Equal({"Pesan Aplikasi|Silahkan pilih File Database eSPT serta Lokasi instalasi Aplikasi eSPT"}, Answering(AddressOf form.btnPatch.PerformClick))
 
-        form.txtPath2.Text = install
+        Answering(AddressOf form.btnBrowseFolder.PerformClick, choose:=install)
+        Assert.Equal(install, form.txtPath2.Text)
         Assert.Equal({"Pesan GAGAL|File valvilio.exe yang akan di-update tidak ditemukan"}, Answering(AddressOf form.btnPatch.PerformClick))
 
         File.WriteAllText(Path.Combine(install, "valvilio.exe"), "old")

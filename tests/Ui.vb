@@ -11,10 +11,10 @@ Module Ui
     End Sub
 
     ''' <summary>
-    ''' Runs the action while a Timer closes every message box with the given answer. Returns the
-    ''' boxes seen as "caption|text".
+    ''' Runs the action while a Timer closes every message box with the given answer, and answers a
+    ''' file or folder dialog with the path to choose. Returns the boxes seen as "caption|text".
     ''' </summary>
-    Function Answering(action As Action, Optional answer As DialogResult = DialogResult.OK) As List(Of String)
+    Function Answering(action As Action, Optional answer As DialogResult = DialogResult.OK, Optional choose As String = Nothing) As List(Of String)
         UseIndonesian()
         Dim seen As New List(Of String)
         Dim timer As New Windows.Forms.Timer With {.Interval = 50}
@@ -26,6 +26,10 @@ Module Ui
                         seen.Add(f.Text & "|" & If(text Is Nothing, "", CStr(text.GetValue(f))))
                         f.DialogResult = answer
                         f.Close()
+                    ElseIf f.GetType().Name = "DialogForm" AndAlso f.Visible AndAlso choose IsNot Nothing Then
+                        Dim dialog = f.GetType().GetField("owner", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(f)
+                        CallByName(dialog, If(TypeOf dialog Is FolderBrowserDialog, "SelectedPath", "FileName"), CallType.Let, choose)
+                        f.DialogResult = DialogResult.OK
                     End If
                 Next
             End Sub
