@@ -27,9 +27,16 @@ Module Ui
                         f.DialogResult = answer
                         f.Close()
                     ElseIf f.GetType().Name = "DialogForm" AndAlso f.Visible AndAlso choose IsNot Nothing Then
-                        Dim dialog = f.GetType().GetField("owner", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(f)
-                        CallByName(dialog, If(TypeOf dialog Is FolderBrowserDialog, "SelectedPath", "FileName"), CallType.Let, choose)
-                        f.DialogResult = DialogResult.OK
+                        Const hidden = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance
+                        Dim dialog = f.GetType().GetField("owner", hidden).GetValue(f)
+                        If TypeOf dialog Is FolderBrowserDialog Then
+                            CType(dialog, FolderBrowserDialog).SelectedPath = choose
+                            f.DialogResult = DialogResult.OK
+                        Else
+                            ' A file dialog takes the name typed into its box and its Open/Save button.
+                            CType(GetType(FileDialog).GetField("fileNameComboBox", hidden).GetValue(dialog), ComboBox).Text = choose
+                            GetType(FileDialog).GetMethod("OnClickOpenSaveButton", hidden).Invoke(dialog, {Nothing, EventArgs.Empty})
+                        End If
                     End If
                 Next
             End Sub
@@ -41,5 +48,41 @@ Module Ui
             timer.Dispose()
         End Try
         Return seen
+    End Function
+End Module
+
+''' <summary>What the report windows show and what printing writes.</summary>
+Module Reports
+    ''' <summary>The newest open window of the type.</summary>
+    Function Opened(Of T As Form)() As T
+        Application.DoEvents()
+        Return Application.OpenForms.OfType(Of T)().Last()
+    End Function
+
+    ''' <summary>The text the window's report viewer shows.</summary>
+    Function Viewer(form As Form) As String
+        Application.DoEvents()
+        Dim view = form.Controls.OfType(Of CrystalDecisions.Windows.Forms.CrystalReportViewer)().Single()
+        Return view.Controls(0).Text
+    End Function
+
+    ''' <summary>What the action writes to standard output, where the printer stand-in prints.</summary>
+    Function Printed(action As Action) As String
+        Dim before = Console.Out
+        Dim out As New IO.StringWriter
+        Console.SetOut(out)
+        Try
+            Answering(action)
+        Finally
+            Console.SetOut(before)
+        End Try
+        Return out.ToString()
+    End Function
+End Module
+
+Module Home
+    ''' <summary>The program's main window, the default instance its forms name as frmHome.</summary>
+    Function frmHome() As valvilio.frmHome
+        Return valvilio.My.MyProject.Forms.frmHome
     End Function
 End Module

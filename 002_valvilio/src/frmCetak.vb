@@ -21,10 +21,9 @@ Public Class frmCetak
         Else
             lblMasaPajak.Text = twoDigit(V_CMASA) & " - " & V_CTAHUN & " (Pembetulan ke-" & V_CFIX & ")"
         End If
-        ' The yearly 1721-I list and the 1721-V cost form stay enabled only when V_CFIX is exactly
-        ' 12. Any other value disables both buttons, and nothing in this form enables them again,
-        ' so the value at load time decides.
-        If Not V_CFIX = 12 Then
+        ' The yearly 1721-I list and the 1721-V cost form are for the December SPT only. Nothing
+        ' in this form enables them again, so the masa at load time decides.
+        If Not V_CMASA = 12 Then
             btn1721iy.Enabled = False
             btn1721v.Enabled = False
         End If
