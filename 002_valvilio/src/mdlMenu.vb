@@ -60,6 +60,22 @@ Module mdlMenu
         End If
     End Sub
 
+    ''' <summary>
+    ''' Shows the SPT now held in V_CMASA, V_CTAHUN and V_CFIX in the status bar and sets the SPT
+    ''' menus for it. DisableMenuSPT comes first, as EnableMenuSPT never hides the BP export and
+    ''' import of a view-only SPT.
+    ''' </summary>
+    Public Sub BukaSPT()
+        If V_CFIX = 0 Then
+            frmHome.statusMasa.Text = "Masa Pajak yang sedang dibuka: " & twoDigit(V_CMASA) & " - " & V_CTAHUN & " (Normal)"
+        Else
+            frmHome.statusMasa.Text = "Masa Pajak yang sedang dibuka: " & twoDigit(V_CMASA) & " - " & V_CTAHUN & " (Pembetulan ke-" & V_CFIX & ")"
+        End If
+        Call DisableMenuSPT()
+        Call EnableMenuSPT()
+        Call DetectDecember()
+    End Sub
+
     Public Sub OpenLog()
         Process.Start("explorer.exe", My.Application.Info.DirectoryPath & "\errorlog")
     End Sub
