@@ -16,6 +16,8 @@ Module Ui
     ''' </summary>
     Function Answering(action As Action, Optional answer As DialogResult = DialogResult.OK, Optional choose As String = Nothing) As List(Of String)
         UseIndonesian()
+        ' Mono's file dialog opens on the desktop folder, and says so in a box when there is none.
+        IO.Directory.CreateDirectory(Environment.GetFolderPath(Environment.SpecialFolder.DesktopDirectory))
         Dim seen As New List(Of String)
         Dim timer As New Windows.Forms.Timer With {.Interval = 50}
         AddHandler timer.Tick,
@@ -27,15 +29,18 @@ Module Ui
                         f.DialogResult = answer
                         f.Close()
                     ElseIf f.GetType().Name = "DialogForm" AndAlso f.Visible AndAlso choose IsNot Nothing Then
+                        Dim path = choose
+                        choose = Nothing
                         Const hidden = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance
                         Dim dialog = f.GetType().GetField("owner", hidden).GetValue(f)
                         If TypeOf dialog Is FolderBrowserDialog Then
-                            CType(dialog, FolderBrowserDialog).SelectedPath = choose
+                            CType(dialog, FolderBrowserDialog).SelectedPath = path
                             f.DialogResult = DialogResult.OK
                         Else
                             ' A file dialog takes the name typed into its box and its Open/Save button.
-                            CType(GetType(FileDialog).GetField("fileNameComboBox", hidden).GetValue(dialog), ComboBox).Text = choose
-                            GetType(FileDialog).GetMethod("OnClickOpenSaveButton", hidden).Invoke(dialog, {Nothing, EventArgs.Empty})
+                            CType(GetType(FileDialog).GetField("fileNameComboBox", hidden).GetValue(dialog), ComboBox).Text = path
+                            ' Posted, so this tick ends before the button's own message boxes need answering.
+                            f.BeginInvoke(New Action(Sub() GetType(FileDialog).GetMethod("OnClickOpenSaveButton", hidden).Invoke(dialog, {Nothing, EventArgs.Empty})))
                         End If
                     End If
                 Next

@@ -1,0 +1,142 @@
+Option Compare Text
+Imports System.Data.OleDb
+Imports System.IO
+''' <summary>
+''' What the CSV imports share, read the way frmImporBpA1 reads its file: fields separated by ";",
+''' a first line naming the table's columns in order, every row checked, and the rejected rows
+''' written with their reasons to errorlog\errorlog_&lt;name&gt;_&lt;time&gt;.txt.
+''' </summary>
+Module mdlImpor
+
+    ''' <summary>
+    ''' The trimmed fields of every row, or Nothing, after telling the user, when the first line is
+    ''' not the header. A short row is filled up with empty fields so its checks report them.
+    ''' </summary>
+    Public Function BacaCsv(ByVal file As String, ByVal header As String) As List(Of String())
+        Dim rows As New List(Of String())
+        Dim n As Integer = header.Split(";"c).Length
+        Using reader As New StreamReader(file)
+            If reader.ReadLine <> header Then
+                MessageBox.Show("Format CSV yang dipilih tidak sesuai.", "Konfirmasi", MessageBoxButtons.OK, MessageBoxIcon.Information, MessageBoxDefaultButton.Button1)
+                Return Nothing
+            End If
+            Do While Not reader.EndOfStream
+                Dim A() As String = Split(reader.ReadLine, ";", n, CompareMethod.Text)
+                ReDim Preserve A(n - 1)
+                For i As Integer = 0 To n - 1
+                    A(i) = If(A(i), "").Trim
+                Next
+                rows.Add(A)
+            Loop
+        End Using
+        Return rows
+    End Function
+
+    ''' <summary>
+    ''' Inserts every row that cek finds no fault in, the fields in the table's column order: those
+    ''' in bulat as whole numbers, those in angka as amounts (a "." read as the decimal comma, then
+    ''' rounded down, as frmImporBpA1 does), the rest as text. Shows how many rows went in and how
+    ''' many failed; the log is removed when none failed.
+    ''' </summary>
+    Public Sub ImporCsv(ByVal file As String, ByVal header As String, ByVal nama As String, ByVal tabel As String, _
+                        ByVal bulat() As Integer, ByVal angka() As Integer, ByVal cek As Func(Of String(), String))
+        Dim rows As List(Of String()) = BacaCsv(file, header)
+        If rows Is Nothing Then Exit Sub
+        Dim errorLogPath As String = My.Application.Info.DirectoryPath & "\errorlog\errorlog_" & nama & "_" & Now.Day.ToString & Now.Month.ToString & Now.Year.ToString & Now.Hour.ToString & Now.Minute.ToString & Now.Second.ToString & ".txt"
+        Dim ic_total, ic_gagal As Long
+        Dim marks As String = String.Join(",", Enumerable.Repeat("?", header.Split(";"c).Length))
+        OpenCon()
+        Using errorLogWriter As New StreamWriter(errorLogPath)
+            For line As Integer = 0 To rows.Count - 1
+                Dim A() As String = rows(line)
+                Dim errorString As String = cek(A)
+                For Each i As Integer In bulat
+                    If Not IsNumeric(A(i)) Then errorString = errorString & header.Split(";"c)(i) & " tidak valid. "
+                Next
+                For Each i As Integer In angka
+                    If IsNumeric(A(i).Replace(".", ",")) Then
+                        A(i) = Math.Floor(Convert.ToDouble(A(i).Replace(".", ",")))
+                    Else
+                        errorString = errorString & header.Split(";"c)(i) & " tidak valid. "
+                    End If
+                Next
+                Try
+                    If errorString = "" Then
+                        Dim cmd As New OleDbCommand("insert into " & tabel & " values (" & marks & ")", V_CONN)
+                        For i As Integer = 0 To A.Length - 1
+                            If bulat.Contains(i) Then
+                                cmd.Parameters.AddWithValue("?", CInt(A(i)))
+                            ElseIf angka.Contains(i) Then
+                                cmd.Parameters.AddWithValue("?", CDbl(A(i)))
+                            Else
+                                cmd.Parameters.AddWithValue("?", A(i))
+                            End If
+                        Next
+                        cmd.ExecuteNonQuery()
+                        ic_total += 1
+                    Else
+                        errorLogWriter.WriteLine("Error inserting line number: " & (line + 2) & ". Exception: " & errorString)
+                        ic_gagal += 1
+                    End If
+                Catch ex As Exception
+                    errorLogWriter.WriteLine("Error inserting line number: " & (line + 2) & ". Exception: " & ex.Message)
+                    ic_gagal += 1
+                End Try
+            Next
+        End Using
+        If ic_gagal = 0 Then
+            System.IO.File.Delete(errorLogPath)
+            MessageBox.Show("Impor " & ic_total & " record berhasil.", "Konfirmasi", MessageBoxButtons.OK, MessageBoxIcon.Information, MessageBoxDefaultButton.Button1)
+        Else
+            MessageBox.Show("Impor " & ic_total & " record berhasil, " & ic_gagal & " record gagal. Lihat errorlog untuk detailnya: " & errorLogPath, "Konfirmasi", MessageBoxButtons.OK, MessageBoxIcon.Information, MessageBoxDefaultButton.Button1)
+        End If
+    End Sub
+
+    ''' <summary>Masa, tahun and pembetulan in fields 0 to 2 must be the open SPT's.</summary>
+    Public Function cekPeriode(ByVal A() As String) As String
+        If Not (IsNumeric(A(0)) AndAlso IsNumeric(A(1)) AndAlso IsNumeric(A(2)) AndAlso _
+                A(0) = V_CMASA AndAlso A(1) = V_CTAHUN AndAlso A(2) = V_CFIX) Then
+            Return "Kombinasi Masa, Tahun dan Pembetulan SPT tidak cocok. "
+        End If
+        Return ""
+    End Function
+
+    ''' <summary>The slip number's shape, as frmImporBpA1 checks it: prefix-MM.YY-NNNNNNN of the open year.</summary>
+    Public Function cekNomorBp(ByVal nomor As String, ByVal prefix As String) As String
+        If V_CTAHUN > 2013 And Not (nomor Like prefix & "-##.##-#######" AndAlso nomor.Substring(7, 2) = V_CTAHUN.ToString.Substring(2, 2)) Then
+            Return "Nomor Bukti Potong tidak valid. "
+        End If
+        Return ""
+    End Function
+
+    ''' <summary>A 15-digit NPWP: cekNPWP on the first nine digits, cekKpp on the next three.</summary>
+    Public Function cekNpwp15(ByVal npwp As String, ByVal label As String) As String
+        If npwp.Length <> 15 OrElse Not cekNPWP(npwp.Substring(0, 9)) OrElse Not cekKpp(npwp.Substring(9, 3)) Then
+            Return label & " yang dimasukkan tidak valid. "
+        End If
+        Return ""
+    End Function
+
+    ''' <summary>A dd/mm/yyyy or dd-mm-yyyy date, stored with dashes.</summary>
+    Public Function cekTanggal(ByVal A() As String, ByVal i As Integer) As String
+        If Not (A(i).Length = 10 AndAlso A(i) Like "##[-/]##[-/]####") Then
+            Return "Format Tanggal Pemotongan tidak valid. "
+        End If
+        A(i) = A(i).Replace("/", "-")
+        Return ""
+    End Function
+
+    ''' <summary>The preview: the file's rows in the grid, one column per header field. False when the header does not match.</summary>
+    Public Function TampilCsv(ByVal dgView As DataGridView, ByVal file As String, ByVal header As String) As Boolean
+        Dim rows As List(Of String()) = BacaCsv(file, header)
+        If rows Is Nothing Then Return False
+        dgView.Columns.Clear()
+        For Each h As String In header.Split(";"c)
+            dgView.Columns.Add(h, h)
+        Next
+        For Each A As String() In rows
+            dgView.Rows.Add(A)
+        Next
+        Return True
+    End Function
+End Module
