@@ -226,6 +226,8 @@ Public Class frmDaftarPotong
                 newfrm.MdiParent = frmHome
                 newfrm.Show()
                 Me.Close()
+                ' Closing disposes the grid, and under Mono that clears its rows, so the loop ends here.
+                Exit For
             End If
         Next
     End Sub

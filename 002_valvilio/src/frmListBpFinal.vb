@@ -163,6 +163,8 @@ Public Class frmListBpFinal
                 edBp.MdiParent = frmHome
                 edBp.Show()
                 Me.Close()
+                ' Closing disposes the grid, and under Mono that clears its rows, so the loop ends here.
+                Exit For
             End If
         Next
 

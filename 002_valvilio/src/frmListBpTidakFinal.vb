@@ -184,6 +184,8 @@ Public Class frmListBpTidakFinal
                     F1.MdiParent = frmHome
                     F1.Show()
                     Me.Close()
+                    ' Closing disposes the grid, and under Mono that clears its rows, so the loop ends here.
+                    Exit For
                 End If
             Next
         End If
