@@ -23,7 +23,7 @@ Public Class ReportTests
         Dim monthly = Viewer(Opened(Of frmDockAll)())
         Assert.Contains("Section5.txtJmlBrutoA = 10.000.000", monthly)
         Assert.Contains("Section5.txtJmlBruto = 13.000.000", monthly)
-        Assert.Contains("09.876.543.2-001.000 | Eko", monthly)
+        Assert.Contains("09.876.543.1-001.000 | Eko", monthly)
         f.btn1721iy.PerformClick()
         Dim yearly = Viewer(Opened(Of frmDockAll)())
         Assert.Contains("Citra | 1.1-12.24-0000001", yearly)

@@ -22,7 +22,7 @@ Module Seed
         Next
         spt(102) = "PEMOTONG" : spt(103) = Npwp : spt(104) = "Budi Santoso" : spt(105) = "31/12/2024" : spt(106) = "1"
         Insert("dat_spt", spt.ToArray())
-        Insert("dat_1721i_detail", 12, 2024, 0, "098765432001000", "Eko", "21-100-01", 6000000, 300000, "")
+        Insert("dat_1721i_detail", 12, 2024, 0, "098765431001000", "Eko", "21-100-01", 6000000, 300000, "")
         Insert("dat_1721i_detail", 12, 2024, 0, "000000000000000", "Fani", "21-100-01", 4000000, 200000, "")
         Insert("dat_1721i_header", 12, 2024, 0, 1, 3000000, 0, 0)
         Insert("dat_1721i_year", 12, 2024, 0, 2, 240000000)

@@ -2,7 +2,7 @@ Option Compare Text
 Imports System.Data.OleDb
 Imports System.IO
 ''' <summary>
-''' What the CSV imports share, read the way frmImporBpA1 reads its file: fields separated by ";",
+''' What the CSV imports and exports share, in the format frmImporBpA1 reads: fields separated by ";",
 ''' a first line naming the table's columns in order, every row checked, and the rejected rows
 ''' written with their reasons to errorlog\errorlog_&lt;name&gt;_&lt;time&gt;.txt.
 ''' </summary>
@@ -139,4 +139,29 @@ Module mdlImpor
         Next
         Return True
     End Function
+
+    ''' <summary>
+    ''' Writes the header and the rows the query gives, one line each, its fields joined by ";" in
+    ''' the header's order, as the matching import reads them back: ";", "'" and line breaks taken
+    ''' out of the text, amounts as plain numbers.
+    ''' </summary>
+    Public Sub TulisCsv(ByVal file As String, ByVal header As String, ByVal sql As String, ByVal ParamArray args() As Object)
+        OpenCon()
+        Dim cmd As New OleDbCommand(sql, V_CONN)
+        For Each a As Object In args
+            cmd.Parameters.AddWithValue("?", a)
+        Next
+        Dim reader As OleDbDataReader = cmd.ExecuteReader
+        Using sw As New StreamWriter(file)
+            sw.WriteLine(header)
+            While reader.Read
+                Dim fields(header.Split(";"c).Length - 1) As String
+                For i As Integer = 0 To fields.Length - 1
+                    fields(i) = reader(i).ToString.Replace(";", "").Replace("'", "").Replace(vbCr, " ").Replace(vbLf, " ")
+                Next
+                sw.WriteLine(String.Join(";", fields))
+            End While
+        End Using
+        reader.Close()
+    End Sub
 End Module
