@@ -40,6 +40,19 @@ Partial Class frmAddBpFinal
         Me.txtNamaPot = New System.Windows.Forms.TextBox
         Me.btnSave = New System.Windows.Forms.Button
         Me.btnCancel = New System.Windows.Forms.Button
+        Me.lblCap1 = New System.Windows.Forms.Label()
+        Me.lblCap2 = New System.Windows.Forms.Label()
+        Me.lblCap3 = New System.Windows.Forms.Label()
+        Me.lblCap4 = New System.Windows.Forms.Label()
+        Me.lblCap5 = New System.Windows.Forms.Label()
+        Me.lblCap6 = New System.Windows.Forms.Label()
+        Me.lblCap7 = New System.Windows.Forms.Label()
+        Me.lblCap8 = New System.Windows.Forms.Label()
+        Me.lblCap9 = New System.Windows.Forms.Label()
+        Me.lblCap10 = New System.Windows.Forms.Label()
+        Me.lblCap11 = New System.Windows.Forms.Label()
+        Me.lblCap12 = New System.Windows.Forms.Label()
+        Me.lblCap13 = New System.Windows.Forms.Label()
         Me.SuspendLayout()
         '
         'lblMasaPajak
@@ -59,7 +72,7 @@ Partial Class frmAddBpFinal
         'txtNomorBp
         '
         Me.txtNomorBp.ReadOnly = True
-        Me.txtNomorBp.Location = New System.Drawing.Point(12, 36)
+        Me.txtNomorBp.Location = New System.Drawing.Point(130, 36)
         Me.txtNomorBp.Name = "txtNomorBp"
         Me.txtNomorBp.Size = New System.Drawing.Size(160, 20)
         Me.txtNomorBp.TabIndex = 2
@@ -67,7 +80,7 @@ Partial Class frmAddBpFinal
         'cmbTgl
         '
         Me.cmbTgl.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
-        Me.cmbTgl.Location = New System.Drawing.Point(180, 36)
+        Me.cmbTgl.Location = New System.Drawing.Point(130, 62)
         Me.cmbTgl.Name = "cmbTgl"
         Me.cmbTgl.Size = New System.Drawing.Size(50, 21)
         Me.cmbTgl.TabIndex = 3
@@ -75,7 +88,7 @@ Partial Class frmAddBpFinal
         'txtNpwp
         '
         Me.txtNpwp.MaxLength = 15
-        Me.txtNpwp.Location = New System.Drawing.Point(12, 62)
+        Me.txtNpwp.Location = New System.Drawing.Point(130, 88)
         Me.txtNpwp.Name = "txtNpwp"
         Me.txtNpwp.Size = New System.Drawing.Size(160, 20)
         Me.txtNpwp.TabIndex = 4
@@ -83,7 +96,7 @@ Partial Class frmAddBpFinal
         'txtNik
         '
         Me.txtNik.MaxLength = 16
-        Me.txtNik.Location = New System.Drawing.Point(180, 62)
+        Me.txtNik.Location = New System.Drawing.Point(130, 114)
         Me.txtNik.Name = "txtNik"
         Me.txtNik.Size = New System.Drawing.Size(160, 20)
         Me.txtNik.TabIndex = 5
@@ -91,37 +104,37 @@ Partial Class frmAddBpFinal
         'txtNama
         '
         Me.txtNama.MaxLength = 50
-        Me.txtNama.Location = New System.Drawing.Point(12, 88)
+        Me.txtNama.Location = New System.Drawing.Point(130, 140)
         Me.txtNama.Name = "txtNama"
-        Me.txtNama.Size = New System.Drawing.Size(328, 20)
+        Me.txtNama.Size = New System.Drawing.Size(310, 20)
         Me.txtNama.TabIndex = 6
         '
         'txtAlamat
         '
         Me.txtAlamat.MaxLength = 100
-        Me.txtAlamat.Location = New System.Drawing.Point(12, 114)
+        Me.txtAlamat.Location = New System.Drawing.Point(130, 166)
         Me.txtAlamat.Name = "txtAlamat"
-        Me.txtAlamat.Size = New System.Drawing.Size(436, 20)
+        Me.txtAlamat.Size = New System.Drawing.Size(310, 20)
         Me.txtAlamat.TabIndex = 7
         '
         'cmbKodePajak
         '
-        Me.cmbKodePajak.Location = New System.Drawing.Point(12, 140)
+        Me.cmbKodePajak.Location = New System.Drawing.Point(130, 192)
         Me.cmbKodePajak.Name = "cmbKodePajak"
         Me.cmbKodePajak.Size = New System.Drawing.Size(100, 21)
         Me.cmbKodePajak.TabIndex = 8
         '
         'lblDesc
         '
-        Me.lblDesc.Location = New System.Drawing.Point(120, 140)
+        Me.lblDesc.Location = New System.Drawing.Point(130, 218)
         Me.lblDesc.Name = "lblDesc"
-        Me.lblDesc.Size = New System.Drawing.Size(328, 30)
+        Me.lblDesc.Size = New System.Drawing.Size(310, 30)
         Me.lblDesc.TabIndex = 9
         '
         'cmbGolongan
         '
         Me.cmbGolongan.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
-        Me.cmbGolongan.Location = New System.Drawing.Point(12, 174)
+        Me.cmbGolongan.Location = New System.Drawing.Point(130, 244)
         Me.cmbGolongan.Name = "cmbGolongan"
         Me.cmbGolongan.Size = New System.Drawing.Size(60, 21)
         Me.cmbGolongan.TabIndex = 10
@@ -129,7 +142,7 @@ Partial Class frmAddBpFinal
         'txtBruto
         '
         Me.txtBruto.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
-        Me.txtBruto.Location = New System.Drawing.Point(12, 200)
+        Me.txtBruto.Location = New System.Drawing.Point(130, 270)
         Me.txtBruto.Name = "txtBruto"
         Me.txtBruto.Size = New System.Drawing.Size(160, 20)
         Me.txtBruto.TabIndex = 11
@@ -137,7 +150,7 @@ Partial Class frmAddBpFinal
         'txtTarif
         '
         Me.txtTarif.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
-        Me.txtTarif.Location = New System.Drawing.Point(12, 226)
+        Me.txtTarif.Location = New System.Drawing.Point(130, 296)
         Me.txtTarif.Name = "txtTarif"
         Me.txtTarif.Size = New System.Drawing.Size(60, 20)
         Me.txtTarif.TabIndex = 12
@@ -146,7 +159,7 @@ Partial Class frmAddBpFinal
         '
         Me.txtPph.ReadOnly = True
         Me.txtPph.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
-        Me.txtPph.Location = New System.Drawing.Point(12, 252)
+        Me.txtPph.Location = New System.Drawing.Point(130, 322)
         Me.txtPph.Name = "txtPph"
         Me.txtPph.Size = New System.Drawing.Size(160, 20)
         Me.txtPph.TabIndex = 13
@@ -154,7 +167,7 @@ Partial Class frmAddBpFinal
         'txtNpwpPot
         '
         Me.txtNpwpPot.ReadOnly = True
-        Me.txtNpwpPot.Location = New System.Drawing.Point(12, 278)
+        Me.txtNpwpPot.Location = New System.Drawing.Point(130, 348)
         Me.txtNpwpPot.Name = "txtNpwpPot"
         Me.txtNpwpPot.Size = New System.Drawing.Size(160, 20)
         Me.txtNpwpPot.TabIndex = 14
@@ -162,14 +175,14 @@ Partial Class frmAddBpFinal
         'txtNamaPot
         '
         Me.txtNamaPot.ReadOnly = True
-        Me.txtNamaPot.Location = New System.Drawing.Point(180, 278)
+        Me.txtNamaPot.Location = New System.Drawing.Point(130, 374)
         Me.txtNamaPot.Name = "txtNamaPot"
         Me.txtNamaPot.Size = New System.Drawing.Size(268, 20)
         Me.txtNamaPot.TabIndex = 15
         '
         'btnSave
         '
-        Me.btnSave.Location = New System.Drawing.Point(292, 314)
+        Me.btnSave.Location = New System.Drawing.Point(292, 410)
         Me.btnSave.Name = "btnSave"
         Me.btnSave.Size = New System.Drawing.Size(75, 23)
         Me.btnSave.TabIndex = 16
@@ -177,17 +190,121 @@ Partial Class frmAddBpFinal
         '
         'btnCancel
         '
-        Me.btnCancel.Location = New System.Drawing.Point(373, 314)
+        Me.btnCancel.Location = New System.Drawing.Point(373, 410)
         Me.btnCancel.Name = "btnCancel"
         Me.btnCancel.Size = New System.Drawing.Size(75, 23)
         Me.btnCancel.TabIndex = 17
         Me.btnCancel.Text = "Batal"
         '
+        'lblCap1
+        '
+        Me.lblCap1.AutoSize = True
+        Me.lblCap1.Location = New System.Drawing.Point(12, 39)
+        Me.lblCap1.Name = "lblCap1"
+        Me.lblCap1.Text = "Nomor Bukti Potong"
+        '
+        'lblCap2
+        '
+        Me.lblCap2.AutoSize = True
+        Me.lblCap2.Location = New System.Drawing.Point(12, 65)
+        Me.lblCap2.Name = "lblCap2"
+        Me.lblCap2.Text = "Tanggal"
+        '
+        'lblCap3
+        '
+        Me.lblCap3.AutoSize = True
+        Me.lblCap3.Location = New System.Drawing.Point(12, 91)
+        Me.lblCap3.Name = "lblCap3"
+        Me.lblCap3.Text = "NPWP"
+        '
+        'lblCap4
+        '
+        Me.lblCap4.AutoSize = True
+        Me.lblCap4.Location = New System.Drawing.Point(12, 117)
+        Me.lblCap4.Name = "lblCap4"
+        Me.lblCap4.Text = "NIK"
+        '
+        'lblCap5
+        '
+        Me.lblCap5.AutoSize = True
+        Me.lblCap5.Location = New System.Drawing.Point(12, 143)
+        Me.lblCap5.Name = "lblCap5"
+        Me.lblCap5.Text = "Nama"
+        '
+        'lblCap6
+        '
+        Me.lblCap6.AutoSize = True
+        Me.lblCap6.Location = New System.Drawing.Point(12, 169)
+        Me.lblCap6.Name = "lblCap6"
+        Me.lblCap6.Text = "Alamat"
+        '
+        'lblCap7
+        '
+        Me.lblCap7.AutoSize = True
+        Me.lblCap7.Location = New System.Drawing.Point(12, 195)
+        Me.lblCap7.Name = "lblCap7"
+        Me.lblCap7.Text = "Kode Objek Pajak"
+        '
+        'lblCap8
+        '
+        Me.lblCap8.AutoSize = True
+        Me.lblCap8.Location = New System.Drawing.Point(12, 247)
+        Me.lblCap8.Name = "lblCap8"
+        Me.lblCap8.Text = "Golongan (PNS)"
+        '
+        'lblCap9
+        '
+        Me.lblCap9.AutoSize = True
+        Me.lblCap9.Location = New System.Drawing.Point(12, 273)
+        Me.lblCap9.Name = "lblCap9"
+        Me.lblCap9.Text = "Jumlah Bruto"
+        '
+        'lblCap10
+        '
+        Me.lblCap10.AutoSize = True
+        Me.lblCap10.Location = New System.Drawing.Point(12, 299)
+        Me.lblCap10.Name = "lblCap10"
+        Me.lblCap10.Text = "Tarif (%)"
+        '
+        'lblCap11
+        '
+        Me.lblCap11.AutoSize = True
+        Me.lblCap11.Location = New System.Drawing.Point(12, 325)
+        Me.lblCap11.Name = "lblCap11"
+        Me.lblCap11.Text = "PPh Dipotong"
+        '
+        'lblCap12
+        '
+        Me.lblCap12.AutoSize = True
+        Me.lblCap12.Location = New System.Drawing.Point(12, 351)
+        Me.lblCap12.Name = "lblCap12"
+        Me.lblCap12.Text = "NPWP Pemotong"
+        '
+        'lblCap13
+        '
+        Me.lblCap13.AutoSize = True
+        Me.lblCap13.Location = New System.Drawing.Point(12, 377)
+        Me.lblCap13.Name = "lblCap13"
+        Me.lblCap13.Text = "Nama Pemotong"
+        '
         'frmAddBpFinal
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
-        Me.ClientSize = New System.Drawing.Size(460, 349)
+        Me.ClientSize = New System.Drawing.Size(460, 445)
+        Me.Controls.Add(Me.lblCap1)
+        Me.Controls.Add(Me.lblCap2)
+        Me.Controls.Add(Me.lblCap3)
+        Me.Controls.Add(Me.lblCap4)
+        Me.Controls.Add(Me.lblCap5)
+        Me.Controls.Add(Me.lblCap6)
+        Me.Controls.Add(Me.lblCap7)
+        Me.Controls.Add(Me.lblCap8)
+        Me.Controls.Add(Me.lblCap9)
+        Me.Controls.Add(Me.lblCap10)
+        Me.Controls.Add(Me.lblCap11)
+        Me.Controls.Add(Me.lblCap12)
+        Me.Controls.Add(Me.lblCap13)
         Me.Controls.Add(Me.lblMasaPajak)
         Me.Controls.Add(Me.lblNpwp)
         Me.Controls.Add(Me.txtNomorBp)
@@ -232,4 +349,17 @@ Partial Class frmAddBpFinal
     Friend WithEvents txtNamaPot As System.Windows.Forms.TextBox
     Friend WithEvents btnSave As System.Windows.Forms.Button
     Friend WithEvents btnCancel As System.Windows.Forms.Button
+    Friend WithEvents lblCap1 As System.Windows.Forms.Label
+    Friend WithEvents lblCap2 As System.Windows.Forms.Label
+    Friend WithEvents lblCap3 As System.Windows.Forms.Label
+    Friend WithEvents lblCap4 As System.Windows.Forms.Label
+    Friend WithEvents lblCap5 As System.Windows.Forms.Label
+    Friend WithEvents lblCap6 As System.Windows.Forms.Label
+    Friend WithEvents lblCap7 As System.Windows.Forms.Label
+    Friend WithEvents lblCap8 As System.Windows.Forms.Label
+    Friend WithEvents lblCap9 As System.Windows.Forms.Label
+    Friend WithEvents lblCap10 As System.Windows.Forms.Label
+    Friend WithEvents lblCap11 As System.Windows.Forms.Label
+    Friend WithEvents lblCap12 As System.Windows.Forms.Label
+    Friend WithEvents lblCap13 As System.Windows.Forms.Label
 End Class

@@ -44,6 +44,21 @@ Partial Class frmAddBpTidakFinal
         Me.txtNamaPot = New System.Windows.Forms.TextBox
         Me.btnSave = New System.Windows.Forms.Button
         Me.btnCancel = New System.Windows.Forms.Button
+        Me.lblCap1 = New System.Windows.Forms.Label()
+        Me.lblCap2 = New System.Windows.Forms.Label()
+        Me.lblCap3 = New System.Windows.Forms.Label()
+        Me.lblCap4 = New System.Windows.Forms.Label()
+        Me.lblCap5 = New System.Windows.Forms.Label()
+        Me.lblCap6 = New System.Windows.Forms.Label()
+        Me.lblCap7 = New System.Windows.Forms.Label()
+        Me.lblCap8 = New System.Windows.Forms.Label()
+        Me.lblCap9 = New System.Windows.Forms.Label()
+        Me.lblCap10 = New System.Windows.Forms.Label()
+        Me.lblCap11 = New System.Windows.Forms.Label()
+        Me.lblCap12 = New System.Windows.Forms.Label()
+        Me.lblCap13 = New System.Windows.Forms.Label()
+        Me.lblCap14 = New System.Windows.Forms.Label()
+        Me.lblCap15 = New System.Windows.Forms.Label()
         Me.SuspendLayout()
         '
         'lblMasaPajak
@@ -63,7 +78,7 @@ Partial Class frmAddBpTidakFinal
         'txtNomorBp
         '
         Me.txtNomorBp.ReadOnly = True
-        Me.txtNomorBp.Location = New System.Drawing.Point(12, 36)
+        Me.txtNomorBp.Location = New System.Drawing.Point(130, 36)
         Me.txtNomorBp.Name = "txtNomorBp"
         Me.txtNomorBp.Size = New System.Drawing.Size(160, 20)
         Me.txtNomorBp.TabIndex = 2
@@ -71,7 +86,7 @@ Partial Class frmAddBpTidakFinal
         'cmbTgl
         '
         Me.cmbTgl.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
-        Me.cmbTgl.Location = New System.Drawing.Point(180, 36)
+        Me.cmbTgl.Location = New System.Drawing.Point(130, 62)
         Me.cmbTgl.Name = "cmbTgl"
         Me.cmbTgl.Size = New System.Drawing.Size(50, 21)
         Me.cmbTgl.TabIndex = 3
@@ -79,7 +94,7 @@ Partial Class frmAddBpTidakFinal
         'txtNpwp
         '
         Me.txtNpwp.MaxLength = 15
-        Me.txtNpwp.Location = New System.Drawing.Point(12, 62)
+        Me.txtNpwp.Location = New System.Drawing.Point(130, 88)
         Me.txtNpwp.Name = "txtNpwp"
         Me.txtNpwp.Size = New System.Drawing.Size(160, 20)
         Me.txtNpwp.TabIndex = 4
@@ -87,7 +102,7 @@ Partial Class frmAddBpTidakFinal
         'txtNik
         '
         Me.txtNik.MaxLength = 16
-        Me.txtNik.Location = New System.Drawing.Point(180, 62)
+        Me.txtNik.Location = New System.Drawing.Point(130, 114)
         Me.txtNik.Name = "txtNik"
         Me.txtNik.Size = New System.Drawing.Size(160, 20)
         Me.txtNik.TabIndex = 5
@@ -95,22 +110,22 @@ Partial Class frmAddBpTidakFinal
         'txtNama
         '
         Me.txtNama.MaxLength = 50
-        Me.txtNama.Location = New System.Drawing.Point(12, 88)
+        Me.txtNama.Location = New System.Drawing.Point(130, 140)
         Me.txtNama.Name = "txtNama"
-        Me.txtNama.Size = New System.Drawing.Size(328, 20)
+        Me.txtNama.Size = New System.Drawing.Size(310, 20)
         Me.txtNama.TabIndex = 6
         '
         'txtAlamat
         '
         Me.txtAlamat.MaxLength = 100
-        Me.txtAlamat.Location = New System.Drawing.Point(12, 114)
+        Me.txtAlamat.Location = New System.Drawing.Point(130, 166)
         Me.txtAlamat.Name = "txtAlamat"
-        Me.txtAlamat.Size = New System.Drawing.Size(436, 20)
+        Me.txtAlamat.Size = New System.Drawing.Size(310, 20)
         Me.txtAlamat.TabIndex = 7
         '
         'chkWpln
         '
-        Me.chkWpln.Location = New System.Drawing.Point(12, 140)
+        Me.chkWpln.Location = New System.Drawing.Point(130, 192)
         Me.chkWpln.Name = "chkWpln"
         Me.chkWpln.Size = New System.Drawing.Size(120, 20)
         Me.chkWpln.TabIndex = 8
@@ -119,29 +134,29 @@ Partial Class frmAddBpTidakFinal
         'txtKodeNegara
         '
         Me.txtKodeNegara.MaxLength = 3
-        Me.txtKodeNegara.Location = New System.Drawing.Point(140, 140)
+        Me.txtKodeNegara.Location = New System.Drawing.Point(130, 218)
         Me.txtKodeNegara.Name = "txtKodeNegara"
         Me.txtKodeNegara.Size = New System.Drawing.Size(60, 20)
         Me.txtKodeNegara.TabIndex = 9
         '
         'cmbKodePajak
         '
-        Me.cmbKodePajak.Location = New System.Drawing.Point(12, 166)
+        Me.cmbKodePajak.Location = New System.Drawing.Point(130, 244)
         Me.cmbKodePajak.Name = "cmbKodePajak"
         Me.cmbKodePajak.Size = New System.Drawing.Size(100, 21)
         Me.cmbKodePajak.TabIndex = 10
         '
         'lblDesc
         '
-        Me.lblDesc.Location = New System.Drawing.Point(120, 166)
+        Me.lblDesc.Location = New System.Drawing.Point(130, 270)
         Me.lblDesc.Name = "lblDesc"
-        Me.lblDesc.Size = New System.Drawing.Size(328, 30)
+        Me.lblDesc.Size = New System.Drawing.Size(310, 30)
         Me.lblDesc.TabIndex = 11
         '
         'txtHari
         '
         Me.txtHari.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
-        Me.txtHari.Location = New System.Drawing.Point(12, 200)
+        Me.txtHari.Location = New System.Drawing.Point(130, 296)
         Me.txtHari.Name = "txtHari"
         Me.txtHari.Size = New System.Drawing.Size(60, 20)
         Me.txtHari.TabIndex = 12
@@ -149,7 +164,7 @@ Partial Class frmAddBpTidakFinal
         'txtBruto
         '
         Me.txtBruto.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
-        Me.txtBruto.Location = New System.Drawing.Point(12, 226)
+        Me.txtBruto.Location = New System.Drawing.Point(130, 322)
         Me.txtBruto.Name = "txtBruto"
         Me.txtBruto.Size = New System.Drawing.Size(160, 20)
         Me.txtBruto.TabIndex = 13
@@ -158,7 +173,7 @@ Partial Class frmAddBpTidakFinal
         '
         Me.txtDpp.ReadOnly = True
         Me.txtDpp.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
-        Me.txtDpp.Location = New System.Drawing.Point(12, 252)
+        Me.txtDpp.Location = New System.Drawing.Point(130, 348)
         Me.txtDpp.Name = "txtDpp"
         Me.txtDpp.Size = New System.Drawing.Size(160, 20)
         Me.txtDpp.TabIndex = 14
@@ -166,7 +181,7 @@ Partial Class frmAddBpTidakFinal
         'chkTarif20
         '
         Me.chkTarif20.AutoCheck = False
-        Me.chkTarif20.Location = New System.Drawing.Point(180, 252)
+        Me.chkTarif20.Location = New System.Drawing.Point(130, 374)
         Me.chkTarif20.Name = "chkTarif20"
         Me.chkTarif20.Size = New System.Drawing.Size(260, 20)
         Me.chkTarif20.TabIndex = 15
@@ -176,7 +191,7 @@ Partial Class frmAddBpTidakFinal
         '
         Me.txtTarif.ReadOnly = True
         Me.txtTarif.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
-        Me.txtTarif.Location = New System.Drawing.Point(12, 278)
+        Me.txtTarif.Location = New System.Drawing.Point(130, 400)
         Me.txtTarif.Name = "txtTarif"
         Me.txtTarif.Size = New System.Drawing.Size(60, 20)
         Me.txtTarif.TabIndex = 16
@@ -185,7 +200,7 @@ Partial Class frmAddBpTidakFinal
         '
         Me.txtPph.ReadOnly = True
         Me.txtPph.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
-        Me.txtPph.Location = New System.Drawing.Point(12, 304)
+        Me.txtPph.Location = New System.Drawing.Point(130, 426)
         Me.txtPph.Name = "txtPph"
         Me.txtPph.Size = New System.Drawing.Size(160, 20)
         Me.txtPph.TabIndex = 17
@@ -193,7 +208,7 @@ Partial Class frmAddBpTidakFinal
         'txtNpwpPot
         '
         Me.txtNpwpPot.ReadOnly = True
-        Me.txtNpwpPot.Location = New System.Drawing.Point(12, 330)
+        Me.txtNpwpPot.Location = New System.Drawing.Point(130, 452)
         Me.txtNpwpPot.Name = "txtNpwpPot"
         Me.txtNpwpPot.Size = New System.Drawing.Size(160, 20)
         Me.txtNpwpPot.TabIndex = 18
@@ -201,14 +216,14 @@ Partial Class frmAddBpTidakFinal
         'txtNamaPot
         '
         Me.txtNamaPot.ReadOnly = True
-        Me.txtNamaPot.Location = New System.Drawing.Point(180, 330)
+        Me.txtNamaPot.Location = New System.Drawing.Point(130, 478)
         Me.txtNamaPot.Name = "txtNamaPot"
         Me.txtNamaPot.Size = New System.Drawing.Size(268, 20)
         Me.txtNamaPot.TabIndex = 19
         '
         'btnSave
         '
-        Me.btnSave.Location = New System.Drawing.Point(292, 366)
+        Me.btnSave.Location = New System.Drawing.Point(292, 514)
         Me.btnSave.Name = "btnSave"
         Me.btnSave.Size = New System.Drawing.Size(75, 23)
         Me.btnSave.TabIndex = 20
@@ -216,17 +231,137 @@ Partial Class frmAddBpTidakFinal
         '
         'btnCancel
         '
-        Me.btnCancel.Location = New System.Drawing.Point(373, 366)
+        Me.btnCancel.Location = New System.Drawing.Point(373, 514)
         Me.btnCancel.Name = "btnCancel"
         Me.btnCancel.Size = New System.Drawing.Size(75, 23)
         Me.btnCancel.TabIndex = 21
         Me.btnCancel.Text = "Batal"
         '
+        'lblCap1
+        '
+        Me.lblCap1.AutoSize = True
+        Me.lblCap1.Location = New System.Drawing.Point(12, 39)
+        Me.lblCap1.Name = "lblCap1"
+        Me.lblCap1.Text = "Nomor Bukti Potong"
+        '
+        'lblCap2
+        '
+        Me.lblCap2.AutoSize = True
+        Me.lblCap2.Location = New System.Drawing.Point(12, 65)
+        Me.lblCap2.Name = "lblCap2"
+        Me.lblCap2.Text = "Tanggal"
+        '
+        'lblCap3
+        '
+        Me.lblCap3.AutoSize = True
+        Me.lblCap3.Location = New System.Drawing.Point(12, 91)
+        Me.lblCap3.Name = "lblCap3"
+        Me.lblCap3.Text = "NPWP"
+        '
+        'lblCap4
+        '
+        Me.lblCap4.AutoSize = True
+        Me.lblCap4.Location = New System.Drawing.Point(12, 117)
+        Me.lblCap4.Name = "lblCap4"
+        Me.lblCap4.Text = "NIK"
+        '
+        'lblCap5
+        '
+        Me.lblCap5.AutoSize = True
+        Me.lblCap5.Location = New System.Drawing.Point(12, 143)
+        Me.lblCap5.Name = "lblCap5"
+        Me.lblCap5.Text = "Nama"
+        '
+        'lblCap6
+        '
+        Me.lblCap6.AutoSize = True
+        Me.lblCap6.Location = New System.Drawing.Point(12, 169)
+        Me.lblCap6.Name = "lblCap6"
+        Me.lblCap6.Text = "Alamat"
+        '
+        'lblCap7
+        '
+        Me.lblCap7.AutoSize = True
+        Me.lblCap7.Location = New System.Drawing.Point(12, 221)
+        Me.lblCap7.Name = "lblCap7"
+        Me.lblCap7.Text = "Kode Negara"
+        '
+        'lblCap8
+        '
+        Me.lblCap8.AutoSize = True
+        Me.lblCap8.Location = New System.Drawing.Point(12, 247)
+        Me.lblCap8.Name = "lblCap8"
+        Me.lblCap8.Text = "Kode Objek Pajak"
+        '
+        'lblCap9
+        '
+        Me.lblCap9.AutoSize = True
+        Me.lblCap9.Location = New System.Drawing.Point(12, 299)
+        Me.lblCap9.Name = "lblCap9"
+        Me.lblCap9.Text = "Jumlah Hari Kerja"
+        '
+        'lblCap10
+        '
+        Me.lblCap10.AutoSize = True
+        Me.lblCap10.Location = New System.Drawing.Point(12, 325)
+        Me.lblCap10.Name = "lblCap10"
+        Me.lblCap10.Text = "Jumlah Bruto"
+        '
+        'lblCap11
+        '
+        Me.lblCap11.AutoSize = True
+        Me.lblCap11.Location = New System.Drawing.Point(12, 351)
+        Me.lblCap11.Name = "lblCap11"
+        Me.lblCap11.Text = "DPP"
+        '
+        'lblCap12
+        '
+        Me.lblCap12.AutoSize = True
+        Me.lblCap12.Location = New System.Drawing.Point(12, 403)
+        Me.lblCap12.Name = "lblCap12"
+        Me.lblCap12.Text = "Tarif (%)"
+        '
+        'lblCap13
+        '
+        Me.lblCap13.AutoSize = True
+        Me.lblCap13.Location = New System.Drawing.Point(12, 429)
+        Me.lblCap13.Name = "lblCap13"
+        Me.lblCap13.Text = "PPh Dipotong"
+        '
+        'lblCap14
+        '
+        Me.lblCap14.AutoSize = True
+        Me.lblCap14.Location = New System.Drawing.Point(12, 455)
+        Me.lblCap14.Name = "lblCap14"
+        Me.lblCap14.Text = "NPWP Pemotong"
+        '
+        'lblCap15
+        '
+        Me.lblCap15.AutoSize = True
+        Me.lblCap15.Location = New System.Drawing.Point(12, 481)
+        Me.lblCap15.Name = "lblCap15"
+        Me.lblCap15.Text = "Nama Pemotong"
+        '
         'frmAddBpTidakFinal
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
-        Me.ClientSize = New System.Drawing.Size(460, 401)
+        Me.ClientSize = New System.Drawing.Size(460, 549)
+        Me.Controls.Add(Me.lblCap1)
+        Me.Controls.Add(Me.lblCap2)
+        Me.Controls.Add(Me.lblCap3)
+        Me.Controls.Add(Me.lblCap4)
+        Me.Controls.Add(Me.lblCap5)
+        Me.Controls.Add(Me.lblCap6)
+        Me.Controls.Add(Me.lblCap7)
+        Me.Controls.Add(Me.lblCap8)
+        Me.Controls.Add(Me.lblCap9)
+        Me.Controls.Add(Me.lblCap10)
+        Me.Controls.Add(Me.lblCap11)
+        Me.Controls.Add(Me.lblCap12)
+        Me.Controls.Add(Me.lblCap13)
+        Me.Controls.Add(Me.lblCap14)
+        Me.Controls.Add(Me.lblCap15)
         Me.Controls.Add(Me.lblMasaPajak)
         Me.Controls.Add(Me.lblNpwp)
         Me.Controls.Add(Me.txtNomorBp)
@@ -279,4 +414,19 @@ Partial Class frmAddBpTidakFinal
     Friend WithEvents txtNamaPot As System.Windows.Forms.TextBox
     Friend WithEvents btnSave As System.Windows.Forms.Button
     Friend WithEvents btnCancel As System.Windows.Forms.Button
+    Friend WithEvents lblCap1 As System.Windows.Forms.Label
+    Friend WithEvents lblCap2 As System.Windows.Forms.Label
+    Friend WithEvents lblCap3 As System.Windows.Forms.Label
+    Friend WithEvents lblCap4 As System.Windows.Forms.Label
+    Friend WithEvents lblCap5 As System.Windows.Forms.Label
+    Friend WithEvents lblCap6 As System.Windows.Forms.Label
+    Friend WithEvents lblCap7 As System.Windows.Forms.Label
+    Friend WithEvents lblCap8 As System.Windows.Forms.Label
+    Friend WithEvents lblCap9 As System.Windows.Forms.Label
+    Friend WithEvents lblCap10 As System.Windows.Forms.Label
+    Friend WithEvents lblCap11 As System.Windows.Forms.Label
+    Friend WithEvents lblCap12 As System.Windows.Forms.Label
+    Friend WithEvents lblCap13 As System.Windows.Forms.Label
+    Friend WithEvents lblCap14 As System.Windows.Forms.Label
+    Friend WithEvents lblCap15 As System.Windows.Forms.Label
 End Class
