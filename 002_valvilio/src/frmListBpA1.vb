@@ -175,6 +175,8 @@ Public Class frmListBpA1
                 nForm.MdiParent = frmHome
                 nForm.Show()
                 Me.Close()
+                ' Closing disposes the list and its grid rows, so the loop cannot go on.
+                Exit For
             End If
         Next
     End Sub

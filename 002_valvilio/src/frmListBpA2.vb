@@ -147,6 +147,8 @@ Public Class frmListBpA2
                 frmInstance.MdiParent = frmHome
                 frmInstance.Show()
                 Me.Close()
+                ' Closing disposes the list and its grid rows, so the loop cannot go on.
+                Exit For
             End If
         Next
     End Sub
