@@ -18,5 +18,14 @@ Namespace My
         Protected Overrides Sub OnCreateMainForm()
             Me.MainForm = Global.valvilio.frmHome
         End Sub
+
+        ' frmHome closes itself from Load when the culture is not id-ID. Mono then goes on to show
+        ' the disposed form and throws; the program has closed as frmHome meant it to.
+        Protected Overrides Sub OnRun()
+            Try
+                MyBase.OnRun()
+            Catch ex As ObjectDisposedException When ex.ObjectName = GetType(Global.valvilio.frmHome).FullName
+            End Try
+        End Sub
     End Class
 End Namespace
