@@ -1,35 +1,18 @@
 Option Compare Text
-Imports System.Data.OleDb
 ''' <summary>
 ''' Impor Bukti Potong A2 (1721-A2) into dat_1721a2: a ";"-separated file whose first line is HEADER, rows of the
 ''' open SPT, each checked as its entry form checks it; rejected rows go to the error log.
 ''' </summary>
 Public Class frmImporBpA2
+    Inherits frmImporCsv
     Friend Const HEADER As String = "Masa Pajak;Tahun Pajak;Pembetulan;Nomor Bukti Potong;Masa Perolehan Awal;Masa Perolehan Akhir;NPWP;NIP;Nama;Pangkat;Golongan;Alamat;Jenis Kelamin;NIK;Status PTKP;Jumlah Tanggungan;Nama Jabatan;Kode Pajak;Jumlah 1;Jumlah 2;Jumlah 3;Jumlah 4;Jumlah 5;Jumlah 6;Jumlah 7;Jumlah 8;Jumlah 9;Jumlah 10;Jumlah 11;Jumlah 12;Jumlah 13;Jumlah 14;Jumlah 15;Jumlah 16;Jumlah 17;Jumlah 18;Jumlah 19;Jumlah 20;Jumlah 21;Jumlah 22;Jumlah 23;Jumlah 23a;Jumlah 23b;Status Pindah;NPWP Pemotong;Nama Pemotong;Tanggal Bukti Potong;Nama Instansi;NIP Pemotong"
 
-    Private Sub frmImporBpA2_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        If V_CFIX = 0 Then
-            lblMasaPajak.Text = twoDigit(V_CMASA) & " - " & V_CTAHUN & " (Normal)"
-        Else
-            lblMasaPajak.Text = twoDigit(V_CMASA) & " - " & V_CTAHUN & " (Pembetulan ke-" & V_CFIX & ")"
-        End If
+    Public Sub New()
+        MyBase.New(HEADER, "bpA2", "dat_1721a2", {0, 1, 2, 4, 5, 15}, {18, 19, 20, 21, 22, 23, 24, 25, 26, 27, 28, 29, 30, 31, 32, 33, 34, 35, 36, 37, 38, 39, 40, 41, 42})
+        Text = "Impor Bukti Potong A2"
     End Sub
 
-    Private Sub btnGet_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnGet.Click
-        OpenFileDialog1.Filter = "CSV Files (*.csv*)|*.csv"
-        OpenFileDialog1.FileName = ""
-        If OpenFileDialog1.ShowDialog() = DialogResult.OK AndAlso TampilCsv(dgView, OpenFileDialog1.FileName, HEADER) Then
-            txtPath.Text = OpenFileDialog1.FileName
-            lblTotal.Text = dgView.Rows.Count
-        End If
-    End Sub
-
-    Private Sub btnImpor_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnImpor.Click
-        If txtPath.Text = "" Then Exit Sub
-        ImporCsv(txtPath.Text, HEADER, "bpA2", "dat_1721a2", {0, 1, 2, 4, 5, 15}, {18, 19, 20, 21, 22, 23, 24, 25, 26, 27, 28, 29, 30, 31, 32, 33, 34, 35, 36, 37, 38, 39, 40, 41, 42}, AddressOf cekBaris)
-    End Sub
-
-    Private Function cekBaris(ByVal A() As String) As String
+    Protected Overrides Function cekBaris(ByVal A() As String) As String
         Dim errorString As String = cekPeriode(A) & cekNomorBp(A(3), "1.2")
         If Not (IsNumeric(A(4)) AndAlso IsNumeric(A(5)) AndAlso 1 <= A(4) AndAlso A(4) <= A(5) AndAlso A(5) <= 12) Then
             errorString = errorString & "Masa Perolehan tidak valid. "
@@ -45,8 +28,4 @@ Public Class frmImporBpA2
         End If
         Return errorString & cekNpwp15(A(44), "NPWP Pemotong") & cekTanggal(A, 46)
     End Function
-
-    Private Sub btnLog_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnLog.Click
-        OpenLog()
-    End Sub
 End Class

@@ -1,35 +1,18 @@
 Option Compare Text
-Imports System.Data.OleDb
 ''' <summary>
 ''' Impor Bukti Potong Tidak Final (1721-VI) into dat_1721vi: a ";"-separated file whose first line is HEADER, rows of the
 ''' open SPT, each checked as its entry form checks it; rejected rows go to the error log.
 ''' </summary>
 Public Class frmImporBpTf
+    Inherits frmImporCsv
     Friend Const HEADER As String = "Masa Pajak;Tahun Pajak;Pembetulan;Nomor Bukti Potong;NPWP;NIK;Nama;Alamat;WP Luar Negeri;Kode Negara;Kode Pajak;Jumlah Bruto;Jumlah DPP;Tanpa NPWP;Tarif;Jumlah PPh;NPWP Pemotong;Nama Pemotong;Tanggal Bukti Potong"
 
-    Private Sub frmImporBpTf_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        If V_CFIX = 0 Then
-            lblMasaPajak.Text = twoDigit(V_CMASA) & " - " & V_CTAHUN & " (Normal)"
-        Else
-            lblMasaPajak.Text = twoDigit(V_CMASA) & " - " & V_CTAHUN & " (Pembetulan ke-" & V_CFIX & ")"
-        End If
+    Public Sub New()
+        MyBase.New(HEADER, "bpTf", "dat_1721vi", {0, 1, 2}, {11, 12, 14, 15})
+        Text = "Impor Bukti Potong Tidak Final"
     End Sub
 
-    Private Sub btnGet_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnGet.Click
-        OpenFileDialog1.Filter = "CSV Files (*.csv*)|*.csv"
-        OpenFileDialog1.FileName = ""
-        If OpenFileDialog1.ShowDialog() = DialogResult.OK AndAlso TampilCsv(dgView, OpenFileDialog1.FileName, HEADER) Then
-            txtPath.Text = OpenFileDialog1.FileName
-            lblTotal.Text = dgView.Rows.Count
-        End If
-    End Sub
-
-    Private Sub btnImpor_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnImpor.Click
-        If txtPath.Text = "" Then Exit Sub
-        ImporCsv(txtPath.Text, HEADER, "bpTf", "dat_1721vi", {0, 1, 2}, {11, 12, 14, 15}, AddressOf cekBaris)
-    End Sub
-
-    Private Function cekBaris(ByVal A() As String) As String
+    Protected Overrides Function cekBaris(ByVal A() As String) As String
         Dim errorString As String = cekPeriode(A) & cekNomorBp(A(3), "1.3") & cekNpwp15(A(4), "NPWP")
         If A(6) = "" Then errorString = errorString & "Nama tidak diisi. "
         If A(8) <> "Y" And A(8) <> "N" Then errorString = errorString & "WP Luar Negeri tidak diisi dengan Y/N. "
@@ -38,8 +21,4 @@ Public Class frmImporBpTf
         If A(13) <> "Y" And A(13) <> "N" Then errorString = errorString & "Tanpa NPWP tidak diisi dengan Y/N. "
         Return errorString & cekNpwp15(A(16), "NPWP Pemotong") & cekTanggal(A, 18)
     End Function
-
-    Private Sub btnLog_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnLog.Click
-        OpenLog()
-    End Sub
 End Class

@@ -4,23 +4,15 @@ Option Compare Text
 ''' writes it, each row checked as the reference form checks it; rejected rows go to the error log.
 ''' </summary>
 Public Class frmImporRefA1
+    Inherits frmImporCsv
     Friend Const HEADER As String = "NPWP;NIK;Nama;Alamat;Jenis Kelamin;Status PTKP;Jumlah Tanggungan;Nama Jabatan;WP Luar Negeri;Kode Negara"
 
-    Private Sub btnGet_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnGet.Click
-        OpenFileDialog1.Filter = "CSV Files (*.csv*)|*.csv"
-        OpenFileDialog1.FileName = ""
-        If OpenFileDialog1.ShowDialog() = DialogResult.OK AndAlso TampilCsv(dgView, OpenFileDialog1.FileName, HEADER) Then
-            txtPath.Text = OpenFileDialog1.FileName
-            lblTotal.Text = dgView.Rows.Count
-        End If
+    Public Sub New()
+        MyBase.New(HEADER, "refA1", "ref_pegawaia1", {6}, {})
+        Text = "Impor Referensi Pegawai A1"
     End Sub
 
-    Private Sub btnImpor_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnImpor.Click
-        If txtPath.Text = "" Then Exit Sub
-        ImporCsv(txtPath.Text, HEADER, "refA1", "ref_pegawaia1", {6}, {}, AddressOf cekBaris)
-    End Sub
-
-    Private Function cekBaris(ByVal A() As String) As String
+    Protected Overrides Function cekBaris(ByVal A() As String) As String
         Dim errorString As String = cekNpwp15(A(0), "NPWP")
         If A(2) = "" Then errorString = errorString & "Nama tidak diisi. "
         If A(4) <> "M" And A(4) <> "F" Then errorString = errorString & "Jenis Kelamin tidak diisi dengan M/F. "
@@ -30,8 +22,4 @@ Public Class frmImporRefA1
         If Not cekNegara(A(9)) Then errorString = errorString & "Kode Negara yang dimasukkan tidak valid. "
         Return errorString
     End Function
-
-    Private Sub btnLog_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnLog.Click
-        OpenLog()
-    End Sub
 End Class

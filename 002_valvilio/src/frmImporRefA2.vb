@@ -4,23 +4,15 @@ Option Compare Text
 ''' writes it, each row checked as the reference form checks it; rejected rows go to the error log.
 ''' </summary>
 Public Class frmImporRefA2
+    Inherits frmImporCsv
     Friend Const HEADER As String = "NPWP;NIP;Nama;Pangkat;Golongan;Alamat;Jenis Kelamin;NIK;Status PTKP;Jumlah Tanggungan;Nama Jabatan"
 
-    Private Sub btnGet_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnGet.Click
-        OpenFileDialog1.Filter = "CSV Files (*.csv*)|*.csv"
-        OpenFileDialog1.FileName = ""
-        If OpenFileDialog1.ShowDialog() = DialogResult.OK AndAlso TampilCsv(dgView, OpenFileDialog1.FileName, HEADER) Then
-            txtPath.Text = OpenFileDialog1.FileName
-            lblTotal.Text = dgView.Rows.Count
-        End If
+    Public Sub New()
+        MyBase.New(HEADER, "refA2", "ref_pegawaia2", {9}, {})
+        Text = "Impor Referensi Pegawai A2"
     End Sub
 
-    Private Sub btnImpor_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnImpor.Click
-        If txtPath.Text = "" Then Exit Sub
-        ImporCsv(txtPath.Text, HEADER, "refA2", "ref_pegawaia2", {9}, {}, AddressOf cekBaris)
-    End Sub
-
-    Private Function cekBaris(ByVal A() As String) As String
+    Protected Overrides Function cekBaris(ByVal A() As String) As String
         Dim errorString As String = cekNpwp15(A(0), "NPWP")
         If A(1) = "" Or A(2) = "" Then errorString = errorString & "NIP dan Nama harus diisi. "
         If A(6) <> "M" And A(6) <> "F" Then errorString = errorString & "Jenis Kelamin tidak diisi dengan M/F. "
@@ -28,8 +20,4 @@ Public Class frmImporRefA2
         If A(9) <> "0" And A(9) <> "1" And A(9) <> "2" And A(9) <> "3" Then errorString = errorString & "Jumlah Tanggungan tidak diisi dengan 0/1/2/3. "
         Return errorString
     End Function
-
-    Private Sub btnLog_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnLog.Click
-        OpenLog()
-    End Sub
 End Class

@@ -5,31 +5,15 @@ Imports System.Data.OleDb
 ''' open SPT, each checked as its entry form checks it; rejected rows go to the error log.
 ''' </summary>
 Public Class frmImporSsp
+    Inherits frmImporCsv
     Friend Const HEADER As String = "Masa Pajak;Tahun Pajak;Pembetulan;KJS;Nomor;Tanggal;Keterangan;Jumlah;NPWP"
 
-    Private Sub frmImporSsp_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        If V_CFIX = 0 Then
-            lblMasaPajak.Text = twoDigit(V_CMASA) & " - " & V_CTAHUN & " (Normal)"
-        Else
-            lblMasaPajak.Text = twoDigit(V_CMASA) & " - " & V_CTAHUN & " (Pembetulan ke-" & V_CFIX & ")"
-        End If
+    Public Sub New()
+        MyBase.New(HEADER, "ssp", "dat_1721iv", {0, 1, 2}, {7})
+        Text = "Impor SSP"
     End Sub
 
-    Private Sub btnGet_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnGet.Click
-        OpenFileDialog1.Filter = "CSV Files (*.csv*)|*.csv"
-        OpenFileDialog1.FileName = ""
-        If OpenFileDialog1.ShowDialog() = DialogResult.OK AndAlso TampilCsv(dgView, OpenFileDialog1.FileName, HEADER) Then
-            txtPath.Text = OpenFileDialog1.FileName
-            lblTotal.Text = dgView.Rows.Count
-        End If
-    End Sub
-
-    Private Sub btnImpor_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnImpor.Click
-        If txtPath.Text = "" Then Exit Sub
-        ImporCsv(txtPath.Text, HEADER, "ssp", "dat_1721iv", {0, 1, 2}, {7}, AddressOf cekBaris)
-    End Sub
-
-    Private Function cekBaris(ByVal A() As String) As String
+    Protected Overrides Function cekBaris(ByVal A() As String) As String
         Dim errorString As String = cekPeriode(A)
         ' KJS as Referensi > Kode SSP lists it, as frmListSsp offers it.
         OpenCon()
@@ -41,8 +25,4 @@ Public Class frmImporSsp
         If A(4) = "" Or A(5) = "" Then errorString = errorString & "Nomor dan Tanggal harus diisi. "
         Return errorString
     End Function
-
-    Private Sub btnLog_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnLog.Click
-        OpenLog()
-    End Sub
 End Class

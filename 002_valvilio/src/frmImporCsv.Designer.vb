@@ -1,5 +1,5 @@
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
-Partial Class frmImporBpTf
+Partial Class frmImporCsv
     Inherits System.Windows.Forms.Form
 
     'Form overrides dispose to clean up the component list.
@@ -22,7 +22,7 @@ Partial Class frmImporBpTf
     'Do not modify it using the code editor.
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
-        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(frmImporBpTf))
+        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(frmImporCsv))
         Me.Label8 = New System.Windows.Forms.Label
         Me.lblMasaPajak = New System.Windows.Forms.Label
         Me.Label1 = New System.Windows.Forms.Label
@@ -113,7 +113,7 @@ Partial Class frmImporBpTf
         Me.btnImpor.TabIndex = 5
         Me.btnImpor.Text = "Impor"
         '
-        'frmImporBpTf
+        'frmImporCsv
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
@@ -131,8 +131,8 @@ Partial Class frmImporBpTf
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedSingle
         Me.Icon = CType(resources.GetObject("$this.Icon"), System.Drawing.Icon)
         Me.MaximizeBox = False
-        Me.Name = "frmImporBpTf"
-        Me.Text = "Impor Bukti Potong Tidak Final"
+        Me.Name = "frmImporCsv"
+        Me.Text = "Impor"
         Me.ResumeLayout(False)
         Me.PerformLayout()
 

@@ -1,5 +1,5 @@
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
-Partial Class frmKodeSsp
+Partial Class frmKodeNama
     Inherits System.Windows.Forms.Form
 
     'Form overrides dispose to clean up the component list.
@@ -43,13 +43,12 @@ Partial Class frmKodeSsp
         Me.Label1.Location = New System.Drawing.Point(9, 12)
         Me.Label1.Name = "Label1"
         Me.Label1.TabIndex = 0
-        Me.Label1.Text = "Kode SSP :"
+        Me.Label1.Text = "Kode :"
         '
         'txtkode
         '
         Me.txtkode.Enabled = False
         Me.txtkode.Location = New System.Drawing.Point(91, 9)
-        Me.txtkode.MaxLength = 3
         Me.txtkode.Name = "txtkode"
         Me.txtkode.Size = New System.Drawing.Size(60, 20)
         Me.txtkode.TabIndex = 1
@@ -102,7 +101,7 @@ Partial Class frmKodeSsp
         '
         'kode
         '
-        Me.kode.HeaderText = "Kode SSP"
+        Me.kode.HeaderText = "Kode"
         Me.kode.Name = "kode"
         '
         'nama
@@ -135,7 +134,7 @@ Partial Class frmKodeSsp
         Me.btnEdit.TabIndex = 9
         Me.btnEdit.Text = "Ubah"
         '
-        'frmKodeSsp
+        'frmKodeNama
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
@@ -150,8 +149,8 @@ Partial Class frmKodeSsp
         Me.Controls.Add(Me.btnNew)
         Me.Controls.Add(Me.btnDel)
         Me.Controls.Add(Me.btnEdit)
-        Me.Name = "frmKodeSsp"
-        Me.Text = "Daftar Kode SSP"
+        Me.Name = "frmKodeNama"
+        Me.Text = "Daftar Kode"
         CType(Me.dgkode, System.ComponentModel.ISupportInitialize).EndInit()
         Me.ResumeLayout(False)
         Me.PerformLayout()
