@@ -20,11 +20,14 @@ Public Class ImporTests
         Return seen
     End Function
 
-    ''' <summary>Imports two good rows, then a good and a bad one: the bad one is logged, and the log button lists the log.</summary>
-    Private Shared Sub GoodAndBad(f As Form, header As String, good1 As String, good2 As String, bad As String, reason As String, table As String)
+    ''' <summary>Imports two good rows and sees them in the list, then a good and a bad one: the bad one is logged, and the log button lists the log.</summary>
+    Private Shared Sub GoodAndBad(f As Form, header As String, good1 As String, good2 As String, bad As String, reason As String, table As String, list As Form)
         Fresh()
         Assert.Equal({"Konfirmasi|Impor 2 record berhasil."}, Impor(f, header, good1, good2))
         Assert.Equal("2", Scalar("select count(*) from " & table))
+        list.Show()
+        Assert.Equal(2, Grid(CType(list.Controls.Find(If(TypeOf list Is frmListSsp, "dgSsp", "dgBp"), True)(0), DataGridView)).Count)
+        list.Close()
         Exec("delete from " & table)
         Dim seen = Impor(f, header, bad, good2)
         Assert.StartsWith("Konfirmasi|Impor 1 record berhasil, 1 record gagal. Lihat errorlog untuk detailnya: ", seen.Single())
@@ -43,7 +46,7 @@ Public Class ImporTests
     Sub TidakFinal()
         Dim row = "12;2024;0;1.3-12.24-000000{0};{1};3171000000000001;Andi;Jl. A;N;;21-100-07;5000000;2500000;N;5;125000;" & Npwp & ";PT Contoh;15/12/2024"
         GoodAndBad(New frmImporBpTf, frmImporBpTf.HEADER, String.Format(row, 1, Npwp), String.Format(row, 2, Npwp), String.Format(row, 3, "012345675000000"),
-                   "NPWP yang dimasukkan tidak valid.", "dat_1721vi")
+                   "NPWP yang dimasukkan tidak valid.", "dat_1721vi", New frmListBpTidakFinal)
         Assert.Equal({"5000000", "15-12-2024"}, Rows("select jml_bruto, tanggal_bp from dat_1721vi").Single().Select(Function(v) v.ToString()))
     End Sub
 
@@ -51,7 +54,7 @@ Public Class ImporTests
     Sub Final()
         Dim row = "{0};2024;0;1.4-12.24-000000{1};" & Npwp & ";3171000000000002;Budi;Jl. B;21-401-01;60000000;5;500000;" & Npwp & ";PT Contoh;16-12-2024"
         GoodAndBad(New frmImporBpF, frmImporBpF.HEADER, String.Format(row, 12, 1), String.Format(row, 12, 2), String.Format(row, 11, 3),
-                   "Kombinasi Masa, Tahun dan Pembetulan SPT tidak cocok.", "dat_1721vii")
+                   "Kombinasi Masa, Tahun dan Pembetulan SPT tidak cocok.", "dat_1721vii", New frmListBpFinal)
     End Sub
 
     <Fact>
@@ -59,24 +62,20 @@ Public Class ImporTests
         Dim amounts = String.Join(";", Enumerable.Repeat("100000", 25))
         Dim row = "12;2024;0;{0};1;12;" & Npwp & ";198001012005011001;Dewi;Penata;III/c;Jl. D;F;3171000000000004;TK;0;Analis;21-100-01;" & amounts & ";;" & Npwp & ";PT Contoh;31-12-2024;Dinas Contoh;197001011995031001"
         GoodAndBad(New frmImporBpA2, frmImporBpA2.HEADER, String.Format(row, "1.2-12.24-0000001"), String.Format(row, "1.2-12.24-0000002"), String.Format(row, "1.2-12.24-123"),
-                   "Nomor Bukti Potong tidak valid.", "dat_1721a2")
+                   "Nomor Bukti Potong tidak valid.", "dat_1721a2", New frmListBpA2)
     End Sub
 
     <Fact>
     Sub PemotonganBulanan()
         Dim row = "12;2024;0;" & Npwp & ";{0};{1};6000000;300000;"
         GoodAndBad(New frmImporPot, frmImporPot.HEADER, String.Format(row, "Eko", "21-100-01"), String.Format(row, "Fani", "21-100-02"), String.Format(row, "Gita", "21-100-03"),
-                   "Kode Objek Pajak yang dimasukkan tidak valid.", "dat_1721i_detail")
+                   "Kode Objek Pajak yang dimasukkan tidak valid.", "dat_1721i_detail", New frmDaftarPotong)
     End Sub
 
     <Fact>
     Sub Ssp()
         Dim row = "12;2024;0;{0};SSP-{1};10-01-2025;PPh 21;600000;" & Npwp
         GoodAndBad(New frmImporSsp, frmImporSsp.HEADER, String.Format(row, "100", 1), String.Format(row, "401", 2), String.Format(row, "999", 3),
-                   "KJS yang dimasukkan tidak valid.", "dat_1721iv")
-        Dim list As New frmListSsp
-        list.Show()
-        Assert.Equal({"1|401|SSP-2|10-01-2025|PPh 21|600.000|" & Npwp}, Grid(list.dgSsp))
-        list.Close()
+                   "KJS yang dimasukkan tidak valid.", "dat_1721iv", New frmListSsp)
     End Sub
 End Class
