@@ -171,7 +171,7 @@ Public Class frmAddBpTidakFinal
         Dim pesan As String = ""
         If txtNpwp.Text = "" Or txtNama.Text = "" Or txtAlamat.Text = "" Or cmbKodePajak.Text = "" Or txtBruto.Text = "" Or cmbTgl.Text = "" Then
             pesan = "Isian belum lengkap"
-        ElseIf txtNpwp.TextLength <> 15 OrElse Not cekNPWP(txtNpwp.Text.Substring(0, 9)) OrElse Not cekKpp(txtNpwp.Text.Substring(9, 3)) Then
+        ElseIf Not cekNpwpLengkap(txtNpwp.Text) Then
             ' The 15 digits split as 9 + 3 + 3, as the import checks them.
             pesan = "NPWP yang dimasukkan tidak valid"
         ElseIf Not cekKodePajak(cmbKodePajak.Text) Then

@@ -87,7 +87,7 @@ Public Class frmAddDaftarPotong
         Dim pesan As String = ""
         If txtNpwp.Text = "" Or txtNama.Text = "" Or cmbKodePajak.Text = "" Or txtBruto.Text = "" Or txtPph.Text = "" Then
             pesan = "Isian belum lengkap"
-        ElseIf txtNpwp.TextLength <> 15 OrElse Not cekNPWP(txtNpwp.Text.Substring(0, 9)) OrElse Not cekKpp(txtNpwp.Text.Substring(9, 3)) Then
+        ElseIf Not cekNpwpLengkap(txtNpwp.Text) Then
             ' The 15 digits split as 9 + 3 + 3, as the import checks them.
             pesan = "NPWP yang dimasukkan tidak valid"
         ElseIf Not cekNegara(txtKodeNegara.Text) Then

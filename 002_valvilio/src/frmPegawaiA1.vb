@@ -145,7 +145,7 @@ Public Class frmPegawaiA1
         End If
         ' As frmImporBpA1 checks it: 15 digits, the first nine through cekNPWP, the next three a
         ' KPP code.
-        If txtnpwp.TextLength <> 15 OrElse Not cekNPWP(txtnpwp.Text.Substring(0, 9)) OrElse Not cekKpp(txtnpwp.Text.Substring(9, 3)) Then
+        If Not cekNpwpLengkap(txtnpwp.Text) Then
             MessageBox.Show("NPWP tidak valid", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
             txtnpwp.Focus()
             Exit Sub

@@ -109,9 +109,9 @@ Module mdlImpor
         Return ""
     End Function
 
-    ''' <summary>A 15-digit NPWP: cekNPWP on the first nine digits, cekKpp on the next three.</summary>
+    ''' <summary>A whole 15-digit NPWP, checked by cekNpwpLengkap.</summary>
     Public Function cekNpwp15(ByVal npwp As String, ByVal label As String) As String
-        If npwp.Length <> 15 OrElse Not cekNPWP(npwp.Substring(0, 9)) OrElse Not cekKpp(npwp.Substring(9, 3)) Then
+        If Not cekNpwpLengkap(npwp) Then
             Return label & " yang dimasukkan tidak valid. "
         End If
         Return ""

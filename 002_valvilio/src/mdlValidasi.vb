@@ -59,6 +59,14 @@ Module mdlValidasi
 
     End Function
 
+    ''' <summary>
+    ''' A whole 15-digit NPWP: cekNPWP on the first nine digits, cekKpp on the next three; the last
+    ''' three (the branch) are not checked.
+    ''' </summary>
+    Public Function cekNpwpLengkap(ByVal npwp As String) As Boolean
+        Return npwp.Length = 15 AndAlso cekNPWP(npwp.Substring(0, 9)) AndAlso cekKpp(npwp.Substring(9, 3))
+    End Function
+
     Public Function cekKpp(ByVal kdkpp As String) As Boolean
         OpenCon()
         Dim vcmd As New OleDb.OleDbCommand("SELECT * FROM ref_kpp where kode = ?", V_CONN)
