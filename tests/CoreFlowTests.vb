@@ -25,6 +25,7 @@ Public Class CoreFlowTests
         f.dtMasa.Text = masa
         f.dtTahun.Text = tahun
         f.rdPembetulan.Checked = pembetulan
+        Assert.True(f.rdNormal.Right <= f.rdPembetulan.Left And f.rdPembetulan.Right <= f.ClientSize.Width)
         Dim seen = Click(f.btnBuat)
         f.Close()
         Return seen
@@ -38,6 +39,8 @@ Public Class CoreFlowTests
         Assert.False(frmHome().pilihSpt.Enabled Or frmHome().pilihRef.Enabled)
         Assert.Equal({"Error|Username atau password salah"}, Login(db, "Admin", "admin"))
         Assert.Equal({"Error|Isian belum lengkap"}, Login(db, "", "admin"))
+        Dim empty = IO.Path.GetTempFileName()
+        Assert.Equal({"Error|Database tidak dapat dibuka"}, Login(empty, "admin", "admin"))
         Assert.Empty(Login(db, "admin", "admin"))
         Assert.True(frmHome().pilihSpt.Enabled And frmHome().pilihProfil.Enabled And frmHome().pilihRef.Enabled And frmHome().pilihCsv.Enabled)
         Assert.False(frmHome().pilihForm.Enabled Or frmHome().pilihCetak.Enabled)
@@ -50,6 +53,7 @@ Public Class CoreFlowTests
     <Fact>
     Sub CreateAndOpenSptsSetTheMenus()
         Dim db = Fresh()
+        Exec("insert into dat_profile values ('012345674', '000', '000', 'PT Contoh', '', '', '')")
         Login(db, "admin", "admin")
         Assert.Equal({"Konfirmasi|SPT berhasil dibuat"}, Create("Mei", "2024", False))
         Assert.Equal("Masa Pajak yang sedang dibuka: 05 - 2024 (Normal)", frmHome().statusMasa.Text)
@@ -66,6 +70,30 @@ Public Class CoreFlowTests
         Create("Desember", "2024", False)
         Assert.True(frmHome().A1ToolStripMenuItem.Enabled And frmHome().SatuTahunPajakToolStripMenuItem.Enabled And frmHome().DaftarBiayaToolStripMenuItem.Enabled)
         Assert.False(frmHome().A2ToolStripMenuItem.Enabled)
+        ' A new SPT prints and is reported before any list is visited.
+        Dim induk As New frmInduk With {.MdiParent = frmHome()}
+        induk.Show()
+        induk.txtE2.Text = "012345674000000"
+        induk.txtE3.Text = "Budi"
+        induk.txtE5.Text = "Jakarta"
+        Assert.Equal({"Konfirmasi|SPT Induk berhasil disimpan"}, Click(induk.btnSave))
+        induk.Close()
+        Dim cetak As New frmCetak With {.MdiParent = frmHome()}
+        cetak.Show()
+        cetak.btn1721im.PerformClick()
+        Assert.Contains("Section5.txtJmlBrutoB = 0", Viewer(Opened(Of frmDockAll)()))
+        cetak.btn1721iy.PerformClick()
+        Assert.Contains("Section5.txtJmlBrutoB = 0", Viewer(Opened(Of frmDockAll)()))
+        cetak.btn1721v.PerformClick()
+        Assert.Contains("pBiayaT = 0", Viewer(Opened(Of frmDockAll)()))
+        Dim lapor As New frmLaporSpt
+        lapor.Show()
+        Dim file = IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid().ToString("N") & ".csv")
+        Assert.Equal({"Konfirmasi|CSV berhasil dibuat"}, Answering(AddressOf lapor.Button1.PerformClick, choose:=file))
+        lapor.Close()
+        For Each child In frmHome().MdiChildren
+            child.Close()
+        Next
         Exec("insert into ref_pegawaia2 (npwp, nip, nama) values ('000000000000000', '198001012005011001', 'Budi')")
 
         ' An older pembetulan opens view-only; the latest, and the December SPT, editable.

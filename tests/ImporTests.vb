@@ -34,8 +34,20 @@ Public Class ImporTests
         Dim log = seen.Single().Split({"detailnya: "}, StringSplitOptions.None)(1)
         Assert.Equal("Error inserting line number: 2. Exception: " & reason, IO.File.ReadAllText(log).Trim())
         Assert.Equal("1", Scalar("select count(*) from " & table))
-        Environment.SetEnvironmentVariable("PATH", Path.GetFullPath(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "../../../../stubs/bin")) & ":" & Environment.GetEnvironmentVariable("PATH"))
+        ' Error Log starts explorer.exe on the folder: here the stand-in, its listing kept in a file.
+        Dim bin = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString("N"))
+        Directory.CreateDirectory(bin)
+        Dim stub = Path.GetFullPath(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "../../../../stubs/bin/explorer.exe"))
+        IO.File.WriteAllText(Path.Combine(bin, "explorer.exe"), "#!/bin/sh" & vbLf & "'" & stub & "' ""$@"" > '" & bin & "/out' && mv '" & bin & "/out' '" & bin & "/listing'" & vbLf)
+        Process.Start("chmod", "+x " & Path.Combine(bin, "explorer.exe")).WaitForExit()
+        Environment.SetEnvironmentVariable("PATH", bin & ":" & Environment.GetEnvironmentVariable("PATH"))
         Assert.Empty(Answering(AddressOf Button(f, "btnLog").PerformClick))
+        Dim waited = 0
+        While Not IO.File.Exists(Path.Combine(bin, "listing")) And waited < 100
+            Threading.Thread.Sleep(100)
+            waited += 1
+        End While
+        Assert.Contains(log.Substring(log.LastIndexOf("errorlog_")), IO.File.ReadAllText(Path.Combine(bin, "listing")))
         f.Close()
         f = CType(Activator.CreateInstance(f.GetType()), Form)
         Assert.Equal({"Konfirmasi|Format CSV yang dipilih tidak sesuai."}, Impor(f, "Masa;Tahun", good1))
@@ -60,7 +72,7 @@ Public Class ImporTests
     <Fact>
     Sub A2()
         Dim amounts = String.Join(";", Enumerable.Repeat("100000", 25))
-        Dim row = "12;2024;0;{0};1;12;" & Npwp & ";198001012005011001;Dewi;Penata;III/c;Jl. D;F;3171000000000004;TK;0;Analis;21-100-01;" & amounts & ";;" & Npwp & ";PT Contoh;31-12-2024;Dinas Contoh;197001011995031001"
+        Dim row = "12;2024;0;{0};7;12;" & Npwp & ";198001012005011001;Dewi;Penata;III/c;Jl. D;F;3171000000000004;TK;0;Analis;21-100-01;" & amounts & ";;" & Npwp & ";PT Contoh;31-12-2024;Dinas Contoh;197001011995031001"
         GoodAndBad(New frmImporBpA2, frmImporBpA2.HEADER, String.Format(row, "1.2-12.24-0000001"), String.Format(row, "1.2-12.24-0000002"), String.Format(row, "1.2-12.24-123"),
                    "Nomor Bukti Potong tidak valid.", "dat_1721a2", New frmListBpA2)
     End Sub

@@ -33,6 +33,13 @@ Public Class IsiSptTests
         f.txtJumlah.Text = "300.000"
         Assert.Equal({"Konfirmasi|SSP/Pbk berhasil ditambahkan"}, Click(f.btnSave))
         Assert.Equal("3|104|SSP-3|12-01-2025|PPh 26|300.000|" & Seed.Npwp, Grid(f.dgSsp)(2))
+        f.btnNew.PerformClick()
+        f.cmbKjs.Text = "100"
+        f.txtNomor.Text = "SSP-1"
+        f.txtTanggal.Text = "13-01-2025"
+        f.txtJumlah.Text = "1"
+        Assert.Equal({"Error|Nomor yang diisi sudah ada"}, Click(f.btnSave))
+        f.btnCancel.PerformClick()
         f.dgSsp.CurrentCell = f.dgSsp.Rows(2).Cells(0)
         f.btnEdit.PerformClick()
         f.txtJumlah.Text = "350.000"

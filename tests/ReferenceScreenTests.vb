@@ -73,9 +73,8 @@ Public Class ReferenceScreenTests
         f.dgptkp.CurrentCell = f.dgptkp.Rows(3).Cells(0)
         f.btnEdit.PerformClick()
         f.txtptkp.Text = "60.000.000"
-        f.txtakhir.Text = "2025"
         Assert.Equal({"Konfirmasi|PTKP berhasil diubah"}, Click(f.btnSave))
-        Assert.Equal("60.000.000|4.500.000|2016|2025", Grid(f.dgptkp)(3))
+        Assert.Equal("60.000.000|4.500.000|2016|2030", Grid(f.dgptkp)(3))
         V_CTAHUN = 2024
         Assert.Equal(60000000L, calculatePtkp("TK", 0))
 
@@ -103,8 +102,8 @@ Public Class ReferenceScreenTests
         f.dgptkp.CurrentCell = f.dgptkp.Rows(1).Cells(0)
         f.btnEdit.PerformClick()
         f.txtLapis1.Text = "500.000"
-        f.txtakhir.Text = "2025"
         Assert.Equal({"Konfirmasi|Lapis Tarif Upah berhasil diubah"}, Click(f.btnSave))
+        Assert.Equal("2|500.000|4.500.000|10.200.000|2016|2030", Grid(f.dgptkp)(1))
         V_CTAHUN = 2024
         Assert.Equal(500000L, getWageLimit())
 
@@ -132,7 +131,7 @@ Public Class ReferenceScreenTests
 
         f = New frmTarifJab
         f.Show()
-        f.dgjab.Item(1, 1).Value = Nothing
+        f.dgjab.Item(2, 1).Value = ""
         Assert.Equal({"Error|Referensi biaya tidak dapat disimpan"}, Click(f.Button1))
         Assert.Equal({"Biaya Jabatan|5|7000000", "Biaya Pensiun|5|2400000"}, Grid(f.dgjab))
         f.Close()

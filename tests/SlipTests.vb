@@ -195,6 +195,22 @@ Public Class SlipTests
         Assert.Equal({"0|1|01.234.567.4-001.000|Budi Hartono|1.4-12.24-0000001|16-12-2024|21-401-02|80.000.000|1.500.000"},
                      Grid(Opened(Of frmListBpFinal)().dgBp))
         Assert.Equal("2", Scalar("select nomor from ref_nomorbp where jenis = '1721-VII'"))
+
+        ' Imbalan PNS: Simpan needs the golongan, and Ubah shows it again from the stored tarif.
+        For Each golongan In {"", "IV"}
+            list = Opened(Of frmListBpFinal)()
+            Tick(list.dgBp, "Budi Hartono")
+            list.btnEdit.PerformClick()
+            f = Opened(Of frmAddBpFinal)()
+            f.cmbKodePajak.Text = "21-402-01"
+            Assert.Equal(golongan, f.cmbGolongan.Text)
+            If golongan = "" Then
+                Assert.Equal({"Error|Isian belum lengkap"}, Click(f.btnSave))
+                f.cmbGolongan.Text = "IV"
+                Click(f.btnSave)
+            End If
+        Next
+        Assert.Equal("15|12.000.000", f.txtTarif.Text & "|" & f.txtPph.Text)
     End Sub
 
     <Fact>

@@ -57,7 +57,7 @@ CREATE TABLE ref_tarifjab (
   tarifpen INTEGER,
   maxi INTEGER,
   maxpen INTEGER
-);
+) STRICT;
 CREATE TABLE ref_tarif401_02 (
   val_limit DOUBLE,
   val_persen INTEGER

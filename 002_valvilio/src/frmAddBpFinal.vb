@@ -64,6 +64,12 @@ Public Class frmAddBpFinal
                 ' The code goes in first: its change runs hitung, which waits for a bruto, so the
                 ' stored tarif and PPh are shown as saved.
                 cmbKodePajak.Text = rdr(8).ToString
+                ' The golongan is not stored: the first one whose rate is the stored tarif.
+                If cmbKodePajak.Text = "21-402-01" Then
+                    For g As Integer = 4 To 1 Step -1
+                        If tarif402(g) = Val(rdr(10).ToString) Then cmbGolongan.SelectedIndex = g - 1
+                    Next
+                End If
                 txtNomorBp.Text = rdr(3).ToString
                 txtNpwp.Text = rdr(4).ToString
                 txtNik.Text = rdr(5).ToString
@@ -102,19 +108,19 @@ Public Class frmAddBpFinal
                 txtTarif.Text = getPersen401_02()
                 pph = Math.Max(0, bruto - getLimit401_02()) * Val(txtTarif.Text) / 100
             Case "21-402-01"
-                If cmbGolongan.SelectedIndex + 1 = getGol1402_01() Then
-                    txtTarif.Text = getLower402_01()
-                ElseIf cmbGolongan.SelectedIndex + 1 = getGol2402_01() Then
-                    txtTarif.Text = getUpper402_01()
-                Else
-                    txtTarif.Text = "0"
-                End If
+                txtTarif.Text = tarif402(cmbGolongan.SelectedIndex + 1)
                 pph = bruto * Val(txtTarif.Text) / 100
             Case Else
                 pph = bruto * Val(txtTarif.Text) / 100
         End Select
         txtPph.Text = FORMAT_RUPIAH(pph)
     End Sub
+
+    Function tarif402(ByVal golongan As Integer) As Integer
+        If golongan = getGol1402_01() Then Return getLower402_01()
+        If golongan = getGol2402_01() Then Return getUpper402_01()
+        Return 0
+    End Function
 
     Private Sub cmbKodePajak_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbKodePajak.SelectedIndexChanged, cmbKodePajak.Leave
         lblDesc.Text = getDescObjek(cmbKodePajak.Text)
@@ -152,7 +158,8 @@ Public Class frmAddBpFinal
 
     Private Sub btnSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSave.Click
         Dim pesan As String = ""
-        If txtNpwp.Text = "" Or txtNama.Text = "" Or txtAlamat.Text = "" Or cmbKodePajak.Text = "" Or txtBruto.Text = "" Or cmbTgl.Text = "" Then
+        If txtNpwp.Text = "" Or txtNama.Text = "" Or txtAlamat.Text = "" Or cmbKodePajak.Text = "" Or txtBruto.Text = "" Or cmbTgl.Text = "" _
+           Or (cmbKodePajak.Text = "21-402-01" And cmbGolongan.Text = "") Then
             pesan = "Isian belum lengkap"
         ElseIf Not cekNpwpLengkap(txtNpwp.Text) Then
             ' The 15 digits split as 9 + 3 + 3, as the import checks them.

@@ -70,6 +70,7 @@ Partial Class frmCreateSPT
         Me.rdNormal.Checked = True
         Me.rdNormal.Location = New System.Drawing.Point(100, 70)
         Me.rdNormal.Name = "rdNormal"
+        Me.rdNormal.Size = New System.Drawing.Size(70, 17)
         Me.rdNormal.TabIndex = 3
         Me.rdNormal.TabStop = True
         Me.rdNormal.Text = "Normal"
@@ -79,6 +80,7 @@ Partial Class frmCreateSPT
         Me.rdPembetulan.AutoSize = True
         Me.rdPembetulan.Location = New System.Drawing.Point(180, 70)
         Me.rdPembetulan.Name = "rdPembetulan"
+        Me.rdPembetulan.Size = New System.Drawing.Size(85, 17)
         Me.rdPembetulan.TabIndex = 4
         Me.rdPembetulan.Text = "Pembetulan"
         '

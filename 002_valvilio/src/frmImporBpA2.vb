@@ -14,9 +14,11 @@ Public Class frmImporBpA2
 
     Protected Overrides Function cekBaris(ByVal A() As String) As String
         Dim errorString As String = cekPeriode(A) & cekNomorBp(A(3), "1.2")
-        If Not (IsNumeric(A(4)) AndAlso IsNumeric(A(5)) AndAlso 1 <= A(4) AndAlso A(4) <= A(5) AndAlso A(5) <= 12) Then
-            errorString = errorString & "Masa Perolehan tidak valid. "
+        Dim masaValid As Boolean = False
+        If IsNumeric(A(4)) And IsNumeric(A(5)) Then
+            masaValid = 1 <= Convert.ToInt16(A(4)) And Convert.ToInt16(A(4)) <= Convert.ToInt16(A(5)) And Convert.ToInt16(A(5)) <= 12
         End If
+        If Not masaValid Then errorString = errorString & "Masa Perolehan tidak valid. "
         errorString = errorString & cekNpwp15(A(6), "NPWP")
         If A(8) = "" Then errorString = errorString & "Nama tidak diisi. "
         If A(12) <> "M" And A(12) <> "F" Then errorString = errorString & "Jenis Kelamin tidak diisi dengan M/F. "

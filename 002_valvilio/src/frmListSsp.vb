@@ -138,6 +138,24 @@ Public Class frmListSsp
             Exit Sub
         End If
         OpenCon()
+        ' A row is known by its nomor, so another row of the SPT may not have it.
+        Dim cmdCek As New OleDbCommand("select count(*) from dat_1721iv where masa=? and tahun=? and pembetulan=? and nomor=?", V_CONN)
+        cmdCek.Parameters.AddWithValue("@masa", V_CMASA)
+        cmdCek.Parameters.AddWithValue("@tahun", V_CTAHUN)
+        cmdCek.Parameters.AddWithValue("@pembetulan", V_CFIX)
+        cmdCek.Parameters.AddWithValue("@nomor", txtNomor.Text)
+        Dim rdCek As OleDbDataReader = cmdCek.ExecuteReader
+        rdCek.Read()
+        Dim ada As Boolean = rdCek(0) > 0
+        rdCek.Close()
+        If V_EDITMODE = 1 Then
+            If txtNomor.Text = dgSsp.CurrentRow.Cells(2).Value.ToString Then ada = False
+        End If
+        If ada Then
+            MessageBox.Show("Nomor yang diisi sudah ada", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
+            txtNomor.Focus()
+            Exit Sub
+        End If
         ' An edit replaces the row it was loaded from, known by its old nomor.
         If V_EDITMODE = 1 Then
             Dim cmdDel As New OleDbCommand("delete from dat_1721iv where masa=? and tahun=? and pembetulan=? and nomor=?", V_CONN)

@@ -79,7 +79,7 @@ Partial Class frmPtkp
         Me.txtakhir.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.txtakhir.Enabled = False
         Me.txtakhir.FormattingEnabled = True
-        Me.txtakhir.Items.AddRange(New Object() {"", "2012", "2013", "2014", "2015", "2016", "2017", "2018", "2019", "2020", "2021", "2022", "2023", "2024", "2025"})
+        Me.txtakhir.Items.AddRange(New Object() {"", "2012", "2013", "2014", "2015", "2016", "2017", "2018", "2019", "2020", "2021", "2022", "2023", "2024", "2025", "2026", "2027", "2028", "2029", "2030"})
         Me.txtakhir.Location = New System.Drawing.Point(109, 81)
         Me.txtakhir.Name = "txtakhir"
         Me.txtakhir.Size = New System.Drawing.Size(72, 21)
@@ -100,7 +100,7 @@ Partial Class frmPtkp
         Me.txtawal.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.txtawal.Enabled = False
         Me.txtawal.FormattingEnabled = True
-        Me.txtawal.Items.AddRange(New Object() {"", "2012", "2013", "2014", "2015", "2016", "2017", "2018", "2019", "2020", "2021", "2022", "2023", "2024", "2025"})
+        Me.txtawal.Items.AddRange(New Object() {"", "2012", "2013", "2014", "2015", "2016", "2017", "2018", "2019", "2020", "2021", "2022", "2023", "2024", "2025", "2026", "2027", "2028", "2029", "2030"})
         Me.txtawal.Location = New System.Drawing.Point(109, 55)
         Me.txtawal.Name = "txtawal"
         Me.txtawal.Size = New System.Drawing.Size(72, 21)

@@ -77,6 +77,6 @@ Module mdlMenu
     End Sub
 
     Public Sub OpenLog()
-        Process.Start("explorer.exe", My.Application.Info.DirectoryPath & "\errorlog")
+        Process.Start("explorer.exe", """" & My.Application.Info.DirectoryPath & "\errorlog""")
     End Sub
 End Module

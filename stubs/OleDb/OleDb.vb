@@ -39,6 +39,8 @@ Namespace Global.System.Data.OleDb
         Public Sub Open()
             If State = ConnectionState.Open Then Throw New InvalidOperationException("The connection is already open.")
             If Not IO.File.Exists(DataSource) Then Throw New IO.FileNotFoundException("Could not find file '" & DataSource & "'.", DataSource)
+            ' SQLite would take an empty file as a new database; the Access engine refuses it.
+            If New IO.FileInfo(DataSource).Length = 0 Then Throw New InvalidOperationException("Unrecognized database format '" & DataSource & "'.")
             v_sqlite = New SqliteConnection("Data Source=" & DataSource & ";Version=3")
             v_sqlite.Open()
         End Sub
