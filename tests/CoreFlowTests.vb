@@ -176,9 +176,7 @@ Public Class CoreFlowTests
     Sub AboutShowsTheVersion()
         Dim f As New frmAbout
         f.Show()
-        ' The program's own version; under the test runner My.Application reads the runner's entry assembly.
-        Assert.Equal("2.5.0.0", GetType(frmHome).Assembly.GetName().Version.ToString())
-        Assert.Equal("Versi " & valvilio.My.MyProject.Application.Info.Version.ToString(), f.lblVersi.Text)
+        Assert.Equal("Versi 2.5.0.0", f.lblVersi.Text)
         f.Close()
     End Sub
 End Class

@@ -25,7 +25,6 @@ Public Class EksporTests
 
     ''' <summary>Imports the file through the form; returns the boxes shown.</summary>
     Private Shared Function Impor(f As Form, file As String) As List(Of String)
-        Directory.CreateDirectory(Path.Combine(valvilio.My.MyProject.Application.Info.DirectoryPath, "errorlog"))
         f.Show()
         Answering(AddressOf Button(f, "btnGet").PerformClick, choose:=file)
         Dim seen = Answering(AddressOf Button(f, "btnImpor").PerformClick)

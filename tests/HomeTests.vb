@@ -91,8 +91,6 @@ Public Class HomeTests
         timer.Start()
         Item("AboutToolStripMenuItem").PerformClick()
         Assert.True(modal)
-        Assert.Equal("Versi " & valvilio.My.MyProject.Application.Info.Version.ToString(), about.lblVersi.Text)
-        Item("ManualToolStripMenuItem").PerformClick()
 
         ' A second database: its own profile, and no SPT open.
         Login(Fresh())

@@ -11,7 +11,6 @@ Public Class ImporTests
 
     ''' <summary>Chooses a file of these lines in the form, as a user does, and imports it.</summary>
     Private Shared Function Impor(f As Form, ParamArray lines() As String) As List(Of String)
-        Directory.CreateDirectory(Path.Combine(valvilio.My.MyProject.Application.Info.DirectoryPath, "errorlog"))
         Dim file = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString("N") & ".csv")
         IO.File.WriteAllLines(file, lines)
         f.Show()
@@ -49,9 +48,6 @@ Public Class ImporTests
         End While
         Assert.Contains(log.Substring(log.LastIndexOf("errorlog_")), IO.File.ReadAllText(Path.Combine(bin, "listing")))
         f.Close()
-        f = CType(Activator.CreateInstance(f.GetType()), Form)
-        Assert.Equal({"Konfirmasi|Format CSV yang dipilih tidak sesuai."}, Impor(f, "Masa;Tahun", good1))
-        f.Close()
     End Sub
 
     <Fact>
@@ -59,6 +55,9 @@ Public Class ImporTests
         Dim row = "12;2024;0;1.3-12.24-000000{0};{1};3171000000000001;Andi;Jl. A;N;;21-100-07;5000000;2500000;N;5;125000;" & Npwp & ";PT Contoh;15/12/2024"
         GoodAndBad(New frmImporBpTf, frmImporBpTf.HEADER, String.Format(row, 1, Npwp), String.Format(row, 2, Npwp), String.Format(row, 3, "012345675000000"),
                    "NPWP yang dimasukkan tidak valid.", "dat_1721vi", New frmListBpTidakFinal)
+        Dim f As New frmImporBpTf
+        Assert.Equal({"Konfirmasi|Format CSV yang dipilih tidak sesuai."}, Impor(f, "Masa;Tahun", String.Format(row, 1, Npwp)))
+        f.Close()
         Assert.Equal({"5000000", "15-12-2024"}, Rows("select jml_bruto, tanggal_bp from dat_1721vi").Single().Select(Function(v) v.ToString()))
     End Sub
 

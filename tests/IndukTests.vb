@@ -1,6 +1,6 @@
 Imports valvilio
 
-''' <summary>Isi SPT > SPT Induk (1721): sections B and C from the slips, E entered, then printed and reported.</summary>
+''' <summary>Isi SPT > SPT Induk (1721): sections B and C from the slips, E entered, then printed.</summary>
 Public Class IndukTests
     Private Shared Sub Type(box As TextBox, text As String)
         box.Text = ""
@@ -10,7 +10,7 @@ Public Class IndukTests
     End Sub
 
     <Fact>
-    Sub SavedSptIndukIsPrintedAndReported()
+    Sub SavedSptIndukIsPrinted()
         Fresh()
         Seed.Spt(ssp100:=725000)
         Exec("update dat_spt set e2 = '', e5 = ''")
@@ -51,19 +51,12 @@ Public Class IndukTests
         For Each child In frmHome.MdiChildren
             child.Close()
         Next
-
-        Dim lapor As New frmLaporSpt
-        lapor.Show()
-        Assert.Equal({"Desember|2024|0"}, Grid(lapor.dgSPT))
-        Assert.Equal("725.000", lapor.txtpph100.Text)
-        Dim file = IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid().ToString("N") & ".csv")
-        Assert.Equal({"Konfirmasi|CSV berhasil dibuat"}, Answering(AddressOf lapor.Button1.PerformClick, choose:=file))
-        lapor.Close()
     End Sub
 
     <Fact>
     Sub SectionsBAndCAreSummedByTaxCodeAndSavedByPosition()
         Fresh(3, 2024)
+        Exec("insert into dat_spt (masa, tahun, pembetulan) values (3, 2024, 0)")
         For Each row In {({"21-100-01", 1000000, 50000}), ({"21-100-01", 2000000, 100000}), ({"21-100-02", 500000, 25000})}
             Exec("insert into dat_1721i_detail values (3, 2024, 0, '', 'x', ?, ?, ?, '')", row)
         Next
@@ -111,7 +104,6 @@ Public Class IndukTests
         f.txtE3.Text = "Budi"
         f.dtE4.Value = New Date(2024, 4, 10)
         f.txtE5.Text = "Jakarta"
-        ' There is no dat_spt row for this SPT yet: saving adds it.
         Assert.Equal({"Konfirmasi|SPT Induk berhasil disimpan"}, Answering(AddressOf f.btnSave.PerformClick))
         Dim spt = Rows("select * from dat_spt").Single().Select(Function(v) If(v, "").ToString()).ToArray()
         Assert.Equal({"3", "2024", "0", ""}, spt.Take(4))

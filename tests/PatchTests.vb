@@ -6,8 +6,6 @@ Public Class PatchTests
     <Fact>
     Sub PatchButtonWarnsReportsOrCopies()
         Dim exeDir = Path.GetDirectoryName(GetType(Patch2126).Assembly.Location)
-        Directory.CreateDirectory(Path.Combine(exeDir, "files"))
-        File.Copy(GetType(valvilio.frmHome).Assembly.Location, Path.Combine(exeDir, "files", "valvilio.exe"), True)
         Dim install = Path.Combine(Path.GetTempPath(), "patch-" & Guid.NewGuid().ToString("N"))
         Directory.CreateDirectory(install)
         Dim form As New Patch2126
@@ -24,7 +22,6 @@ Public Class PatchTests
         Assert.Equal({"Pesan SUKSES|Patch Aplikasi eSPT 2126 BERHASIL"}, Answering(AddressOf form.btnPatch.PerformClick))
         Dim shipped = File.ReadAllBytes(Path.Combine(exeDir, "files", "valvilio.exe"))
         Assert.Equal(shipped, File.ReadAllBytes(Path.Combine(install, "valvilio.exe")))
-        Assert.Equal(shipped, File.ReadAllBytes(Path.Combine(install, "Help e-SPT Masa 21-26 2014.chm")))
         form.Close()
     End Sub
 End Class

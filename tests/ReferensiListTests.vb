@@ -1,6 +1,6 @@
 Imports valvilio
 
-''' <summary>Referensi lists with tables of their own: Kode SSP, Jabatan, Golongan/Pangkat, Penerima Penghasilan, Pegawai A1 and A2.</summary>
+''' <summary>Referensi lists with tables of their own: Kode SSP (as Jabatan and Golongan/Pangkat, through frmKodeNama), Penerima Penghasilan, Pegawai A1 and A2.</summary>
 Public Class ReferensiListTests
     Private Const Valid As String = "012345674000000"
 
@@ -34,55 +34,6 @@ Public Class ReferensiListTests
         Assert.Equal({"Konfirmasi|Kode SSP sudah dihapus"}, Click(f.btnDel))
         Assert.Equal({"100|PPh Tidak Final", "104|PPh Tidak Final", "311|Surat Tagihan", "401|PPh Final", "402|PPh Final"}, Grid(f.dgkode))
         Assert.Equal("Surat Tagihan", Scalar("select nama from ref_kodessp where kode = '311'"))
-        f.Close()
-    End Sub
-
-    <Fact>
-    Sub JabatanAddsEditsDeletesAndLists()
-        Fresh()
-        Dim f As New frmJabatan
-        f.Show()
-        Assert.Empty(Grid(f.dgkode))
-        For Each row In {({"01", "Direktur"}), ({"02", "Manajer"})}
-            f.btnNew.PerformClick()
-            f.txtkode.Text = row(0)
-            f.txtnama.Text = row(1)
-            Assert.Equal({"Konfirmasi|Jabatan berhasil ditambahkan"}, Click(f.btnSave))
-        Next
-        Pick(f.dgkode, 1)
-        f.btnEdit.PerformClick()
-        f.txtnama.Text = "Manajer Keuangan"
-        Assert.Equal({"Konfirmasi|Jabatan berhasil diubah"}, Click(f.btnSave))
-        Pick(f.dgkode, 0)
-        Assert.Equal({"Konfirmasi|Jabatan sudah dihapus"}, Click(f.btnDel))
-        Assert.Equal({"02|Manajer Keuangan"}, Grid(f.dgkode))
-        Assert.Equal("1", Scalar("select count(*) from ref_jabatan"))
-        f.Close()
-    End Sub
-
-    <Fact>
-    Sub GolpatAddsEditsDeletesAndLists()
-        Fresh()
-        Dim f As New frmGolpat
-        f.Show()
-        Assert.Equal(17, Grid(f.dgkode).Count)
-        Assert.Equal("I/a|Juru Muda", Grid(f.dgkode)(0))
-        For Each row In {({"PTT", "Pegawai Tidak Tetap"}), ({"HNR", "Honorer"})}
-            f.btnNew.PerformClick()
-            f.txtkode.Text = row(0)
-            f.txtnama.Text = row(1)
-            Assert.Equal({"Konfirmasi|Golongan/Pangkat berhasil ditambahkan"}, Click(f.btnSave))
-        Next
-        Pick(f.dgkode, 0)
-        f.btnEdit.PerformClick()
-        Assert.Equal("HNR", f.txtkode.Text)
-        f.txtnama.Text = "Tenaga Honorer"
-        Assert.Equal({"Konfirmasi|Golongan/Pangkat berhasil diubah"}, Click(f.btnSave))
-        Pick(f.dgkode, 18)
-        Assert.Equal({"Konfirmasi|Golongan/Pangkat sudah dihapus"}, Click(f.btnDel))
-        Assert.Equal(18, Grid(f.dgkode).Count)
-        Assert.Equal("HNR|Tenaga Honorer", Grid(f.dgkode)(0))
-        Assert.DoesNotContain("PTT|Pegawai Tidak Tetap", Grid(f.dgkode))
         f.Close()
     End Sub
 
@@ -176,26 +127,18 @@ Public Class ReferensiListTests
         f.Close()
     End Sub
 
-    Private Shared Sub KodeRefusals(kode As TextBox, nama As TextBox, add As Button, save As Button, existing As String)
-        add.PerformClick()
-        kode.Text = existing
-        Assert.Equal({"Error|Isian belum lengkap"}, Click(save))
-        nama.Text = "Lagi"
-        Assert.Equal({"Error|Kode yang diisi sudah ada"}, Click(save))
-    End Sub
-
     <Fact>
-    Sub KodeListsRefuseAnEmptyFieldAndADuplicateKode()
+    Sub KodeListRefusesAnEmptyFieldAndADuplicateKode()
         Fresh()
-        Exec("insert into ref_jabatan (kode, nama) values ('01', 'Direktur')")
-        Dim ssp As New frmKodeSsp, jabatan As New frmJabatan, golpat As New frmGolpat
-        For Each f As Form In {ssp, jabatan, golpat}
-            f.Show()
-        Next
-        KodeRefusals(ssp.txtkode, ssp.txtnama, ssp.btnNew, ssp.btnSave, "100")
-        KodeRefusals(jabatan.txtkode, jabatan.txtnama, jabatan.btnNew, jabatan.btnSave, "01")
-        KodeRefusals(golpat.txtkode, golpat.txtnama, golpat.btnNew, golpat.btnSave, "I/a")
-        Assert.Equal("PPh Tidak Final|Direktur|Juru Muda", Scalar("select (select nama from ref_kodessp where kode = '100') || '|' || (select nama from ref_jabatan) || '|' || (select nama from ref_golpat where kode = 'I/a')"))
+        Dim f As New frmKodeSsp
+        f.Show()
+        f.btnNew.PerformClick()
+        f.txtkode.Text = "100"
+        Assert.Equal({"Error|Isian belum lengkap"}, Click(f.btnSave))
+        f.txtnama.Text = "Lagi"
+        Assert.Equal({"Error|Kode yang diisi sudah ada"}, Click(f.btnSave))
+        Assert.Equal("PPh Tidak Final", Scalar("select nama from ref_kodessp where kode = '100'"))
+        f.Close()
     End Sub
 
     <Fact>

@@ -2,6 +2,16 @@ Imports valvilio
 
 ''' <summary>Cetak and Pelaporan SPT on a December SPT holding a profile, slips, SSP and costs.</summary>
 Public Class ReportTests
+    ''' <summary>The Pelaporan file as the CAPICOM stand-in writes it: salt, IV and the AES-256 ciphertext of UTF-16 text, keyed from the secret capcay passes.</summary>
+    Private Shared Function Decrypt(base64 As String) As String
+        Dim all = Convert.FromBase64String(base64.Trim())
+        Using aes = Security.Cryptography.Aes.Create(), kdf As New Security.Cryptography.Rfc2898DeriveBytes("YOUR_ENCRYPTION_SECRET", all.Take(16).ToArray(), 10000)
+            aes.Key = kdf.GetBytes(32)
+            aes.IV = all.Skip(16).Take(16).ToArray()
+            Return Text.Encoding.Unicode.GetString(aes.CreateDecryptor().TransformFinalBlock(all, 32, all.Length - 32))
+        End Using
+    End Function
+
     <Fact>
     Sub FormulirSptOpensEachReportAndPrintsIt()
         Fresh()
@@ -93,9 +103,16 @@ Public Class ReportTests
         Dim file = IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid().ToString("N") & ".csv")
         Dim seen = Answering(AddressOf f.Button1.PerformClick, choose:=file)
         Assert.Equal({"Konfirmasi|CSV berhasil dibuat"}, seen)
-        Dim content = IO.File.ReadAllText(file)
-        Assert.DoesNotContain("<--", content)
-        Assert.True(Convert.FromBase64String(content.Trim()).Length > 100)
+        Dim content = Decrypt(IO.File.ReadAllText(file))
+        Assert.StartsWith("<--;VER;2.4;djp80;-->", content)
+        Assert.Contains("<--;111;PROFIL;012345674;001;000;PT Contoh;Jl. Merdeka 1;021555;pajak@contoh.id;-->", content)
+        Assert.Contains("<--;111;1721;012345674;001;000;12;2024;1;0;0;2;10000000;500000;", content)
+        Assert.Contains("<--;111;D1721-I;012345674;001;000;12;2024;098765431001000;Eko;;;21-100-01;6000000;300000;;;-->", content)
+        Assert.Contains("<--;111;D1721-I-12;012345674;001;000;12;2024;012345674001000;Citra;1.1-12.24-0000001;", content)
+        Assert.Contains("<--;111;D1721-II;012345674;001;000;12;2024;012345674001000;Andi;1.3-12.24-0000001;15-12-2024;21-100-07;5000000;125000;;-->", content)
+        Assert.Contains("<--;111;D1721-III;012345674;001;000;12;2024;012345674001000;Budi;1.4-12.24-0000001;", content)
+        Assert.Contains("<--;111;D1721-IV;012345674;001;000;12;2024;401;SSP-2;10-01-2025;Pesangon;500000;", content)
+        Assert.EndsWith("<--;111;1721-V;012345674;001;000;12;2024;1000000;2000000;0;0;0;0;0;0;0;0;1000000;-->", content)
         f.Close()
     End Sub
 End Class

@@ -25,7 +25,7 @@ Public Class frmAddBpA1
     End Function
 
     Private Sub frmAddBpA1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        ' Copied now: the list may set the globals again for the next ticked row.
+        ' Copied now, as the list set them just before Show.
         editMode = V_EDITMODE
         nomorBp = V_LOADVALUE
         If V_CFIX = 0 Then
@@ -189,7 +189,8 @@ Public Class frmAddBpA1
     ''' KPP code. Returns the message, or "" when it passes.
     ''' </summary>
     Private Function cekNpwpBp(ByVal npwp As String, ByVal nama As String) As String
-        If npwp.Length <> 15 OrElse Not cekNPWP(npwp.Substring(0, 9)) Then Return nama & " yang dimasukkan tidak valid"
+        If npwp.Length <> 15 Then Return nama & " yang dimasukkan tidak valid"
+        If Not cekNPWP(npwp.Substring(0, 9)) Then Return nama & " yang dimasukkan tidak valid"
         If Not cekKpp(npwp.Substring(9, 3)) Then Return "Kode KPP pada " & nama & " yang dimasukkan tidak valid"
         Return ""
     End Function
@@ -202,7 +203,9 @@ Public Class frmAddBpA1
         Dim pesan As String = cekNpwpBp(txtNpwp.Text, "NPWP")
         If pesan = "" Then pesan = cekNpwpBp(txtNpwpPot.Text, "NPWP Pemotong")
         If pesan = "" And chkWpln.Checked And txtKodeNegara.Text = "" Then pesan = "Kode Negara tidak dimasukkan untuk WP Luar Negeri"
-        If pesan = "" AndAlso Not cekNegara(txtKodeNegara.Text) Then pesan = "Kode Negara yang dimasukkan tidak valid"
+        If pesan = "" Then
+            If Not cekNegara(txtKodeNegara.Text) Then pesan = "Kode Negara yang dimasukkan tidak valid"
+        End If
         If pesan = "" And Val(cmbMasa1.Text) > Val(cmbMasa2.Text) Then pesan = "Masa Perolehan Awal lebih besar dari Masa Perolehan Akhir"
         If pesan <> "" Then
             MessageBox.Show(pesan, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)

@@ -28,7 +28,7 @@ Public Class frmAddBpA2
     End Function
 
     Private Sub frmAddBpA2_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        ' Copied now: the list may set the globals again for the next ticked row.
+        ' Copied now, as the list set them just before Show.
         editMode = V_EDITMODE
         nomorBp = V_LOADVALUE
         If V_CFIX = 0 Then
@@ -195,7 +195,8 @@ Public Class frmAddBpA2
     ''' KPP code. Returns the message, or "" when it passes.
     ''' </summary>
     Private Function cekNpwpBp(ByVal npwp As String, ByVal nama As String) As String
-        If npwp.Length <> 15 OrElse Not cekNPWP(npwp.Substring(0, 9)) Then Return nama & " yang dimasukkan tidak valid"
+        If npwp.Length <> 15 Then Return nama & " yang dimasukkan tidak valid"
+        If Not cekNPWP(npwp.Substring(0, 9)) Then Return nama & " yang dimasukkan tidak valid"
         If Not cekKpp(npwp.Substring(9, 3)) Then Return "Kode KPP pada " & nama & " yang dimasukkan tidak valid"
         Return ""
     End Function

@@ -9,8 +9,7 @@ Imports System.Data.OleDb
 ''' </summary>
 Public Class frmAddDaftarPotong
 
-    ' The list sets the globals just before Show, and a second ticked row sets them again for its
-    ' own window, so each window keeps its copy from Load.
+    ' The list sets the globals just before Show; the window keeps its copy from Load.
     Dim editMode As Integer
     Dim npwpLama As String
     Dim namaLama As String

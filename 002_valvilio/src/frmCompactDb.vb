@@ -26,7 +26,7 @@ Public Class frmCompactDb
         If MessageBox.Show("Compact database " & txtPath.Text & "?", "Konfirmasi", MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button1) <> Windows.Forms.DialogResult.Yes Then Exit Sub
         Dim path As String = txtPath.Text
         Dim tmp As String = path & ".tmp"
-        Dim wasOpen As Boolean = V_CONN IsNot Nothing AndAlso path = V_DBPATH
+        Dim wasOpen As Boolean = V_CONN IsNot Nothing And path = V_DBPATH
         Try
             If wasOpen Then V_CONN.Close()
             Dim dbe As Object = CreateObject("DAO.DBEngine.120")

@@ -36,8 +36,11 @@ Public Class frmConnectDb
         ' Ordinal comparison: the file's Option Compare Text would make "=" case-insensitive.
         Dim cmd As New OleDbCommand("SELECT * FROM db_user", V_CONN)
         Dim rd As OleDbDataReader = cmd.ExecuteReader
-        If Not rd.Read OrElse Not String.Equals(txtUser.Text, rd(0).ToString, StringComparison.Ordinal) _
-           OrElse Not String.Equals(txtPwd.Text, rd(1).ToString, StringComparison.Ordinal) Then
+        Dim cocok As Boolean = False
+        If rd.Read Then
+            cocok = String.Equals(txtUser.Text, rd(0).ToString, StringComparison.Ordinal) And String.Equals(txtPwd.Text, rd(1).ToString, StringComparison.Ordinal)
+        End If
+        If Not cocok Then
             rd.Close()
             MessageBox.Show("Username atau password salah", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
             txtPwd.Text = ""

@@ -1,4 +1,4 @@
-''' <summary>Kode > Golongan/Pangkat: the civil servants' ranks the A2 slips name.</summary>
+''' <summary>Kode > Golongan/Pangkat: a list of the civil servants' ranks, kept for reference.</summary>
 Public Class frmGolpat
     Inherits frmKodeNama
 

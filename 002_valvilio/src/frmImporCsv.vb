@@ -42,9 +42,11 @@ Public MustInherit Class frmImporCsv
     Private Sub btnGet_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnGet.Click
         OpenFileDialog1.Filter = "CSV Files (*.csv*)|*.csv"
         OpenFileDialog1.FileName = ""
-        If OpenFileDialog1.ShowDialog() = DialogResult.OK AndAlso TampilCsv(dgView, OpenFileDialog1.FileName, v_header) Then
-            txtPath.Text = OpenFileDialog1.FileName
-            lblTotal.Text = dgView.Rows.Count
+        If OpenFileDialog1.ShowDialog() = DialogResult.OK Then
+            If TampilCsv(dgView, OpenFileDialog1.FileName, v_header) Then
+                txtPath.Text = OpenFileDialog1.FileName
+                lblTotal.Text = dgView.Rows.Count
+            End If
         End If
     End Sub
 

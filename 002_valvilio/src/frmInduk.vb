@@ -8,8 +8,8 @@ Imports System.Data.OleDb
 ''' </summary>
 Public Class frmInduk
 
-    ' Rows B1 to B10 in grid and column order: B1 and B2 come from the monthly 1721-I, the rest
-    ' from the 1721-VI slips. B11 is their sum.
+    ' Rows B1 to B10 in grid and column order, summed from the 1721-VI slips by code; B1 and B2
+    ' also take the monthly 1721-I (its details and section B). B11 is their sum.
     Private kodeB() As String = {"21-100-01", "21-100-02", "21-100-03", "21-100-04", "21-100-05", "21-100-06", "21-100-07", "21-100-08", "21-100-09", "21-100-10", "21-100-11", "21-100-12", "21-100-13", "21-100-99", "27-100-99"}
     Private namaB() As String = {"B1", "B2", "B3", "B4a", "B4b", "B4c", "B4d", "B4e", "B4f", "B5", "B6", "B7", "B8", "B9", "B10", "B11"}
     ' Rows C1 to C4 from the 1721-VII slips; C5 is their sum.
@@ -88,11 +88,8 @@ Public Class frmInduk
             rbPemotong.Checked = Not rbKuasa.Checked
             txtE2.Text = xrd(103).ToString
             txtE3.Text = xrd(104).ToString
-            ' An empty or unreadable date leaves today's date in the picker.
-            Try
-                dtE4.Value = DateTime.ParseExact(xrd(105).ToString, "dd/MM/yyyy", Globalization.CultureInfo.InvariantCulture)
-            Catch
-            End Try
+            ' An SPT whose Induk was never saved has no date: the picker keeps today's.
+            If xrd(105).ToString <> "" Then dtE4.Value = DateTime.ParseExact(xrd(105).ToString, "dd/MM/yyyy", Globalization.CultureInfo.InvariantCulture)
             txtE5.Text = xrd(106).ToString
         End If
         xrd.Close()
@@ -196,7 +193,9 @@ Public Class frmInduk
         End If
         ' The 15 digits split as 9 + 3 + 3: the first nine carry the check digit, the next three
         ' are the KPP.
-        If txtE2.TextLength <> 15 OrElse Not cekNPWP(txtE2.Text.Substring(0, 9)) Then
+        Dim xvalid As Boolean = False
+        If txtE2.TextLength = 15 Then xvalid = cekNPWP(txtE2.Text.Substring(0, 9))
+        If Not xvalid Then
             MessageBox.Show("NPWP yang dimasukkan tidak valid", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
             txtE2.Focus()
             Exit Sub
@@ -231,34 +230,17 @@ Public Class frmInduk
 
         OpenCon()
 
-        ' frmCreateSPT inserts the row with the SPT; add it only when it is missing.
-        Dim xcmd As New OleDbCommand("select masa from dat_spt where masa=? and tahun=? and pembetulan=?", V_CONN)
-        xcmd.Parameters.AddWithValue("@masa", V_CMASA)
-        xcmd.Parameters.AddWithValue("@tahun", V_CTAHUN)
-        xcmd.Parameters.AddWithValue("@pembetulan", V_CFIX)
-        Dim xrd As OleDbDataReader
-        xrd = xcmd.ExecuteReader
-        Dim xada As Boolean = xrd.Read
-        xrd.Close()
-        If Not xada Then
-            xcmd.CommandText = "insert into dat_spt (masa,tahun,pembetulan) values (?,?,?)"
-            xcmd.ExecuteNonQuery()
-        End If
-
-        ' The column names come from the table itself; column 3 is left as it is.
-        Dim xkolom As New DataTable
-        Dim xda As New OleDbDataAdapter("select * from dat_spt where 1 = 0", V_CONN)
-        xda.Fill(xkolom)
-
-        Dim xquery As String = ""
-        Dim xsave As New OleDbCommand
-        xsave.Connection = V_CONN
-        For i As Integer = 4 To 106
-            If xquery <> "" Then xquery = xquery & ","
-            xquery = xquery & xkolom.Columns(i).ColumnName & "=?"
-            xsave.Parameters.AddWithValue("@" & xkolom.Columns(i).ColumnName, xnilai(i - 4))
+        ' Columns 4 to 106 of dat_spt; column 3 is left as it is.
+        Dim xsave As New OleDbCommand("update dat_spt set b1_4=?,b1_5=?,b1_6=?,b2_4=?,b2_5=?,b2_6=?,b3_4=?,b3_5=?,b3_6=?,b4a_4=?,b4a_5=?,b4a_6=?,b4b_4=?,b4b_5=?,b4b_6=?,b4c_4=?," _
+                                      & "b4c_5=?,b4c_6=?,b4d_4=?,b4d_5=?,b4d_6=?,b4e_4=?,b4e_5=?,b4e_6=?,b4f_4=?,b4f_5=?,b4f_6=?,b5_4=?,b5_5=?,b5_6=?,b6_4=?,b6_5=?," _
+                                      & "b6_6=?,b7_4=?,b7_5=?,b7_6=?,b8_4=?,b8_5=?,b8_6=?,b9_4=?,b9_5=?,b9_6=?,b10_4=?,b10_5=?,b10_6=?,b11_4=?,b11_5=?,b11_6=?,b12=?," _
+                                      & "b13m1=?,b13m2=?,b13m3=?,b13m4=?,b13m5=?,b13m6=?,b13m7=?,b13m8=?,b13m9=?,b13m10=?,b13m11=?,b13m12=?,b13y=?,b13=?,b14=?," _
+                                      & "b15=?,b16=?,b17=?,b18m=?,b18y=?,c1_4=?,c1_5=?,c1_6=?,c2_4=?,c2_5=?,c2_6=?,c3_4=?,c3_5=?,c3_6=?,c4_4=?,c4_5=?,c4_6=?,c5_4=?," _
+                                      & "c5_5=?,c5_6=?,d1c=?,d1n=?,d2c=?,d2n=?,d3c=?,d3n=?,d4c=?,d4n=?,d5c=?,d5n=?,d6c=?,d7c=?,d7n=?,d8c=?,e1=?,e2=?,e3=?,e4=?,e5=?" _
+                                      & " where masa=? and tahun=? and pembetulan=?", V_CONN)
+        For i As Integer = 0 To xnilai.Count - 1
+            xsave.Parameters.AddWithValue("@nilai", xnilai(i))
         Next
-        xsave.CommandText = "update dat_spt set " & xquery & " where masa=? and tahun=? and pembetulan=?"
         xsave.Parameters.AddWithValue("@masa", V_CMASA)
         xsave.Parameters.AddWithValue("@tahun", V_CTAHUN)
         xsave.Parameters.AddWithValue("@pembetulan", V_CFIX)

@@ -1,4 +1,4 @@
-''' <summary>Kode > Jabatan: the job titles the A1 and A2 slips name.</summary>
+''' <summary>Kode > Jabatan: a list of job titles, kept for reference.</summary>
 Public Class frmJabatan
     Inherits frmKodeNama
 

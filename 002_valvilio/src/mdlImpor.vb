@@ -8,6 +8,9 @@ Imports System.IO
 ''' </summary>
 Module mdlImpor
 
+    ''' <summary>The check of one row: its faults, or "" when it may go in.</summary>
+    Public Delegate Function CekBarisCsv(ByVal A() As String) As String
+
     ''' <summary>
     ''' The trimmed fields of every row, or Nothing, after telling the user, when the first line is
     ''' not the header. A short row is filled up with empty fields so its checks report them.
@@ -15,20 +18,21 @@ Module mdlImpor
     Public Function BacaCsv(ByVal file As String, ByVal header As String) As List(Of String())
         Dim rows As New List(Of String())
         Dim n As Integer = header.Split(";"c).Length
-        Using reader As New StreamReader(file)
-            If reader.ReadLine <> header Then
-                MessageBox.Show("Format CSV yang dipilih tidak sesuai.", "Konfirmasi", MessageBoxButtons.OK, MessageBoxIcon.Information, MessageBoxDefaultButton.Button1)
-                Return Nothing
-            End If
-            Do While Not reader.EndOfStream
-                Dim A() As String = Split(reader.ReadLine, ";", n, CompareMethod.Text)
-                ReDim Preserve A(n - 1)
-                For i As Integer = 0 To n - 1
-                    A(i) = If(A(i), "").Trim
-                Next
-                rows.Add(A)
-            Loop
-        End Using
+        Dim reader As New StreamReader(file)
+        If reader.ReadLine <> header Then
+            reader.Close()
+            MessageBox.Show("Format CSV yang dipilih tidak sesuai.", "Konfirmasi", MessageBoxButtons.OK, MessageBoxIcon.Information, MessageBoxDefaultButton.Button1)
+            Return Nothing
+        End If
+        Do While Not reader.EndOfStream
+            Dim A() As String = Split(reader.ReadLine, ";", n, CompareMethod.Text)
+            ReDim Preserve A(n - 1)
+            For i As Integer = 0 To n - 1
+                A(i) = If(A(i), "").Trim
+            Next
+            rows.Add(A)
+        Loop
+        reader.Close()
         Return rows
     End Function
 
@@ -39,51 +43,54 @@ Module mdlImpor
     ''' many failed; the log is removed when none failed.
     ''' </summary>
     Public Sub ImporCsv(ByVal file As String, ByVal header As String, ByVal nama As String, ByVal tabel As String, _
-                        ByVal bulat() As Integer, ByVal angka() As Integer, ByVal cek As Func(Of String(), String))
+                        ByVal bulat() As Integer, ByVal angka() As Integer, ByVal cek As CekBarisCsv)
         Dim rows As List(Of String()) = BacaCsv(file, header)
         If rows Is Nothing Then Exit Sub
         Dim errorLogPath As String = My.Application.Info.DirectoryPath & "\errorlog\errorlog_" & nama & "_" & Now.Day.ToString & Now.Month.ToString & Now.Year.ToString & Now.Hour.ToString & Now.Minute.ToString & Now.Second.ToString & ".txt"
         Dim ic_total, ic_gagal As Long
-        Dim marks As String = String.Join(",", Enumerable.Repeat("?", header.Split(";"c).Length))
+        Dim marks As String = "?"
+        For i As Integer = 2 To header.Split(";"c).Length
+            marks = marks & ",?"
+        Next
         OpenCon()
-        Using errorLogWriter As New StreamWriter(errorLogPath)
-            For line As Integer = 0 To rows.Count - 1
-                Dim A() As String = rows(line)
-                Dim errorString As String = cek(A)
-                For Each i As Integer In bulat
-                    If Not IsNumeric(A(i)) Then errorString = errorString & header.Split(";"c)(i) & " tidak valid. "
-                Next
-                For Each i As Integer In angka
-                    If IsNumeric(A(i).Replace(".", ",")) Then
-                        A(i) = Math.Floor(Convert.ToDouble(A(i).Replace(".", ",")))
-                    Else
-                        errorString = errorString & header.Split(";"c)(i) & " tidak valid. "
-                    End If
-                Next
-                Try
-                    If errorString = "" Then
-                        Dim cmd As New OleDbCommand("insert into " & tabel & " values (" & marks & ")", V_CONN)
-                        For i As Integer = 0 To A.Length - 1
-                            If bulat.Contains(i) Then
-                                cmd.Parameters.AddWithValue("?", CInt(A(i)))
-                            ElseIf angka.Contains(i) Then
-                                cmd.Parameters.AddWithValue("?", CDbl(A(i)))
-                            Else
-                                cmd.Parameters.AddWithValue("?", A(i))
-                            End If
-                        Next
-                        cmd.ExecuteNonQuery()
-                        ic_total += 1
-                    Else
-                        errorLogWriter.WriteLine("Error inserting line number: " & (line + 2) & ". Exception: " & errorString)
-                        ic_gagal += 1
-                    End If
-                Catch ex As Exception
-                    errorLogWriter.WriteLine("Error inserting line number: " & (line + 2) & ". Exception: " & ex.Message)
-                    ic_gagal += 1
-                End Try
+        Dim errorLogWriter As New StreamWriter(errorLogPath)
+        For line As Integer = 0 To rows.Count - 1
+            Dim A() As String = rows(line)
+            Dim errorString As String = cek(A)
+            For Each i As Integer In bulat
+                If Not IsNumeric(A(i)) Then errorString = errorString & header.Split(";"c)(i) & " tidak valid. "
             Next
-        End Using
+            For Each i As Integer In angka
+                If IsNumeric(A(i).Replace(".", ",")) Then
+                    A(i) = Math.Floor(Convert.ToDouble(A(i).Replace(".", ",")))
+                Else
+                    errorString = errorString & header.Split(";"c)(i) & " tidak valid. "
+                End If
+            Next
+            Try
+                If errorString = "" Then
+                    Dim cmd As New OleDbCommand("insert into " & tabel & " values (" & marks & ")", V_CONN)
+                    For i As Integer = 0 To A.Length - 1
+                        If Array.IndexOf(bulat, i) >= 0 Then
+                            cmd.Parameters.AddWithValue("?", CInt(A(i)))
+                        ElseIf Array.IndexOf(angka, i) >= 0 Then
+                            cmd.Parameters.AddWithValue("?", CDbl(A(i)))
+                        Else
+                            cmd.Parameters.AddWithValue("?", A(i))
+                        End If
+                    Next
+                    cmd.ExecuteNonQuery()
+                    ic_total += 1
+                Else
+                    errorLogWriter.WriteLine("Error inserting line number: " & (line + 2) & ". Exception: " & errorString)
+                    ic_gagal += 1
+                End If
+            Catch ex As Exception
+                errorLogWriter.WriteLine("Error inserting line number: " & (line + 2) & ". Exception: " & ex.Message)
+                ic_gagal += 1
+            End Try
+        Next
+        errorLogWriter.Close()
         If ic_gagal = 0 Then
             System.IO.File.Delete(errorLogPath)
             MessageBox.Show("Impor " & ic_total & " record berhasil.", "Konfirmasi", MessageBoxButtons.OK, MessageBoxIcon.Information, MessageBoxDefaultButton.Button1)
@@ -94,8 +101,11 @@ Module mdlImpor
 
     ''' <summary>Masa, tahun and pembetulan in fields 0 to 2 must be the open SPT's.</summary>
     Public Function cekPeriode(ByVal A() As String) As String
-        If Not (IsNumeric(A(0)) AndAlso IsNumeric(A(1)) AndAlso IsNumeric(A(2)) AndAlso _
-                A(0) = V_CMASA AndAlso A(1) = V_CTAHUN AndAlso A(2) = V_CFIX) Then
+        Dim cocok As Boolean = False
+        If IsNumeric(A(0)) And IsNumeric(A(1)) And IsNumeric(A(2)) Then
+            cocok = A(0) = V_CMASA And A(1) = V_CTAHUN And A(2) = V_CFIX
+        End If
+        If Not cocok Then
             Return "Kombinasi Masa, Tahun dan Pembetulan SPT tidak cocok. "
         End If
         Return ""
@@ -103,8 +113,10 @@ Module mdlImpor
 
     ''' <summary>The slip number's shape, as frmImporBpA1 checks it: prefix-MM.YY-NNNNNNN of the open year.</summary>
     Public Function cekNomorBp(ByVal nomor As String, ByVal prefix As String) As String
-        If V_CTAHUN > 2013 And Not (nomor Like prefix & "-##.##-#######" AndAlso nomor.Substring(7, 2) = V_CTAHUN.ToString.Substring(2, 2)) Then
-            Return "Nomor Bukti Potong tidak valid. "
+        If V_CTAHUN > 2013 Then
+            Dim valid As Boolean = False
+            If nomor Like prefix & "-##.##-#######" Then valid = nomor.Substring(7, 2) = V_CTAHUN.ToString.Substring(2, 2)
+            If Not valid Then Return "Nomor Bukti Potong tidak valid. "
         End If
         Return ""
     End Function
@@ -119,7 +131,7 @@ Module mdlImpor
 
     ''' <summary>A dd/mm/yyyy or dd-mm-yyyy date, stored with dashes.</summary>
     Public Function cekTanggal(ByVal A() As String, ByVal i As Integer) As String
-        If Not (A(i).Length = 10 AndAlso A(i) Like "##[-/]##[-/]####") Then
+        If Not (A(i).Length = 10 And A(i) Like "##[-/]##[-/]####") Then
             Return "Format Tanggal Pemotongan tidak valid. "
         End If
         A(i) = A(i).Replace("/", "-")
@@ -152,16 +164,17 @@ Module mdlImpor
             cmd.Parameters.AddWithValue("?", a)
         Next
         Dim reader As OleDbDataReader = cmd.ExecuteReader
-        Using sw As New StreamWriter(file)
-            sw.WriteLine(header)
-            While reader.Read
-                Dim fields(header.Split(";"c).Length - 1) As String
-                For i As Integer = 0 To fields.Length - 1
-                    fields(i) = reader(i).ToString.Replace(";", "").Replace("'", "").Replace(vbCr, " ").Replace(vbLf, " ")
-                Next
-                sw.WriteLine(String.Join(";", fields))
-            End While
-        End Using
+        Dim sw As New StreamWriter(file)
+        sw.WriteLine(header)
+        While reader.Read
+            Dim baris As String = ""
+            For i As Integer = 0 To header.Split(";"c).Length - 1
+                If i > 0 Then baris = baris & ";"
+                baris = baris & reader(i).ToString.Replace(";", "").Replace("'", "").Replace(vbCr, " ").Replace(vbLf, " ")
+            Next
+            sw.WriteLine(baris)
+        End While
+        sw.Close()
         reader.Close()
     End Sub
 End Module

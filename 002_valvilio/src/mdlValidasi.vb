@@ -64,7 +64,9 @@ Module mdlValidasi
     ''' three (the branch) are not checked.
     ''' </summary>
     Public Function cekNpwpLengkap(ByVal npwp As String) As Boolean
-        Return npwp.Length = 15 AndAlso cekNPWP(npwp.Substring(0, 9)) AndAlso cekKpp(npwp.Substring(9, 3))
+        If npwp.Length <> 15 Then Return False
+        If Not cekNPWP(npwp.Substring(0, 9)) Then Return False
+        Return cekKpp(npwp.Substring(9, 3))
     End Function
 
     Public Function cekKpp(ByVal kdkpp As String) As Boolean

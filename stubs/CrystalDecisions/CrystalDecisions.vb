@@ -243,7 +243,7 @@ Namespace CrystalDecisions.Windows.Forms
             v_page.Font = New Global.System.Drawing.Font(v_page.Font.FontFamily, 9.0F * ZoomLevel / 100)
         End Sub
 
-        Public Sub RefreshReport()
+        Private Sub RefreshReport()
             v_page.Text = If(v_source Is Nothing, "", v_source.ToString().Replace(vbLf, vbCrLf))
         End Sub
 

@@ -29,7 +29,7 @@ Namespace Global.System.Data.OleDb
         End Property
 
         ''' <summary>The file named by Data Source, quotes stripped and backslashes read as the OS separator.</summary>
-        Public ReadOnly Property DataSource As String
+        Private ReadOnly Property DataSource As String
             Get
                 Dim m As Match = Regex.Match(ConnectionString, "Data Source\s*=\s*(""[^""]*""|[^;]*)", RegexOptions.IgnoreCase)
                 Return m.Groups(1).Value.Trim(""""c).Replace("\"c, IO.Path.DirectorySeparatorChar)
@@ -57,7 +57,6 @@ Namespace Global.System.Data.OleDb
     End Class
 
     Public Class OleDbParameter
-        Public Property ParameterName As String
         Public Property Value As Object
     End Class
 
@@ -65,7 +64,7 @@ Namespace Global.System.Data.OleDb
         Inherits List(Of OleDbParameter)
 
         Public Function AddWithValue(ByVal parameterName As String, ByVal value As Object) As OleDbParameter
-            Dim p As New OleDbParameter With {.ParameterName = parameterName, .Value = value}
+            Dim p As New OleDbParameter With {.Value = value}
             Add(p)
             Return p
         End Function
