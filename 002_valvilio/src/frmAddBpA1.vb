@@ -184,17 +184,6 @@ Public Class frmAddBpA1
         hitung()
     End Sub
 
-    ''' <summary>
-    ''' The 15-digit NPWP as frmImporBpA1 checks it: the first nine with cekNPWP, the next three as a
-    ''' KPP code. Returns the message, or "" when it passes.
-    ''' </summary>
-    Private Function cekNpwpBp(ByVal npwp As String, ByVal nama As String) As String
-        If npwp.Length <> 15 Then Return nama & " yang dimasukkan tidak valid"
-        If Not cekNPWP(npwp.Substring(0, 9)) Then Return nama & " yang dimasukkan tidak valid"
-        If Not cekKpp(npwp.Substring(9, 3)) Then Return "Kode KPP pada " & nama & " yang dimasukkan tidak valid"
-        Return ""
-    End Function
-
     Private Sub btnSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSave.Click
         If txtNpwp.Text = "" Or txtNama.Text = "" Or txtAlamat.Text = "" Or Not (rbM.Checked Or rbF.Checked) Or txtNpwpPot.Text = "" Or txtNamaPot.Text = "" Or cmbTgl.Text = "" Then
             MessageBox.Show("Isian belum lengkap", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)

@@ -193,15 +193,9 @@ Public Class frmInduk
         End If
         ' The 15 digits split as 9 + 3 + 3: the first nine carry the check digit, the next three
         ' are the KPP.
-        Dim xvalid As Boolean = False
-        If txtE2.TextLength = 15 Then xvalid = cekNPWP(txtE2.Text.Substring(0, 9))
-        If Not xvalid Then
-            MessageBox.Show("NPWP yang dimasukkan tidak valid", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
-            txtE2.Focus()
-            Exit Sub
-        End If
-        If Not cekKpp(txtE2.Text.Substring(9, 3)) Then
-            MessageBox.Show("Kode KPP pada NPWP yang dimasukkan tidak valid", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
+        Dim xpesan As String = cekNpwpBp(txtE2.Text, "NPWP")
+        If xpesan <> "" Then
+            MessageBox.Show(xpesan, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
             txtE2.Focus()
             Exit Sub
         End If

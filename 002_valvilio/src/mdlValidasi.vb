@@ -64,9 +64,18 @@ Module mdlValidasi
     ''' three (the branch) are not checked.
     ''' </summary>
     Public Function cekNpwpLengkap(ByVal npwp As String) As Boolean
-        If npwp.Length <> 15 Then Return False
-        If Not cekNPWP(npwp.Substring(0, 9)) Then Return False
-        Return cekKpp(npwp.Substring(9, 3))
+        Return cekNpwpBp(npwp, "NPWP") = ""
+    End Function
+
+    ''' <summary>
+    ''' The 15-digit NPWP as frmImporBpA1 checks it: the first nine with cekNPWP, the next three as a
+    ''' KPP code. Returns the message, or "" when it passes.
+    ''' </summary>
+    Public Function cekNpwpBp(ByVal npwp As String, ByVal nama As String) As String
+        If npwp.Length <> 15 Then Return nama & " yang dimasukkan tidak valid"
+        If Not cekNPWP(npwp.Substring(0, 9)) Then Return nama & " yang dimasukkan tidak valid"
+        If Not cekKpp(npwp.Substring(9, 3)) Then Return "Kode KPP pada " & nama & " yang dimasukkan tidak valid"
+        Return ""
     End Function
 
     Public Function cekKpp(ByVal kdkpp As String) As Boolean
