@@ -69,6 +69,27 @@ Public Class ImporTests
     End Sub
 
     <Fact>
+    Sub A1()
+        Dim header = "Masa Pajak;Tahun Pajak;Pembetulan;Nomor Bukti Potong;Masa Perolehan Awal;Masa Perolehan Akhir;NPWP;NIK;Nama;Alamat;Jenis Kelamin;Status PTKP;Jumlah Tanggungan;Nama Jabatan;WP Luar Negeri;Kode Negara;Kode Pajak;" &
+            String.Join(";", Enumerable.Range(1, 20).Select(Function(i) "Jumlah " & i)) & ";Status Pindah;NPWP Pemotong;Nama Pemotong;Tanggal Bukti Potong"
+        Dim row = "{0};2024;0;1.1-12.24-000000{1};1;12;" & Npwp & ";3171000000000003;Citra;Jl. C;{2};K;1;Staf;N;;21-100-01;" & String.Join(";", Enumerable.Repeat("100000", 20)) & ";;" & Npwp & ";PT Contoh;{3}"
+        GoodAndBad(New frmImporBpA1, header, String.Format(row, 12, 1, "F", "31/12/2024"), String.Format(row, 12, 2, "F", "31/12/2024"), String.Format(row, 12, 3, "F", ""),
+                   "Format Tanggal Pemotongan tidak valid.", "dat_1721a1", New frmListBpA1)
+        ' A row that throws (masa "x") is not stored with the row before it, nor is a blank line.
+        Exec("delete from dat_1721a1")
+        Dim f As New frmImporBpA1
+        Assert.StartsWith("Konfirmasi|Impor 0 record berhasil, 3 record gagal.", Impor(f, header, String.Format(row, 12, 3, "X", "31/12/2024"), String.Format(row, "x", 4, "F", "31/12/2024"), "").Single())
+        Assert.Equal("0", Scalar("select count(*) from dat_1721a1"))
+        ' A file with a wrong header after a previewed one leaves nothing to import.
+        Dim bad = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString("N") & ".csv")
+        IO.File.WriteAllLines(bad, {"Masa;Tahun"})
+        Assert.Equal({"Konfirmasi|Format CSV yang dipilih tidak sesuai."}, Answering(AddressOf Button(f, "btnGet").PerformClick, choose:=bad))
+        Assert.Empty(Answering(AddressOf Button(f, "btnImpor").PerformClick))
+        IO.File.Delete(bad)
+        f.Close()
+    End Sub
+
+    <Fact>
     Sub A2()
         Dim amounts = String.Join(";", Enumerable.Repeat("100000", 25))
         Dim row = "12;2024;0;{0};7;12;" & Npwp & ";198001012005011001;Dewi;Penata;III/c;Jl. D;F;3171000000000004;TK;0;Analis;21-100-01;" & amounts & ";;" & Npwp & ";PT Contoh;31-12-2024;Dinas Contoh;197001011995031001"

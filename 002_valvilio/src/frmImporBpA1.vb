@@ -43,6 +43,8 @@ Public Class frmImporBpA1
             ' file, case-insensitive. A header in other casing is accepted, and "m" passes the M/F
             ' check.
             If Headers <> "Masa Pajak;Tahun Pajak;Pembetulan;Nomor Bukti Potong;Masa Perolehan Awal;Masa Perolehan Akhir;NPWP;NIK;Nama;Alamat;Jenis Kelamin;Status PTKP;Jumlah Tanggungan;Nama Jabatan;WP Luar Negeri;Kode Negara;Kode Pajak;Jumlah 1;Jumlah 2;Jumlah 3;Jumlah 4;Jumlah 5;Jumlah 6;Jumlah 7;Jumlah 8;Jumlah 9;Jumlah 10;Jumlah 11;Jumlah 12;Jumlah 13;Jumlah 14;Jumlah 15;Jumlah 16;Jumlah 17;Jumlah 18;Jumlah 19;Jumlah 20;Status Pindah;NPWP Pemotong;Nama Pemotong;Tanggal Bukti Potong" Then
+                DataReader.Close()
+                txtPath.Text = ""
                 System.Windows.Forms.MessageBox.Show("Format CSV yang dipilih tidak sesuai.", "Konfirmasi", MessageBoxButtons.OK, MessageBoxIcon.Information, MessageBoxDefaultButton.Button1)
                 Exit Sub
             End If
@@ -52,6 +54,7 @@ Public Class frmImporBpA1
                 ' Split with a limit of 41 returns at most 41 fields, and any further semicolons
                 ' stay inside the last field, the slip date.
                 A = Split(Rows, ";", 41, CompareMethod.Text)
+                ReDim Preserve A(40)
                 Try
                     For i As Integer = 17 To 36
                         A(i) = A(i).Replace(".", ",")
@@ -134,6 +137,10 @@ Public Class frmImporBpA1
 
         Headers = DataReader.ReadLine
         If Headers <> "Masa Pajak;Tahun Pajak;Pembetulan;Nomor Bukti Potong;Masa Perolehan Awal;Masa Perolehan Akhir;NPWP;NIK;Nama;Alamat;Jenis Kelamin;Status PTKP;Jumlah Tanggungan;Nama Jabatan;WP Luar Negeri;Kode Negara;Kode Pajak;Jumlah 1;Jumlah 2;Jumlah 3;Jumlah 4;Jumlah 5;Jumlah 6;Jumlah 7;Jumlah 8;Jumlah 9;Jumlah 10;Jumlah 11;Jumlah 12;Jumlah 13;Jumlah 14;Jumlah 15;Jumlah 16;Jumlah 17;Jumlah 18;Jumlah 19;Jumlah 20;Status Pindah;NPWP Pemotong;Nama Pemotong;Tanggal Bukti Potong" Then
+            DataReader.Close()
+            pbLoading.Visible = False
+            btnGet.Enabled = True
+            btnImpor.Enabled = True
             System.Windows.Forms.MessageBox.Show("Format CSV yang dipilih tidak sesuai.", "Konfirmasi", MessageBoxButtons.OK, MessageBoxIcon.Information, MessageBoxDefaultButton.Button1)
             Exit Sub
         End If
@@ -145,9 +152,11 @@ Public Class frmImporBpA1
             currentLine += 1
             Rows = DataReader.ReadLine
             A = Split(Rows, ";", 41, CompareMethod.Text)
-            ' Fields are trimmed before any check, so surrounding spaces never fail a comparison.
+            ReDim Preserve A(40)
+            ' Fields are trimmed before any check, so surrounding spaces never fail a comparison. A
+            ' short row's missing fields are empty.
             For i As Integer = 0 To 40
-                A(i) = A(i).Trim
+                A(i) = Trim(A(i))
             Next
 
             Try
@@ -204,14 +213,14 @@ Public Class frmImporBpA1
                 If Not (IsNumeric(A(4))) Then
                     errorString = errorString & "Masa Perolehan Awal tidak valid. "
                 Else
-                    If Convert.ToInt16(A(4)) < 0 Or Convert.ToInt16(A(4)) > 12 Then
+                    If Convert.ToInt16(A(4)) < 1 Or Convert.ToInt16(A(4)) > 12 Then
                         errorString = errorString & "Masa Perolehan Awal tidak dalam angka 1-12. "
                     End If
                 End If
                 If Not (IsNumeric(A(5))) Then
                     errorString = errorString & "Masa Perolehan Akhir tidak valid. "
                 Else
-                    If Convert.ToInt16(A(5)) < 0 Or Convert.ToInt16(A(5)) > 12 Then
+                    If Convert.ToInt16(A(5)) < 1 Or Convert.ToInt16(A(5)) > 12 Then
                         errorString = errorString & "Masa Perolehan Akhir tidak dalam angka 1-12. "
                     End If
                 End If
@@ -353,8 +362,8 @@ Public Class frmImporBpA1
                 ' checked, so both dd/mm/yyyy and dd-mm-yyyy shapes pass. The digits themselves
                 ' are not checked.
                 If Not (A(40).Length() = 10) Or _
-                    (A(40).Substring(2, 1) <> "/" And A(40).Substring(2, 1) <> "-") Or _
-                    (A(40).Substring(5, 1) <> "/" And A(40).Substring(5, 1) <> "-") Then
+                    (Mid(A(40), 3, 1) <> "/" And Mid(A(40), 3, 1) <> "-") Or _
+                    (Mid(A(40), 6, 1) <> "/" And Mid(A(40), 6, 1) <> "-") Then
                     errorString = errorString & "Format Tanggal Pemotongan tidak valid. "
                 End If
 
@@ -385,7 +394,7 @@ Public Class frmImporBpA1
                     End Select
                 Next
             Catch ex As Exception
-
+                errorString = errorString & ex.Message & " "
             End Try
 
             Try
