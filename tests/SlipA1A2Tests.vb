@@ -179,6 +179,15 @@ Public Class SlipA1A2Tests
         Assert.Equal("156.000.000", d.txtJmlBruto.Text)
         Assert.Equal("3.135.000", d.txtJmlPph.Text)
         Assert.Equal("396.000.000", d.txtTotBruto.Text)
+        ' Section B saves with one box left empty; a search keeps to the slips with tax, as the list does.
+        d.txtJmlPeg.Text = "3"
+        d.txtJmlBruto2.Text = ""
+        Assert.Equal({"Konfirmasi|Bagian B berhasil disimpan"}, Click(d.btnSave))
+        Exec("update dat_1721a1 set jml_19 = 0")
+        d.cmbFilterField.Text = "Nomor BP"
+        d.txtFilterValue.Text = "1."
+        d.btnExecuteFilter.PerformClick()
+        Assert.Single(Grid(d.dgBp))
         CloseAll()
     End Sub
 

@@ -226,7 +226,7 @@ Public Class frmDaftarPotong
                 newfrm.MdiParent = frmHome
                 newfrm.Show()
                 Me.Close()
-                ' Closing disposes the grid, and under Mono that clears its rows, so the loop ends here.
+                ' Only the first ticked row is edited: closing this form disposes its grid.
                 Exit For
             End If
         Next

@@ -91,7 +91,7 @@ Public Class frmDaftarPotongTahunan
             Dim tbruto As Long = 0
             Dim tpph As Long = 0
             i = 1
-            Dim query As String = "select npwp,nama,nomor_bp,tanggal_bp,kode_pajak,jml_8,jml_20,masa_perolehan1,masa_perolehan2,kode_negara from dat_1721a1 where masa=" & V_CMASA & " and tahun =" & V_CTAHUN & " and pembetulan =" & V_CFIX & " and jml_8 > 0"
+            Dim query As String = "select npwp,nama,nomor_bp,tanggal_bp,kode_pajak,jml_8,jml_20,masa_perolehan1,masa_perolehan2,kode_negara from dat_1721a1 where masa=" & V_CMASA & " and tahun =" & V_CTAHUN & " and pembetulan =" & V_CFIX & " and jml_19 > 0"
 
             If cmbFilterField.Text = "NPWP" Then
                 ' Single quotes are doubled so that the text stays inside the SQL literal. The
@@ -117,7 +117,7 @@ Public Class frmDaftarPotongTahunan
                 i += 1
             End While
             sqlDtr.Close()
-            query = "select npwp,nama,nomor_bp,tanggal_bp,kode_pajak,jml_11,jml_23,masa_perolehan1,masa_perolehan2 from dat_1721a2 where masa=" & V_CMASA & " and tahun =" & V_CTAHUN & " and pembetulan =" & V_CFIX & " and jml_11 > 0"
+            query = "select npwp,nama,nomor_bp,tanggal_bp,kode_pajak,jml_11,jml_23,masa_perolehan1,masa_perolehan2 from dat_1721a2 where masa=" & V_CMASA & " and tahun =" & V_CTAHUN & " and pembetulan =" & V_CFIX & " and jml_22 > 0"
             If cmbFilterField.Text = "NPWP" Then
                 query = query + " and npwp like '%" & Replace(txtFilterValue.Text, "'", "''") & "%'"
             End If
@@ -147,8 +147,8 @@ Public Class frmDaftarPotongTahunan
         End If
 
         ' Dots are stripped before conversion, so "1.250.000" becomes 1250000.
-        Dim JumlahPeg As Long = Replace(txtJmlPeg.Text, ".", "")
-        Dim BrutoPeg As Long = Replace(txtJmlBruto2.Text, ".", "")
+        Dim JumlahPeg As Long = Val(Replace(txtJmlPeg.Text, ".", ""))
+        Dim BrutoPeg As Long = Val(Replace(txtJmlBruto2.Text, ".", ""))
 
         If txtJmlPeg.Text = "" Then
             JumlahPeg = 0

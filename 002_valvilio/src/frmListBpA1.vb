@@ -175,7 +175,7 @@ Public Class frmListBpA1
                 nForm.MdiParent = frmHome
                 nForm.Show()
                 Me.Close()
-                ' Closing disposes the list and its grid rows, so the loop cannot go on.
+                ' Only the first ticked row is edited: closing this form disposes its grid.
                 Exit For
             End If
         Next

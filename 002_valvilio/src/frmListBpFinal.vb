@@ -163,7 +163,7 @@ Public Class frmListBpFinal
                 edBp.MdiParent = frmHome
                 edBp.Show()
                 Me.Close()
-                ' Closing disposes the grid, and under Mono that clears its rows, so the loop ends here.
+                ' Only the first ticked row is edited: closing this form disposes its grid.
                 Exit For
             End If
         Next

@@ -184,7 +184,7 @@ Public Class frmListBpTidakFinal
                     F1.MdiParent = frmHome
                     F1.Show()
                     Me.Close()
-                    ' Closing disposes the grid, and under Mono that clears its rows, so the loop ends here.
+                    ' Only the first ticked row is edited: closing this form disposes its grid.
                     Exit For
                 End If
             Next
