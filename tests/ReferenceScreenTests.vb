@@ -77,6 +77,11 @@ Public Class ReferenceScreenTests
         Assert.Equal("60.000.000|4.500.000|2016|2030", Grid(f.dgptkp)(3))
         V_CTAHUN = 2024
         Assert.Equal(60000000L, calculatePtkp("TK", 0))
+        ' An earlier period may not reach into the next one.
+        f.dgptkp.CurrentCell = f.dgptkp.Rows(2).Cells(0)
+        f.btnEdit.PerformClick()
+        f.txtakhir.Text = "2016"
+        Assert.Equal({"Error|Masa berlaku PTKP sudah ada "}, Click(f.btnSave))
 
         f.btnNew.PerformClick()
         f.txtptkp.Text = "1"
@@ -116,6 +121,14 @@ Public Class ReferenceScreenTests
         Assert.Equal({"Error|Tahun Awal Berlaku tidak boleh lebih besar dari Tahun Akhir berlaku"}, Click(f.btnSave))
         f.txtakhir.Text = "2025"
         Assert.Equal({"Error|Tahun Awal harus lebih besar dari tahun akhir tersimpan"}, Click(f.btnSave))
+        Exec("delete from ref_lapisUpah")
+        f.btnNew.PerformClick()
+        f.txtLapis1.Text = "1"
+        f.txtLapis2.Text = "1"
+        f.txtLapis3.Text = "1"
+        f.txtawal.Text = "2025"
+        f.txtakhir.Text = "2025"
+        Assert.Equal({"Konfirmasi|Lapis Tarif Upah berhasil ditambahkan"}, Click(f.btnSave))
         f.Close()
     End Sub
 

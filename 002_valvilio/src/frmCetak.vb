@@ -71,6 +71,7 @@ Public Class frmCetak
             vForm.MdiParent = frmHome
             vForm.Show()
         End If
+        vReader.Close()
     End Sub
 
     Private Sub btn1721im_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn1721im.Click

@@ -14,6 +14,7 @@ Public Class frmChangePwd
             rds = CMDs.ExecuteReader
             rds.Read()
             If Not String.Equals(olpwd.Text, rds(1).ToString, StringComparison.Ordinal) Then
+                rds.Close()
                 MessageBox.Show("Password lama salah", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
                 olpwd.Text = ""
                 olpwd.Focus()

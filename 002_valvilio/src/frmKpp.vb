@@ -112,6 +112,7 @@ Public Class frmKpp
         txtkode.Text = reader(0).ToString
         txtnama.Text = reader(1).ToString
         txtalamat.Text = reader(2).ToString
+        reader.Close()
         V_EDITMODE = 1
 
     End Sub

@@ -104,6 +104,7 @@ Public Class frmNegara
         Else
             chkP3b.Checked = False
         End If
+        datareader.Close()
         V_EDITMODE = 1
     End Sub
 

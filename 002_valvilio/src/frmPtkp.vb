@@ -122,6 +122,7 @@ Public Class frmPtkp
         txtplus.Text = FORMAT_RUPIAH(V_READER.Item(1).ToString)
         txtawal.Text = V_READER.Item(2).ToString
         txtakhir.Text = V_READER.Item(3).ToString
+        V_READER.Close()
 
         V_EDITMODE = 1
 
@@ -140,7 +141,7 @@ Public Class frmPtkp
         If V_EDITMODE = 1 Then
             ' In edit mode only periods ending before the edited row's start year count, so the
             ' row may keep its own years. For stored 2012–2015 and 2016–2020, editing the 2016 row
-            ' gives a limit of 2015.
+            ' gives a limit of 2015; the next period's start (minyear below) bounds its end year.
             T_SQL = "select max(akhir) from ref_ptkp where akhir< ?"
         End If
 
@@ -162,6 +163,16 @@ Public Class frmPtkp
             maxyear = V_READER.Item(0).ToString             ' ambil akhir periode terakhir
         End If
         V_READER.Close()
+        Dim minyear As Integer = 0
+        If V_EDITMODE = 1 Then
+            V_CMD.CommandText = "select min(awal) from ref_ptkp where awal> ?"
+            V_READER = V_CMD.ExecuteReader
+            V_READER.Read()
+            If Not IsDBNull(V_READER.Item(0)) Then
+                minyear = V_READER.Item(0).ToString
+            End If
+            V_READER.Close()
+        End If
 
         ' ====================== validasi ada atau tidaknya input ====================================
         If txtptkp.Text = "" Or txtplus.Text = "" Or _
@@ -180,6 +191,10 @@ Public Class frmPtkp
         ' 2016–2020, the start must be 2021 or later. On an empty table the limit is 0, so any
         ' year passes.
         If CInt(txtawal.Text) <= maxyear Then
+            MessageBox.Show("Masa berlaku PTKP sudah ada ", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
+            Exit Sub
+        End If
+        If minyear > 0 And CInt(txtakhir.Text) >= minyear Then
             MessageBox.Show("Masa berlaku PTKP sudah ada ", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
             Exit Sub
         End If

@@ -144,16 +144,16 @@ Public Class frmUpah
         End If
 
         ' The last stored entry is the one with the highest ID. Its end year is the lower limit
-        ' for a new entry.
+        ' for a new entry; with no entry stored there is no limit.
         Dim SQL As String = "select tahun_akhir from ref_lapisUpah where ID=(select max(ID) from ref_lapisUpah)"
         Call openCon()
         Dim cmd As New OleDbCommand(SQL, V_CONN)
         Dim dtra As OleDbDataReader = cmd.ExecuteReader
         Dim tempval As String = ""
         Dim akhirterdaftar As Integer
-        dtra.Read()
-
-        akhirterdaftar = CInt(dtra(0).ToString)
+        If dtra.Read() Then
+            akhirterdaftar = CInt(dtra(0).ToString)
+        End If
         dtra.Close()
 
         If V_EDITMODE = 0 Then

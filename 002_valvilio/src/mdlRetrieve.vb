@@ -15,7 +15,8 @@ Module mdlRetrieve
         vdt = VCmd.ExecuteReader()
         vdt.Read()
         ' Columns are read by position, so the column order of ref_nomorbp must not change.
-        Return vdt(1).ToString & "-" & toMonthDoubleDigit(V_CMASA) & "." & toYearDoubleDigit((V_CTAHUN))
+        getNomorBpHead = vdt(1).ToString & "-" & toMonthDoubleDigit(V_CMASA) & "." & toYearDoubleDigit((V_CTAHUN))
+        vdt.Close()
     End Function
 
     ''' <summary>
@@ -29,7 +30,8 @@ Module mdlRetrieve
         Dim vdt As OleDb.OleDbDataReader
         vdt = VCmd.ExecuteReader()
         vdt.Read()
-        Return sevenDigit(vdt(2).ToString)
+        getNomorBp = sevenDigit(vdt(2).ToString)
+        vdt.Close()
     End Function
     ''' <summary>
     ''' Base PTKP from the row whose awal..akhir range holds V_CTAHUN, with both ends inclusive. A
@@ -41,7 +43,8 @@ Module mdlRetrieve
         Dim vdt As OleDb.OleDbDataReader
         vdt = VCmd.ExecuteReader()
         vdt.Read()
-        Return vdt(0).ToString
+        getPtkpMain = vdt(0).ToString
+        vdt.Close()
     End Function
 
 
@@ -54,7 +57,8 @@ Module mdlRetrieve
         Dim vdt As OleDb.OleDbDataReader
         vdt = VCmd.ExecuteReader()
         vdt.Read()
-        Return vdt(0).ToString
+        getPtkpPlus = vdt(0).ToString
+        vdt.Close()
     End Function
 
     ''' <summary>
@@ -389,7 +393,7 @@ Module mdlRetrieve
         If vrdr.Read() Then
             getLimit401_02 = vrdr(0).ToString
         Else
-            getLimit401_02 = ""
+            getLimit401_02 = 0
         End If
         vrdr.Close()
     End Function
@@ -402,7 +406,7 @@ Module mdlRetrieve
         If vrdr.Read() Then
             getPersen401_02 = vrdr(0).ToString
         Else
-            getPersen401_02 = ""
+            getPersen401_02 = 0
         End If
         vrdr.Close()
     End Function
@@ -416,7 +420,7 @@ Module mdlRetrieve
         If vrdr.Read() Then
             getLower402_01 = vrdr(0).ToString
         Else
-            getLower402_01 = ""
+            getLower402_01 = 0
         End If
         vrdr.Close()
     End Function
@@ -429,7 +433,7 @@ Module mdlRetrieve
         If vrdr.Read() Then
             getUpper402_01 = vrdr(0).ToString
         Else
-            getUpper402_01 = ""
+            getUpper402_01 = 0
         End If
         vrdr.Close()
     End Function
@@ -442,7 +446,7 @@ Module mdlRetrieve
         If vrdr.Read() Then
             getGol1402_01 = vrdr(0).ToString
         Else
-            getGol1402_01 = ""
+            getGol1402_01 = 0
         End If
         vrdr.Close()
     End Function
@@ -455,7 +459,7 @@ Module mdlRetrieve
         If vrdr.Read() Then
             getGol2402_01 = vrdr(0).ToString
         Else
-            getGol2402_01 = ""
+            getGol2402_01 = 0
         End If
         vrdr.Close()
     End Function
@@ -472,7 +476,7 @@ Module mdlRetrieve
         If vrdr.Read() Then
             getPercentBiayaJabatan = vrdr(0).ToString
         Else
-            getPercentBiayaJabatan = ""
+            getPercentBiayaJabatan = 0
         End If
         vrdr.Close()
     End Function
@@ -485,7 +489,7 @@ Module mdlRetrieve
         If vrdr.Read() Then
             getMaxBiayaJabatan = vrdr(0).ToString
         Else
-            getMaxBiayaJabatan = ""
+            getMaxBiayaJabatan = 0
         End If
         vrdr.Close()
     End Function
@@ -498,7 +502,7 @@ Module mdlRetrieve
         If vrdr.Read() Then
             getPercentBiayaPensiun = vrdr(0).ToString
         Else
-            getPercentBiayaPensiun = ""
+            getPercentBiayaPensiun = 0
         End If
         vrdr.Close()
     End Function
@@ -511,7 +515,7 @@ Module mdlRetrieve
         If vrdr.Read() Then
             getMaxBiayaPensiun = vrdr(0).ToString
         Else
-            getMaxBiayaPensiun = ""
+            getMaxBiayaPensiun = 0
         End If
         vrdr.Close()
     End Function

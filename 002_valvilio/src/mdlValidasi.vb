@@ -85,10 +85,11 @@ Module mdlValidasi
         Dim vrdr As OleDb.OleDbDataReader
         vrdr = vcmd.ExecuteReader()
         If vrdr.Read Then
-            Return True
+            cekKpp = True
         Else
-            Return False
+            cekKpp = False
         End If
+        vrdr.Close()
     End Function
 
     Public Function cekNegara(ByVal kdnegara As String) As Boolean
@@ -99,10 +100,11 @@ Module mdlValidasi
         vrdr = vcmd.ExecuteReader()
         ' An empty country code counts as valid even when no row matches.
         If vrdr.Read Or kdnegara = "" Then
-            Return True
+            cekNegara = True
         Else
-            Return False
+            cekNegara = False
         End If
+        vrdr.Close()
     End Function
 
     Public Function cekKodePajak(ByVal kdpajak As String) As Boolean
@@ -112,10 +114,11 @@ Module mdlValidasi
         Dim vrdr As OleDb.OleDbDataReader
         vrdr = vcmd.ExecuteReader()
         If vrdr.Read Then
-            Return True
+            cekKodePajak = True
         Else
-            Return False
+            cekKodePajak = False
         End If
+        vrdr.Close()
     End Function
 
     ''' <summary>
