@@ -68,6 +68,7 @@ Public Class CalculationTests
         Assert.True(cekNPWP("240000001"))
         Assert.False(cekNPWP("12345"))
         Assert.False(cekNPWP("01234567x"))
+        Assert.False(cekNPWP("+12345674"))
     End Sub
 
     <Fact>

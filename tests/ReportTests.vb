@@ -113,6 +113,17 @@ Public Class ReportTests
         Assert.Contains("<--;111;D1721-III;012345674;001;000;12;2024;012345674001000;Budi;1.4-12.24-0000001;", content)
         Assert.Contains("<--;111;D1721-IV;012345674;001;000;12;2024;401;SSP-2;10-01-2025;Pesangon;500000;", content)
         Assert.EndsWith("<--;111;1721-V;012345674;001;000;12;2024;1000000;2000000;0;0;0;0;0;0;0;0;1000000;-->", content)
+
+        ' A record that cannot be read stops the export and leaves no file.
+        Exec("delete from dat_1721i_header")
+        IO.File.Delete(file)
+        Assert.StartsWith("Error|CSV tidak dapat dibuat. ", Answering(AddressOf f.Button1.PerformClick, choose:=file).Single())
+        Assert.False(IO.File.Exists(file))
+        ' A filter with no return leaves nothing to recompute or export.
+        f.dtTahun.Text = "2023"
+        f.btnFilter.PerformClick()
+        GetType(Control).GetMethod("OnKeyUp", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f.dgSPT, {New KeyEventArgs(Keys.Down)})
+        Assert.Empty(Answering(AddressOf f.Button1.PerformClick))
         f.Close()
     End Sub
 End Class

@@ -18,7 +18,7 @@ Public Class capcay
             End With
         Catch ex As Exception
             MessageBox.Show(ex.ToString())
-            EncryptString = ex.ToString()
+            Throw
         Finally
             EnData = Nothing
         End Try

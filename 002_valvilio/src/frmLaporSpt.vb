@@ -21,7 +21,7 @@ Public Class frmLaporSpt
         LoadSPTList()
 
         Try
-            ' Swallows the error when no saved return is listed, leaving the amount boxes blank.
+            ' Swallows an error in reading the amounts, leaving the amount boxes blank.
             changeSPT()
         Catch
         End Try
@@ -73,11 +73,12 @@ Public Class frmLaporSpt
         changeSPT()
     End Sub
     ''' <summary>
-    ''' Recomputes owed and paid amounts for the selected row. With an empty grid CurrentRow is
-    ''' Nothing and this throws, which only the Load handler catches. Each reader is closed before
-    ''' the next ExecuteReader because one connection allows one open reader.
+    ''' Recomputes owed and paid amounts for the selected row; with no current row (an empty
+    ''' grid) it does nothing. Each reader is closed before the next ExecuteReader because one
+    ''' connection allows one open reader.
     ''' </summary>
     Public Sub changeSPT()
+        If dgSPT.CurrentRow Is Nothing Then Exit Sub
         Dim jmlPPH As Int64 = 0
         Dim jmlSSP As Int64 = 0
         val_masa = toMonthNum(dgSPT.CurrentRow.Cells(0).Value.ToString())
@@ -159,6 +160,7 @@ Public Class frmLaporSpt
     End Sub
 
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
+        If dgSPT.CurrentRow Is Nothing Then Exit Sub
         val_masa = toMonthNum(dgSPT.CurrentRow.Cells(0).Value.ToString())
         val_tahun = CType(dgSPT.CurrentRow.Cells(1).Value.ToString, Integer)
         val_fix = CType(dgSPT.CurrentRow.Cells(2).Value.ToString, Integer)
@@ -226,186 +228,138 @@ Public Class frmLaporSpt
         strQuery = "select * from dat_profile"
         command.CommandText = strQuery
         Dim reader As OleDbDataReader
-
-        reader = command.ExecuteReader
-        reader.Read()
-        ' Only the first row of dat_profile is used; an empty table makes Item throw.
-        sw.Write(("<--;111;PROFIL;" + reader.Item(0).ToString.Replace("'", "").Replace(";", "") + ";" _
-              + reader.Item(1).ToString.Replace("'", "").Replace(";", "") + ";" _
-              + reader.Item(2).ToString.Replace("'", "").Replace(";", "") + ";" _
-              + reader.Item(3).ToString.Replace("'", "").Replace(";", "") + ";" _
-              + reader.Item(4).ToString.Replace("'", "").Replace(";", "").Replace(vbLf, " ").Replace(vbCr, " ") + ";" _
-              + reader.Item(5).ToString.Replace("'", "").Replace(";", "") + ";" _
-              + reader.Item(6).ToString.Replace("'", "").Replace(";", "") + ";-->"))
-        sw.WriteLine()
-
-        ' Later records repeat these raw values, not the stripped ones written above.
-        strNPWP = reader.Item(0).ToString
-        strNAMA = reader.Item(1).ToString
-        strKPP = reader.Item(2).ToString
-        reader.Close()
-
-        strQuery = "select * from dat_spt where masa=" & val_masa & " and tahun =" & val_tahun & " and pembetulan =" & val_fix
-        command.CommandText = strQuery
-        reader = command.ExecuteReader
-        reader.Read()
-
-        ' The month is padded here but written as a bare number in the records below. Pembetulan 0
-        ' writes ";1;0;0"; any other value n writes ";0;1;n", so 2 gives ";0;1;2".
-        sw.Write(("<--;111;1721;" + strNPWP + ";" + strNAMA + ";" + strKPP + ";" + twoDigit(reader.Item(0).ToString) + ";" + reader.Item(1).ToString))
-        If reader.Item(2).ToString = "0" Then
-            sw.Write((";1;0;0"))
-        Else
-            sw.Write((";0;1;" + reader.Item(2).ToString))
-        End If
-        ' Columns 4 to 87 are copied by position, so the column order of dat_spt is part of the
-        ' file layout.
-        sw.Write((";" + reader.Item(4).ToString + ";" + reader.Item(5).ToString + ";" + reader.Item(6).ToString + ";" + reader.Item(7).ToString))
-        sw.Write((";" + reader.Item(8).ToString + ";" + reader.Item(9).ToString + ";" + reader.Item(10).ToString + ";" + reader.Item(11).ToString))
-        sw.Write((";" + reader.Item(12).ToString + ";" + reader.Item(13).ToString + ";" + reader.Item(14).ToString + ";" + reader.Item(15).ToString))
-        sw.Write((";" + reader.Item(16).ToString + ";" + reader.Item(17).ToString + ";" + reader.Item(18).ToString + ";" + reader.Item(19).ToString))
-        sw.Write((";" + reader.Item(20).ToString + ";" + reader.Item(21).ToString + ";" + reader.Item(22).ToString + ";" + reader.Item(23).ToString))
-        sw.Write((";" + reader.Item(24).ToString + ";" + reader.Item(25).ToString + ";" + reader.Item(26).ToString + ";" + reader.Item(27).ToString))
-        sw.Write((";" + reader.Item(28).ToString + ";" + reader.Item(29).ToString + ";" + reader.Item(30).ToString + ";" + reader.Item(31).ToString))
-        sw.Write((";" + reader.Item(32).ToString + ";" + reader.Item(33).ToString + ";" + reader.Item(34).ToString + ";" + reader.Item(35).ToString))
-        sw.Write((";" + reader.Item(36).ToString + ";" + reader.Item(37).ToString + ";" + reader.Item(38).ToString + ";" + reader.Item(39).ToString))
-        sw.Write((";" + reader.Item(40).ToString + ";" + reader.Item(41).ToString + ";" + reader.Item(42).ToString + ";" + reader.Item(43).ToString))
-        sw.Write((";" + reader.Item(44).ToString + ";" + reader.Item(45).ToString + ";" + reader.Item(46).ToString + ";" + reader.Item(47).ToString))
-        sw.Write((";" + reader.Item(48).ToString + ";" + reader.Item(49).ToString + ";" + reader.Item(50).ToString + ";" + reader.Item(51).ToString))
-        sw.Write((";" + reader.Item(52).ToString + ";" + reader.Item(53).ToString + ";" + reader.Item(54).ToString + ";" + reader.Item(55).ToString))
-        sw.Write((";" + reader.Item(56).ToString + ";" + reader.Item(57).ToString + ";" + reader.Item(58).ToString + ";" + reader.Item(59).ToString))
-        sw.Write((";" + reader.Item(60).ToString + ";" + reader.Item(61).ToString + ";" + reader.Item(62).ToString + ";" + reader.Item(63).ToString))
-        sw.Write((";" + reader.Item(64).ToString + ";" + reader.Item(65).ToString + ";" + reader.Item(66).ToString + ";" + reader.Item(67).ToString))
-        sw.Write((";" + reader.Item(68).ToString + ";" + reader.Item(69).ToString + ";" + reader.Item(70).ToString + ";" + reader.Item(71).ToString))
-        sw.Write((";" + reader.Item(72).ToString + ";" + reader.Item(73).ToString + ";" + reader.Item(74).ToString + ";" + reader.Item(75).ToString))
-        sw.Write((";" + reader.Item(76).ToString + ";" + reader.Item(77).ToString + ";" + reader.Item(78).ToString + ";" + reader.Item(79).ToString))
-        sw.Write((";" + reader.Item(80).ToString + ";" + reader.Item(81).ToString + ";" + reader.Item(82).ToString + ";" + reader.Item(83).ToString))
-        sw.Write((";" + reader.Item(84).ToString + ";" + reader.Item(85).ToString + ";" + reader.Item(86).ToString + ";" + reader.Item(87).ToString))
-        ' Option Compare Text makes this and the other flag tests case-insensitive, so "y" also
-        ' yields 1.
-        If reader.Item(88).ToString = "Y" Then
-            sw.Write((";1"))
-        Else
-            sw.Write((";0"))
-        End If
-        sw.Write((";" + reader.Item(89).ToString))
-        If reader.Item(90).ToString = "Y" Then
-            sw.Write((";1"))
-        Else
-            sw.Write((";0"))
-        End If
-        sw.Write((";" + reader.Item(91).ToString))
-        If reader.Item(92).ToString = "Y" Then
-            sw.Write((";1"))
-        Else
-            sw.Write((";0"))
-        End If
-        sw.Write((";" + reader.Item(93).ToString))
-        If reader.Item(94).ToString = "Y" Then
-            sw.Write((";1"))
-        Else
-            sw.Write((";0"))
-        End If
-        sw.Write((";" + reader.Item(95).ToString))
-        If reader.Item(96).ToString = "Y" Then
-            sw.Write((";1"))
-        Else
-            sw.Write((";0"))
-        End If
-        sw.Write((";" + reader.Item(97).ToString))
-        If reader.Item(98).ToString = "Y" Then
-            sw.Write((";1"))
-        Else
-            sw.Write((";0"))
-        End If
-        If reader.Item(99).ToString = "Y" Then
-            sw.Write((";1"))
-        Else
-            sw.Write((";0"))
-        End If
-        sw.Write((";" + reader.Item(100).ToString))
-        If reader.Item(101).ToString = "Y" Then
-            sw.Write((";1"))
-        Else
-            sw.Write((";0"))
-        End If
-        ' Column 102 becomes two flags: PEMOTONG gives ";1;0", KUASA gives ";0;1", anything else
-        ' gives ";0;0".
-        If reader.Item(102).ToString = "PEMOTONG" Then
-            sw.Write((";1"))
-        Else
-            sw.Write((";0"))
-        End If
-        If reader.Item(102).ToString = "KUASA" Then
-            sw.Write((";1"))
-        Else
-            sw.Write((";0"))
-        End If
-        sw.Write((";" + reader.Item(103).ToString + ";" + reader.Item(104).ToString.Replace("'", "").Replace(";", "") + ";" + reader.Item(105).ToString + ";" + reader.Item(106).ToString.Replace("'", "").Replace(";", "") + ";-->"))
-        sw.WriteLine()
-
-
-        reader.Close()
-
-
-        sw.Write(("<--;111;H1721-I;" & strNPWP & ";" & strNAMA & ";" & strKPP & ";" & val_masa & ";" & val_tahun & ";1;0"))
-
-        strQuery = "select sum(jml_bruto),sum(jml_pph) from dat_1721i_detail where masa =" & val_masa & " and tahun =" & val_tahun & " and pembetulan =" & val_fix & " and (kode_pajak='21-100-01' or kode_pajak='21-100-02')"
-        command.CommandText = strQuery
-        reader = command.ExecuteReader
-        reader.Read()
-
-        sw.Write((";" + reader.Item(0).ToString + ";" + reader.Item(1).ToString))
-        ' ctrl1 starts as the detail gross and ctrl2 as the detail tax. If either sum is NULL, the
-        ' conversion fails and both become 0.
         Try
-            ctrl1 = reader.Item(0).ToString
-            ctrl2 = reader.Item(1).ToString
-        Catch ex As Exception
-            ctrl1 = 0
-            ctrl2 = 0
-        End Try
-        reader.Close()
-
-        strQuery = "select jumlah_b,bruto_b,pen_jumlah_b,pen_bruto_b from dat_1721i_header where masa =" & val_masa & " and tahun =" & val_tahun & " and pembetulan =" & val_fix
-        command.CommandText = strQuery
-        reader = command.ExecuteReader
-        reader.Read()
-
-        ' Adds each base column to its pen_ counterpart, so bruto_b 5000000 and pen_bruto_b
-        ' 1000000 give 6000000. Nothing catches errors here, so a missing header row or a NULL
-        ' value throws.
-        sw.Write((";" + (Convert.ToInt64(reader.Item(0).ToString) + Convert.ToInt64(reader.Item(2).ToString)).ToString + ";" + (Convert.ToInt64(reader.Item(1).ToString) + Convert.ToInt64(reader.Item(3).ToString)).ToString))
-        ' Only gross is added to the control totals; ctrl2 stays the detail tax. With a detail
-        ' gross of 10000000 and the 6000000 above, ctrl1 becomes 16000000.
-        ctrl1 += Convert.ToInt64(reader.Item(1).ToString) + Convert.ToInt64(reader.Item(3).ToString)
-        reader.Close()
-
-        sw.Write((";" + ctrl1.ToString + ";" + ctrl2.ToString + ";-->"))
-        sw.WriteLine()
-
-        strQuery = "select * from dat_1721i_detail where masa =" & val_masa & " and tahun =" & val_tahun & " and pembetulan =" & val_fix
-        command.CommandText = strQuery
-        reader = command.ExecuteReader
-
-        While reader.Read
-            sw.Write(("<--;111;D1721-I;" & strNPWP & ";" & strNAMA & ";" & strKPP & ";" & val_masa & ";" & val_tahun))
-            sw.Write((";" + reader.Item(3).ToString + ";" + reader.Item(4).ToString.Replace("'", "").Replace(";", "") + ";;;" + reader.Item(5).ToString))
-            sw.Write((";" + reader.Item(6).ToString + ";" + reader.Item(7).ToString + ";;" + reader.Item(8).ToString + ";-->"))
+            reader = command.ExecuteReader
+            reader.Read()
+            ' Only the first row of dat_profile is used; an empty table makes Item throw.
+            sw.Write(("<--;111;PROFIL;" + reader.Item(0).ToString.Replace("'", "").Replace(";", "") + ";" _
+                  + reader.Item(1).ToString.Replace("'", "").Replace(";", "") + ";" _
+                  + reader.Item(2).ToString.Replace("'", "").Replace(";", "") + ";" _
+                  + reader.Item(3).ToString.Replace("'", "").Replace(";", "") + ";" _
+                  + reader.Item(4).ToString.Replace("'", "").Replace(";", "").Replace(vbLf, " ").Replace(vbCr, " ") + ";" _
+                  + reader.Item(5).ToString.Replace("'", "").Replace(";", "") + ";" _
+                  + reader.Item(6).ToString.Replace("'", "").Replace(";", "") + ";-->"))
             sw.WriteLine()
-        End While
-        reader.Close()
 
-        ' December returns add the annual records; the same test guards the 1721-V record below.
-        If val_masa = 12 Then
-            sw.Write(("<--;111;H1721-I-12;" & strNPWP & ";" & strNAMA & ";" & strKPP & ";" & val_masa & ";" & val_tahun & ";0;1"))
+            ' Later records repeat these raw values, not the stripped ones written above.
+            strNPWP = reader.Item(0).ToString
+            strNAMA = reader.Item(1).ToString
+            strKPP = reader.Item(2).ToString
+            reader.Close()
 
-            ' These filters on jml_19 and jml_22 match the detail queries below, so the header
-            ' sums cover exactly the rows listed.
-            strQuery = "select sum(jml_8),sum(jml_20) from dat_1721a1 where masa =" & val_masa & " and tahun =" & val_tahun & " and pembetulan =" & val_fix & " and jml_19>0"
+            strQuery = "select * from dat_spt where masa=" & val_masa & " and tahun =" & val_tahun & " and pembetulan =" & val_fix
             command.CommandText = strQuery
             reader = command.ExecuteReader
             reader.Read()
+
+            ' The month is padded here but written as a bare number in the records below. Pembetulan 0
+            ' writes ";1;0;0"; any other value n writes ";0;1;n", so 2 gives ";0;1;2".
+            sw.Write(("<--;111;1721;" + strNPWP + ";" + strNAMA + ";" + strKPP + ";" + twoDigit(reader.Item(0).ToString) + ";" + reader.Item(1).ToString))
+            If reader.Item(2).ToString = "0" Then
+                sw.Write((";1;0;0"))
+            Else
+                sw.Write((";0;1;" + reader.Item(2).ToString))
+            End If
+            ' Columns 4 to 87 are copied by position, so the column order of dat_spt is part of the
+            ' file layout.
+            sw.Write((";" + reader.Item(4).ToString + ";" + reader.Item(5).ToString + ";" + reader.Item(6).ToString + ";" + reader.Item(7).ToString))
+            sw.Write((";" + reader.Item(8).ToString + ";" + reader.Item(9).ToString + ";" + reader.Item(10).ToString + ";" + reader.Item(11).ToString))
+            sw.Write((";" + reader.Item(12).ToString + ";" + reader.Item(13).ToString + ";" + reader.Item(14).ToString + ";" + reader.Item(15).ToString))
+            sw.Write((";" + reader.Item(16).ToString + ";" + reader.Item(17).ToString + ";" + reader.Item(18).ToString + ";" + reader.Item(19).ToString))
+            sw.Write((";" + reader.Item(20).ToString + ";" + reader.Item(21).ToString + ";" + reader.Item(22).ToString + ";" + reader.Item(23).ToString))
+            sw.Write((";" + reader.Item(24).ToString + ";" + reader.Item(25).ToString + ";" + reader.Item(26).ToString + ";" + reader.Item(27).ToString))
+            sw.Write((";" + reader.Item(28).ToString + ";" + reader.Item(29).ToString + ";" + reader.Item(30).ToString + ";" + reader.Item(31).ToString))
+            sw.Write((";" + reader.Item(32).ToString + ";" + reader.Item(33).ToString + ";" + reader.Item(34).ToString + ";" + reader.Item(35).ToString))
+            sw.Write((";" + reader.Item(36).ToString + ";" + reader.Item(37).ToString + ";" + reader.Item(38).ToString + ";" + reader.Item(39).ToString))
+            sw.Write((";" + reader.Item(40).ToString + ";" + reader.Item(41).ToString + ";" + reader.Item(42).ToString + ";" + reader.Item(43).ToString))
+            sw.Write((";" + reader.Item(44).ToString + ";" + reader.Item(45).ToString + ";" + reader.Item(46).ToString + ";" + reader.Item(47).ToString))
+            sw.Write((";" + reader.Item(48).ToString + ";" + reader.Item(49).ToString + ";" + reader.Item(50).ToString + ";" + reader.Item(51).ToString))
+            sw.Write((";" + reader.Item(52).ToString + ";" + reader.Item(53).ToString + ";" + reader.Item(54).ToString + ";" + reader.Item(55).ToString))
+            sw.Write((";" + reader.Item(56).ToString + ";" + reader.Item(57).ToString + ";" + reader.Item(58).ToString + ";" + reader.Item(59).ToString))
+            sw.Write((";" + reader.Item(60).ToString + ";" + reader.Item(61).ToString + ";" + reader.Item(62).ToString + ";" + reader.Item(63).ToString))
+            sw.Write((";" + reader.Item(64).ToString + ";" + reader.Item(65).ToString + ";" + reader.Item(66).ToString + ";" + reader.Item(67).ToString))
+            sw.Write((";" + reader.Item(68).ToString + ";" + reader.Item(69).ToString + ";" + reader.Item(70).ToString + ";" + reader.Item(71).ToString))
+            sw.Write((";" + reader.Item(72).ToString + ";" + reader.Item(73).ToString + ";" + reader.Item(74).ToString + ";" + reader.Item(75).ToString))
+            sw.Write((";" + reader.Item(76).ToString + ";" + reader.Item(77).ToString + ";" + reader.Item(78).ToString + ";" + reader.Item(79).ToString))
+            sw.Write((";" + reader.Item(80).ToString + ";" + reader.Item(81).ToString + ";" + reader.Item(82).ToString + ";" + reader.Item(83).ToString))
+            sw.Write((";" + reader.Item(84).ToString + ";" + reader.Item(85).ToString + ";" + reader.Item(86).ToString + ";" + reader.Item(87).ToString))
+            ' Option Compare Text makes this and the other flag tests case-insensitive, so "y" also
+            ' yields 1.
+            If reader.Item(88).ToString = "Y" Then
+                sw.Write((";1"))
+            Else
+                sw.Write((";0"))
+            End If
+            sw.Write((";" + reader.Item(89).ToString))
+            If reader.Item(90).ToString = "Y" Then
+                sw.Write((";1"))
+            Else
+                sw.Write((";0"))
+            End If
+            sw.Write((";" + reader.Item(91).ToString))
+            If reader.Item(92).ToString = "Y" Then
+                sw.Write((";1"))
+            Else
+                sw.Write((";0"))
+            End If
+            sw.Write((";" + reader.Item(93).ToString))
+            If reader.Item(94).ToString = "Y" Then
+                sw.Write((";1"))
+            Else
+                sw.Write((";0"))
+            End If
+            sw.Write((";" + reader.Item(95).ToString))
+            If reader.Item(96).ToString = "Y" Then
+                sw.Write((";1"))
+            Else
+                sw.Write((";0"))
+            End If
+            sw.Write((";" + reader.Item(97).ToString))
+            If reader.Item(98).ToString = "Y" Then
+                sw.Write((";1"))
+            Else
+                sw.Write((";0"))
+            End If
+            If reader.Item(99).ToString = "Y" Then
+                sw.Write((";1"))
+            Else
+                sw.Write((";0"))
+            End If
+            sw.Write((";" + reader.Item(100).ToString))
+            If reader.Item(101).ToString = "Y" Then
+                sw.Write((";1"))
+            Else
+                sw.Write((";0"))
+            End If
+            ' Column 102 becomes two flags: PEMOTONG gives ";1;0", KUASA gives ";0;1", anything else
+            ' gives ";0;0".
+            If reader.Item(102).ToString = "PEMOTONG" Then
+                sw.Write((";1"))
+            Else
+                sw.Write((";0"))
+            End If
+            If reader.Item(102).ToString = "KUASA" Then
+                sw.Write((";1"))
+            Else
+                sw.Write((";0"))
+            End If
+            sw.Write((";" + reader.Item(103).ToString + ";" + reader.Item(104).ToString.Replace("'", "").Replace(";", "") + ";" + reader.Item(105).ToString + ";" + reader.Item(106).ToString.Replace("'", "").Replace(";", "") + ";-->"))
+            sw.WriteLine()
+
+
+            reader.Close()
+
+
+            sw.Write(("<--;111;H1721-I;" & strNPWP & ";" & strNAMA & ";" & strKPP & ";" & val_masa & ";" & val_tahun & ";1;0"))
+
+            strQuery = "select sum(jml_bruto),sum(jml_pph) from dat_1721i_detail where masa =" & val_masa & " and tahun =" & val_tahun & " and pembetulan =" & val_fix & " and (kode_pajak='21-100-01' or kode_pajak='21-100-02')"
+            command.CommandText = strQuery
+            reader = command.ExecuteReader
+            reader.Read()
+
+            sw.Write((";" + reader.Item(0).ToString + ";" + reader.Item(1).ToString))
+            ' ctrl1 starts as the detail gross and ctrl2 as the detail tax. If either sum is NULL, the
+            ' conversion fails and both become 0.
             Try
                 ctrl1 = reader.Item(0).ToString
                 ctrl2 = reader.Item(1).ToString
@@ -415,169 +369,224 @@ Public Class frmLaporSpt
             End Try
             reader.Close()
 
-            strQuery = "select sum(jml_11),sum(jml_23) from dat_1721a2 where masa =" & val_masa & " and tahun =" & val_tahun & " and pembetulan =" & val_fix & " and jml_22>0"
+            strQuery = "select jumlah_b,bruto_b,pen_jumlah_b,pen_bruto_b from dat_1721i_header where masa =" & val_masa & " and tahun =" & val_tahun & " and pembetulan =" & val_fix
             command.CommandText = strQuery
             reader = command.ExecuteReader
             reader.Read()
 
-            Try
-                ' ctrl1 is Int64, so + with this string adds numerically instead of concatenating.
-                ' A NULL sum gives "", the failed conversion is caught, and the totals from
-                ' dat_1721a1 stay unchanged.
-                ctrl1 += reader.Item(0).ToString
-                ctrl2 += reader.Item(1).ToString
-            Catch ex As Exception
-
-            End Try
-            reader.Close()
-
-            sw.Write((";" + ctrl1.ToString + ";" + ctrl2.ToString))
-
-            strQuery = "select jumlah_b,bruto_b from dat_1721i_year where masa =" & val_masa & " and tahun =" & val_tahun & " and pembetulan =" & val_fix
-            command.CommandText = strQuery
-            reader = command.ExecuteReader
-            reader.Read()
-            sw.Write((";" + reader.Item(0).ToString + ";" + reader.Item(1).ToString))
-            ' In December, dat_1721i_year must have a row for this return; unlike the sums above,
-            ' nothing catches a missing one.
-            ctrl1 += reader.Item(1).ToString
+            ' Adds each base column to its pen_ counterpart, so bruto_b 5000000 and pen_bruto_b
+            ' 1000000 give 6000000. Nothing catches errors here, so a missing header row or a NULL
+            ' value throws.
+            sw.Write((";" + (Convert.ToInt64(reader.Item(0).ToString) + Convert.ToInt64(reader.Item(2).ToString)).ToString + ";" + (Convert.ToInt64(reader.Item(1).ToString) + Convert.ToInt64(reader.Item(3).ToString)).ToString))
+            ' Only gross is added to the control totals; ctrl2 stays the detail tax. With a detail
+            ' gross of 10000000 and the 6000000 above, ctrl1 becomes 16000000.
+            ctrl1 += Convert.ToInt64(reader.Item(1).ToString) + Convert.ToInt64(reader.Item(3).ToString)
             reader.Close()
 
             sw.Write((";" + ctrl1.ToString + ";" + ctrl2.ToString + ";-->"))
             sw.WriteLine()
 
-            ' Both detail queries return 17 columns in the same order, with '-' literals in some
-            ' positions, so the two kinds of D1721-I-12 lines share one layout.
-            strQuery = "select npwp,nama,nomor_bp,tanggal_bp,kode_pajak,jml_8,jml_20,masa_perolehan1,masa_perolehan2,kode_negara,nik,'-' as nip,status_ptkp,jml_tanggung,wp_ln,jml_12,jml_11 from dat_1721a1 where masa=" & val_masa & " and tahun =" & val_tahun & " and pembetulan =" & val_fix & " and jml_19 > 0"
+            strQuery = "select * from dat_1721i_detail where masa =" & val_masa & " and tahun =" & val_tahun & " and pembetulan =" & val_fix
             command.CommandText = strQuery
             reader = command.ExecuteReader
+
             While reader.Read
-                sw.Write(("<--;111;D1721-I-12;" & strNPWP & ";" & strNAMA & ";" & strKPP & ";" & val_masa & ";" & val_tahun))
-                sw.Write((";" + reader.Item(0).ToString + ";" + reader.Item(1).ToString.Replace("'", "").Replace(";", "") + ";" + reader.Item(2).ToString.Replace("'", "").Replace(";", "")))
-                sw.Write((";" + reader.Item(3).ToString + ";" + reader.Item(4).ToString.Replace(";", "") + ";" + reader.Item(5).ToString))
-                ' The two masa_perolehan values are joined into one field, so 1 and 12 give
-                ' "1-12".
-                sw.Write((";" + reader.Item(6).ToString + ";" + reader.Item(7).ToString.Replace(";", "") + "-" + reader.Item(8).ToString))
-                sw.Write((";" + reader.Item(9).ToString + ";" + reader.Item(10).ToString + ";" + reader.Item(11).ToString + ";" + reader.Item(12).ToString))
-                sw.Write((";" + reader.Item(13).ToString + ";" + reader.Item(14).ToString + ";" + reader.Item(15).ToString))
-                sw.Write((";" + reader.Item(16).ToString + ";-->"))
+                sw.Write(("<--;111;D1721-I;" & strNPWP & ";" & strNAMA & ";" & strKPP & ";" & val_masa & ";" & val_tahun))
+                sw.Write((";" + reader.Item(3).ToString + ";" + reader.Item(4).ToString.Replace("'", "").Replace(";", "") + ";;;" + reader.Item(5).ToString))
+                sw.Write((";" + reader.Item(6).ToString + ";" + reader.Item(7).ToString + ";;" + reader.Item(8).ToString + ";-->"))
                 sw.WriteLine()
             End While
             reader.Close()
 
-            strQuery = "select npwp,nama,nomor_bp,tanggal_bp,kode_pajak,jml_11,jml_23,masa_perolehan1,masa_perolehan2,'-' as kode_negara,nik,nip,status_ptkp,jml_tanggung,'-' as wp_ln,jml_15,jml_14 from dat_1721a2 where masa=" & val_masa & " and tahun =" & val_tahun & " and pembetulan =" & val_fix & " and jml_22 > 0"
-            command.CommandText = strQuery
-            reader = command.ExecuteReader
-            While reader.Read
-                sw.Write(("<--;111;D1721-I-12;" & strNPWP & ";" & strNAMA & ";" & strKPP & ";" & val_masa & ";" & val_tahun))
-                sw.Write((";" + reader.Item(0).ToString + ";" + reader.Item(1).ToString.Replace("'", "").Replace(";", "") + ";" + reader.Item(2).ToString.Replace("'", "").Replace(";", "")))
-                sw.Write((";" + reader.Item(3).ToString + ";" + reader.Item(4).ToString.Replace(";", "") + ";" + reader.Item(5).ToString))
-                sw.Write((";" + reader.Item(6).ToString + ";" + reader.Item(7).ToString.Replace(";", "") + "-" + reader.Item(8).ToString))
-                sw.Write((";" + reader.Item(9).ToString + ";" + reader.Item(10).ToString + ";" + reader.Item(11).ToString))
-                sw.Write((";" + reader.Item(12).ToString + ";" + reader.Item(13).ToString + ";" + reader.Item(14).ToString))
-                sw.Write((";" + reader.Item(15).ToString + ";" + reader.Item(16).ToString + ";-->"))
+            ' December returns add the annual records; the same test guards the 1721-V record below.
+            If val_masa = 12 Then
+                sw.Write(("<--;111;H1721-I-12;" & strNPWP & ";" & strNAMA & ";" & strKPP & ";" & val_masa & ";" & val_tahun & ";0;1"))
+
+                ' These filters on jml_19 and jml_22 match the detail queries below, so the header
+                ' sums cover exactly the rows listed.
+                strQuery = "select sum(jml_8),sum(jml_20) from dat_1721a1 where masa =" & val_masa & " and tahun =" & val_tahun & " and pembetulan =" & val_fix & " and jml_19>0"
+                command.CommandText = strQuery
+                reader = command.ExecuteReader
+                reader.Read()
+                Try
+                    ctrl1 = reader.Item(0).ToString
+                    ctrl2 = reader.Item(1).ToString
+                Catch ex As Exception
+                    ctrl1 = 0
+                    ctrl2 = 0
+                End Try
+                reader.Close()
+
+                strQuery = "select sum(jml_11),sum(jml_23) from dat_1721a2 where masa =" & val_masa & " and tahun =" & val_tahun & " and pembetulan =" & val_fix & " and jml_22>0"
+                command.CommandText = strQuery
+                reader = command.ExecuteReader
+                reader.Read()
+
+                Try
+                    ' ctrl1 is Int64, so + with this string adds numerically instead of concatenating.
+                    ' A NULL sum gives "", the failed conversion is caught, and the totals from
+                    ' dat_1721a1 stay unchanged.
+                    ctrl1 += reader.Item(0).ToString
+                    ctrl2 += reader.Item(1).ToString
+                Catch ex As Exception
+
+                End Try
+                reader.Close()
+
+                sw.Write((";" + ctrl1.ToString + ";" + ctrl2.ToString))
+
+                strQuery = "select jumlah_b,bruto_b from dat_1721i_year where masa =" & val_masa & " and tahun =" & val_tahun & " and pembetulan =" & val_fix
+                command.CommandText = strQuery
+                reader = command.ExecuteReader
+                reader.Read()
+                sw.Write((";" + reader.Item(0).ToString + ";" + reader.Item(1).ToString))
+                ' In December, dat_1721i_year must have a row for this return; unlike the sums above,
+                ' nothing catches a missing one.
+                ctrl1 += reader.Item(1).ToString
+                reader.Close()
+
+                sw.Write((";" + ctrl1.ToString + ";" + ctrl2.ToString + ";-->"))
                 sw.WriteLine()
-            End While
-            reader.Close()
-        End If
 
-        sw.Write(("<--;111;H1721-II;" & strNPWP & ";" & strNAMA & ";" & strKPP & ";" & val_masa & ";" & val_tahun))
+                ' Both detail queries return 17 columns in the same order, with '-' literals in some
+                ' positions, so the two kinds of D1721-I-12 lines share one layout.
+                strQuery = "select npwp,nama,nomor_bp,tanggal_bp,kode_pajak,jml_8,jml_20,masa_perolehan1,masa_perolehan2,kode_negara,nik,'-' as nip,status_ptkp,jml_tanggung,wp_ln,jml_12,jml_11 from dat_1721a1 where masa=" & val_masa & " and tahun =" & val_tahun & " and pembetulan =" & val_fix & " and jml_19 > 0"
+                command.CommandText = strQuery
+                reader = command.ExecuteReader
+                While reader.Read
+                    sw.Write(("<--;111;D1721-I-12;" & strNPWP & ";" & strNAMA & ";" & strKPP & ";" & val_masa & ";" & val_tahun))
+                    sw.Write((";" + reader.Item(0).ToString + ";" + reader.Item(1).ToString.Replace("'", "").Replace(";", "") + ";" + reader.Item(2).ToString.Replace("'", "").Replace(";", "")))
+                    sw.Write((";" + reader.Item(3).ToString + ";" + reader.Item(4).ToString.Replace(";", "") + ";" + reader.Item(5).ToString))
+                    ' The two masa_perolehan values are joined into one field, so 1 and 12 give
+                    ' "1-12".
+                    sw.Write((";" + reader.Item(6).ToString + ";" + reader.Item(7).ToString.Replace(";", "") + "-" + reader.Item(8).ToString))
+                    sw.Write((";" + reader.Item(9).ToString + ";" + reader.Item(10).ToString + ";" + reader.Item(11).ToString + ";" + reader.Item(12).ToString))
+                    sw.Write((";" + reader.Item(13).ToString + ";" + reader.Item(14).ToString + ";" + reader.Item(15).ToString))
+                    sw.Write((";" + reader.Item(16).ToString + ";-->"))
+                    sw.WriteLine()
+                End While
+                reader.Close()
 
-        strQuery = "select sum(jml_bruto),sum(jml_pph) from dat_1721vi where masa =" & val_masa & " and tahun =" & val_tahun & " and pembetulan =" & val_fix
-        command.CommandText = strQuery
-        reader = command.ExecuteReader
-        reader.Read()
+                strQuery = "select npwp,nama,nomor_bp,tanggal_bp,kode_pajak,jml_11,jml_23,masa_perolehan1,masa_perolehan2,'-' as kode_negara,nik,nip,status_ptkp,jml_tanggung,'-' as wp_ln,jml_15,jml_14 from dat_1721a2 where masa=" & val_masa & " and tahun =" & val_tahun & " and pembetulan =" & val_fix & " and jml_22 > 0"
+                command.CommandText = strQuery
+                reader = command.ExecuteReader
+                While reader.Read
+                    sw.Write(("<--;111;D1721-I-12;" & strNPWP & ";" & strNAMA & ";" & strKPP & ";" & val_masa & ";" & val_tahun))
+                    sw.Write((";" + reader.Item(0).ToString + ";" + reader.Item(1).ToString.Replace("'", "").Replace(";", "") + ";" + reader.Item(2).ToString.Replace("'", "").Replace(";", "")))
+                    sw.Write((";" + reader.Item(3).ToString + ";" + reader.Item(4).ToString.Replace(";", "") + ";" + reader.Item(5).ToString))
+                    sw.Write((";" + reader.Item(6).ToString + ";" + reader.Item(7).ToString.Replace(";", "") + "-" + reader.Item(8).ToString))
+                    sw.Write((";" + reader.Item(9).ToString + ";" + reader.Item(10).ToString + ";" + reader.Item(11).ToString))
+                    sw.Write((";" + reader.Item(12).ToString + ";" + reader.Item(13).ToString + ";" + reader.Item(14).ToString))
+                    sw.Write((";" + reader.Item(15).ToString + ";" + reader.Item(16).ToString + ";-->"))
+                    sw.WriteLine()
+                End While
+                reader.Close()
+            End If
 
-        ' A sum over no rows is written as an empty field, since DBNull prints as "".
-        sw.Write((";" + reader.Item(0).ToString + ";" + reader.Item(1).ToString + ";-->"))
-        sw.WriteLine()
-        reader.Close()
+            sw.Write(("<--;111;H1721-II;" & strNPWP & ";" & strNAMA & ";" & strKPP & ";" & val_masa & ";" & val_tahun))
 
-        strQuery = "select npwp,nama,nomor_bp,tanggal_bp,kode_pajak,jml_bruto,jml_pph,kode_negara from dat_1721vi where masa =" & val_masa & " and tahun =" & val_tahun & " and pembetulan =" & val_fix
-        command.CommandText = strQuery
-        reader = command.ExecuteReader
-
-        While reader.Read
-            sw.Write(("<--;111;D1721-II;" & strNPWP & ";" & strNAMA & ";" & strKPP & ";" & val_masa & ";" & val_tahun))
-            sw.Write((";" + reader.Item(0).ToString + ";" + reader.Item(1).ToString.Replace("'", "").Replace(";", "") + ";" + reader.Item(2).ToString.Replace("'", "").Replace(";", "")))
-            sw.Write((";" + reader.Item(3).ToString + ";" + reader.Item(4).ToString.Replace(";", "") + ";" + reader.Item(5).ToString))
-            sw.Write((";" + reader.Item(6).ToString + ";" + reader.Item(7).ToString.Replace(";", "") + ";-->"))
-            sw.WriteLine()
-        End While
-        reader.Close()
-
-        sw.Write(("<--;111;H1721-III;" & strNPWP & ";" & strNAMA & ";" & strKPP & ";" & val_masa & ";" & val_tahun))
-
-        strQuery = "select sum(jml_bruto),sum(jml_pph) from dat_1721vii where masa =" & val_masa & " and tahun =" & val_tahun & " and pembetulan =" & val_fix
-        command.CommandText = strQuery
-        reader = command.ExecuteReader
-        reader.Read()
-
-        sw.Write((";" + reader.Item(0).ToString + ";" + reader.Item(1).ToString + ";-->"))
-        sw.WriteLine()
-        reader.Close()
-
-        strQuery = "select npwp,nama,nomor_bp,tanggal_bp,kode_pajak,jml_bruto,jml_pph from dat_1721vii where masa =" & val_masa & " and tahun =" & val_tahun & " and pembetulan =" & val_fix
-        command.CommandText = strQuery
-        reader = command.ExecuteReader
-
-        While reader.Read
-            sw.Write(("<--;111;D1721-III;" & strNPWP & ";" & strNAMA & ";" & strKPP & ";" & val_masa & ";" & val_tahun))
-            sw.Write((";" + reader.Item(0).ToString + ";" + reader.Item(1).ToString.Replace("'", "").Replace(";", "") + ";" + reader.Item(2).ToString.Replace("'", "").Replace(";", "")))
-            sw.Write((";" + reader.Item(3).ToString + ";" + reader.Item(4).ToString.Replace(";", "") + ";" + reader.Item(5).ToString))
-            sw.Write((";" + reader.Item(6).ToString + ";-->"))
-            sw.WriteLine()
-        End While
-        reader.Close()
-
-        sw.Write(("<--;111;H1721-IV;" & strNPWP & ";" & strNAMA & ";" & strKPP & ";" & val_masa & ";" & val_tahun))
-
-        strQuery = "select sum(jumlah) from dat_1721iv where masa =" & val_masa & " and tahun =" & val_tahun & " and pembetulan =" & val_fix
-        command.CommandText = strQuery
-        reader = command.ExecuteReader
-        reader.Read()
-
-        sw.Write((";" + reader.Item(0).ToString + ";-->"))
-
-        sw.WriteLine()
-        reader.Close()
-
-        strQuery = "select * from dat_1721iv where masa =" & val_masa & " and tahun =" & val_tahun & " and pembetulan =" & val_fix
-        command.CommandText = strQuery
-        reader = command.ExecuteReader
-
-        While reader.Read
-            sw.Write(("<--;111;D1721-IV;" & strNPWP & ";" & strNAMA & ";" & strKPP & ";" & val_masa & ";" & val_tahun))
-            sw.Write((";" + reader.Item(3).ToString + ";" + reader.Item(4).ToString.Replace(";", "") + ";" + reader.Item(5).ToString))
-            sw.Write((";" + reader.Item(6).ToString + ";" + reader.Item(7).ToString.Replace(";", "") + ";" + reader.Item(8).ToString))
-            sw.Write((";-->"))
-            sw.WriteLine()
-        End While
-        reader.Close()
-
-        If val_masa = 12 Then
-            sw.Write(("<--;111;1721-V;" & strNPWP & ";" & strNAMA & ";" & strKPP & ";" & val_masa & ";" & val_tahun))
-
-            strQuery = "select * from dat_1721v where masa =" & val_masa & " and tahun =" & val_tahun & " and pembetulan =" & val_fix
+            strQuery = "select sum(jml_bruto),sum(jml_pph) from dat_1721vi where masa =" & val_masa & " and tahun =" & val_tahun & " and pembetulan =" & val_fix
             command.CommandText = strQuery
             reader = command.ExecuteReader
             reader.Read()
 
-            sw.Write((";" + reader.Item(3).ToString + ";" + reader.Item(4).ToString.Replace(";", "") + ";" + reader.Item(5).ToString))
-            sw.Write((";" + reader.Item(6).ToString + ";" + reader.Item(7).ToString.Replace(";", "") + ";" + reader.Item(8).ToString))
-            sw.Write((";" + reader.Item(9).ToString + ";" + reader.Item(10).ToString.Replace(";", "") + ";" + reader.Item(11).ToString))
-            sw.Write((";" + reader.Item(12).ToString))
-            ctrl1 = 0
-            ' Steps over columns 3, 5, 7, 9 and 11 only, so 100, 200, 300, 400 and 500 give 1500.
-            ' A NULL in any of them makes Convert.ToInt64 throw.
-            For i = 3 To 12 Step 2
-                ctrl1 += Convert.ToInt64(reader.Item(i).ToString)
-            Next
-
-            ' This record is written without a trailing line break.
-            sw.Write((";" + ctrl1.ToString + ";-->"))
+            ' A sum over no rows is written as an empty field, since DBNull prints as "".
+            sw.Write((";" + reader.Item(0).ToString + ";" + reader.Item(1).ToString + ";-->"))
+            sw.WriteLine()
             reader.Close()
-        End If
+
+            strQuery = "select npwp,nama,nomor_bp,tanggal_bp,kode_pajak,jml_bruto,jml_pph,kode_negara from dat_1721vi where masa =" & val_masa & " and tahun =" & val_tahun & " and pembetulan =" & val_fix
+            command.CommandText = strQuery
+            reader = command.ExecuteReader
+
+            While reader.Read
+                sw.Write(("<--;111;D1721-II;" & strNPWP & ";" & strNAMA & ";" & strKPP & ";" & val_masa & ";" & val_tahun))
+                sw.Write((";" + reader.Item(0).ToString + ";" + reader.Item(1).ToString.Replace("'", "").Replace(";", "") + ";" + reader.Item(2).ToString.Replace("'", "").Replace(";", "")))
+                sw.Write((";" + reader.Item(3).ToString + ";" + reader.Item(4).ToString.Replace(";", "") + ";" + reader.Item(5).ToString))
+                sw.Write((";" + reader.Item(6).ToString + ";" + reader.Item(7).ToString.Replace(";", "") + ";-->"))
+                sw.WriteLine()
+            End While
+            reader.Close()
+
+            sw.Write(("<--;111;H1721-III;" & strNPWP & ";" & strNAMA & ";" & strKPP & ";" & val_masa & ";" & val_tahun))
+
+            strQuery = "select sum(jml_bruto),sum(jml_pph) from dat_1721vii where masa =" & val_masa & " and tahun =" & val_tahun & " and pembetulan =" & val_fix
+            command.CommandText = strQuery
+            reader = command.ExecuteReader
+            reader.Read()
+
+            sw.Write((";" + reader.Item(0).ToString + ";" + reader.Item(1).ToString + ";-->"))
+            sw.WriteLine()
+            reader.Close()
+
+            strQuery = "select npwp,nama,nomor_bp,tanggal_bp,kode_pajak,jml_bruto,jml_pph from dat_1721vii where masa =" & val_masa & " and tahun =" & val_tahun & " and pembetulan =" & val_fix
+            command.CommandText = strQuery
+            reader = command.ExecuteReader
+
+            While reader.Read
+                sw.Write(("<--;111;D1721-III;" & strNPWP & ";" & strNAMA & ";" & strKPP & ";" & val_masa & ";" & val_tahun))
+                sw.Write((";" + reader.Item(0).ToString + ";" + reader.Item(1).ToString.Replace("'", "").Replace(";", "") + ";" + reader.Item(2).ToString.Replace("'", "").Replace(";", "")))
+                sw.Write((";" + reader.Item(3).ToString + ";" + reader.Item(4).ToString.Replace(";", "") + ";" + reader.Item(5).ToString))
+                sw.Write((";" + reader.Item(6).ToString + ";-->"))
+                sw.WriteLine()
+            End While
+            reader.Close()
+
+            sw.Write(("<--;111;H1721-IV;" & strNPWP & ";" & strNAMA & ";" & strKPP & ";" & val_masa & ";" & val_tahun))
+
+            strQuery = "select sum(jumlah) from dat_1721iv where masa =" & val_masa & " and tahun =" & val_tahun & " and pembetulan =" & val_fix
+            command.CommandText = strQuery
+            reader = command.ExecuteReader
+            reader.Read()
+
+            sw.Write((";" + reader.Item(0).ToString + ";-->"))
+
+            sw.WriteLine()
+            reader.Close()
+
+            strQuery = "select * from dat_1721iv where masa =" & val_masa & " and tahun =" & val_tahun & " and pembetulan =" & val_fix
+            command.CommandText = strQuery
+            reader = command.ExecuteReader
+
+            While reader.Read
+                sw.Write(("<--;111;D1721-IV;" & strNPWP & ";" & strNAMA & ";" & strKPP & ";" & val_masa & ";" & val_tahun))
+                sw.Write((";" + reader.Item(3).ToString + ";" + reader.Item(4).ToString.Replace(";", "") + ";" + reader.Item(5).ToString))
+                sw.Write((";" + reader.Item(6).ToString + ";" + reader.Item(7).ToString.Replace(";", "") + ";" + reader.Item(8).ToString))
+                sw.Write((";-->"))
+                sw.WriteLine()
+            End While
+            reader.Close()
+
+            If val_masa = 12 Then
+                sw.Write(("<--;111;1721-V;" & strNPWP & ";" & strNAMA & ";" & strKPP & ";" & val_masa & ";" & val_tahun))
+
+                strQuery = "select * from dat_1721v where masa =" & val_masa & " and tahun =" & val_tahun & " and pembetulan =" & val_fix
+                command.CommandText = strQuery
+                reader = command.ExecuteReader
+                reader.Read()
+
+                sw.Write((";" + reader.Item(3).ToString + ";" + reader.Item(4).ToString.Replace(";", "") + ";" + reader.Item(5).ToString))
+                sw.Write((";" + reader.Item(6).ToString + ";" + reader.Item(7).ToString.Replace(";", "") + ";" + reader.Item(8).ToString))
+                sw.Write((";" + reader.Item(9).ToString + ";" + reader.Item(10).ToString.Replace(";", "") + ";" + reader.Item(11).ToString))
+                sw.Write((";" + reader.Item(12).ToString))
+                ctrl1 = 0
+                ' Steps over columns 3, 5, 7, 9 and 11 only, so 100, 200, 300, 400 and 500 give 1500.
+                ' A NULL in any of them makes Convert.ToInt64 throw.
+                For i = 3 To 12 Step 2
+                    ctrl1 += Convert.ToInt64(reader.Item(i).ToString)
+                Next
+
+                ' This record is written without a trailing line break.
+                sw.Write((";" + ctrl1.ToString + ";-->"))
+                reader.Close()
+            End If
+        Catch ex As Exception
+            If reader IsNot Nothing Then reader.Close()
+            sw.Close()
+            My.Computer.FileSystem.DeleteFile(fullPath)
+            MessageBox.Show("CSV tidak dapat dibuat. " & ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
+            Exit Sub
+        End Try
 
         ' The plain text must be flushed and closed before it is read back below, or buffered
         ' records would be missing from what gets encrypted.
@@ -594,11 +603,15 @@ Public Class frmLaporSpt
         Dim Encdec As New capcay
 
         ' Passing False truncates the file as soon as the writer opens. If EncryptString throws,
-        ' the file is left empty; on success it holds only the EncryptString output.
+        ' the file is removed; on success it holds only the EncryptString output.
         Dim newStream As New StreamWriter(fullPath, False)
         Try
             newStream.Write(Encdec.EncryptString(enk))
             newStream.Flush()
+        Catch ex As Exception
+            newStream.Close()
+            My.Computer.FileSystem.DeleteFile(fullPath)
+            Exit Sub
         Finally
             newStream.Close()
             newStream.Dispose()
