@@ -53,6 +53,8 @@ Public Class ReportTests
         Assert.Contains("Report: Crystal_Report11721i", direct)
         Assert.Contains("Section5.txtJmlBruto = 13.000.000", direct)
         Assert.Contains("pBiayaT = 3.000.000", Printed(AddressOf f.btn1721v.PerformClick))
+        Exec("delete from dat_profile")
+        Assert.StartsWith("Error|Data laporan tidak lengkap. ", Answering(AddressOf f.btn1721.PerformClick).Single())
         For Each child In frmHome.MdiChildren
             child.Close()
         Next
@@ -80,6 +82,14 @@ Public Class ReportTests
         Next
         Assert.Contains("parKodeObjekPajak2 = 401", Viewer(Opened(Of frmDockFinal)()))
         Assert.Contains("parNpwpKpp = 001", Viewer(Opened(Of frmDockTidakFinal)()))
+        ' Without a profile the A1 and A2 slips say that they are not complete.
+        Exec("delete from dat_profile")
+        f.chkDirect.Checked = False
+        For Each kind In {f.Button5, f.Button6}
+            kind.PerformClick()
+            f.chkAll.Checked = True
+            Assert.StartsWith("Error|Data laporan tidak lengkap. ", Answering(AddressOf f.btnCetak.PerformClick).Single())
+        Next
         For Each child In frmHome.MdiChildren
             child.Close()
         Next

@@ -10,9 +10,9 @@ Imports CrystalDecisions.Shared
 Public Class frmDock1721
 
     Private Sub frmDock1721_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        ' Any exception is caught by the empty Catch, such as a missing row or a value too short
-        ' to cut. The form still opens, parameters added so far stay set, and the remaining ones
-        ' get no value.
+        ' Any exception, such as a missing row or a value too short to cut, is shown in a message.
+        ' The form still opens, parameters added so far stay set, and the remaining ones get no
+        ' value.
         Try
             OpenCon()
 
@@ -538,8 +538,8 @@ Public Class frmDock1721
             rpt17211.ParameterFields("parE5").CurrentValues.Add(v_dateVal)
 
             data_comm.Close()
-        Catch
-
+        Catch ex As Exception
+            MessageBox.Show("Data laporan tidak lengkap. " & ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
         End Try
     End Sub
 End Class

@@ -5,8 +5,8 @@ Imports CrystalDecisions.Shared
 Public Class frmDockA1
     ''' <summary>
     ''' Fills every report parameter from the withholder profile and one stored slip. Any exception
-    ''' ends the load silently. Parameters set before the failure keep their values, and the rest
-    ''' stay unset.
+    ''' ends the load with a message. Parameters set before the failure keep their values, and the
+    ''' rest stay unset.
     ''' </summary>
     Private Sub frmDockA1_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Try
@@ -203,8 +203,8 @@ Public Class frmDockA1
                 rptBpA11.ParameterFields("parYyyy").CurrentValues.Add(parValue)
             End If
             varReader.Close()
-        Catch
-
+        Catch ex As Exception
+            MessageBox.Show("Data laporan tidak lengkap. " & ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
         End Try
     End Sub
 End Class

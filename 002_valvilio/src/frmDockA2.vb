@@ -219,7 +219,8 @@ Public Class frmDockA2
                 rptBpA21.ParameterFields("parPotBadan").CurrentValues.Add(pv)
             End If
             dr.Close()
-        Catch
+        Catch ex As Exception
+            MessageBox.Show("Data laporan tidak lengkap. " & ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
         End Try
     End Sub
 End Class
