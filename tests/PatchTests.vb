@@ -19,9 +19,11 @@ Public Class PatchTests
         Assert.Equal({"Pesan GAGAL|File valvilio.exe yang akan di-update tidak ditemukan"}, Answering(AddressOf form.btnPatch.PerformClick))
 
         File.WriteAllText(Path.Combine(install, "valvilio.exe"), "old")
+        File.WriteAllText(Path.Combine(install, "Help e-SPT Masa 21-26 2014.chm"), "help")
         Assert.Equal({"Pesan SUKSES|Patch Aplikasi eSPT 2126 BERHASIL"}, Answering(AddressOf form.btnPatch.PerformClick))
         Dim shipped = File.ReadAllBytes(Path.Combine(exeDir, "files", "valvilio.exe"))
         Assert.Equal(shipped, File.ReadAllBytes(Path.Combine(install, "valvilio.exe")))
+        Assert.Equal("help", File.ReadAllText(Path.Combine(install, "Help e-SPT Masa 21-26 2014.chm")))
         form.Close()
     End Sub
 End Class

@@ -101,7 +101,10 @@ Partial Public Class Patch2126
             Else
                 ' The True argument overwrites the installed file in place.
                 File.Copy(My.Application.Info.DirectoryPath & "\files\valvilio.exe", txtPath2.Text & "\valvilio.exe", True)
-                File.Copy(My.Application.Info.DirectoryPath & "\files\valvilio.exe", txtPath2.Text & "\Help e-SPT Masa 21-26 2014.chm", True)
+                ' The help file is replaced only by one shipped in the files folder.
+                If File.Exists(My.Application.Info.DirectoryPath & "\files\Help e-SPT Masa 21-26 2014.chm") Then
+                    File.Copy(My.Application.Info.DirectoryPath & "\files\Help e-SPT Masa 21-26 2014.chm", txtPath2.Text & "\Help e-SPT Masa 21-26 2014.chm", True)
+                End If
                 ' btnPatch_Click compares against this exact string, and any other return value is
                 ' shown as an error message.
                 V_isi = "AppSuccess"
