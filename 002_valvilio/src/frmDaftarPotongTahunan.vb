@@ -146,16 +146,9 @@ Public Class frmDaftarPotongTahunan
             Exit Sub
         End If
 
-        ' Dots are stripped before conversion, so "1.250.000" becomes 1250000.
+        ' Dots are stripped before conversion, so "1.250.000" becomes 1250000; an empty box gives 0.
         Dim JumlahPeg As Long = Val(Replace(txtJmlPeg.Text, ".", ""))
         Dim BrutoPeg As Long = Val(Replace(txtJmlBruto2.Text, ".", ""))
-
-        If txtJmlPeg.Text = "" Then
-            JumlahPeg = 0
-        End If
-        If txtJmlBruto2.Text = "" Then
-            BrutoPeg = 0
-        End If
 
 
         Dim query As String = "select jumlah_b, bruto_b from dat_1721i_year where masa=" & V_CMASA & " and tahun =" & V_CTAHUN & " and pembetulan =" & V_CFIX

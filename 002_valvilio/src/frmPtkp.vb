@@ -141,7 +141,7 @@ Public Class frmPtkp
         If V_EDITMODE = 1 Then
             ' In edit mode only periods ending before the edited row's start year count, so the
             ' row may keep its own years. For stored 2012–2015 and 2016–2020, editing the 2016 row
-            ' gives a limit of 2015; the next period's start (minyear below) bounds its end year.
+            ' gives a limit of 2015.
             T_SQL = "select max(akhir) from ref_ptkp where akhir< ?"
         End If
 
@@ -189,12 +189,8 @@ Public Class frmPtkp
 
         ' A start year must lie after the limit found above. When adding to stored 2012–2015 and
         ' 2016–2020, the start must be 2021 or later. On an empty table the limit is 0, so any
-        ' year passes.
-        If CInt(txtawal.Text) <= maxyear Then
-            MessageBox.Show("Masa berlaku PTKP sudah ada ", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
-            Exit Sub
-        End If
-        If minyear > 0 And CInt(txtakhir.Text) >= minyear Then
+        ' year passes. An edited row's end year must lie before the next period's start.
+        If CInt(txtawal.Text) <= maxyear Or (minyear > 0 And CInt(txtakhir.Text) >= minyear) Then
             MessageBox.Show("Masa berlaku PTKP sudah ada ", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
             Exit Sub
         End If

@@ -10,7 +10,7 @@ Module mdlValidasi
     ''' </summary>
     Public Function cekNPWP(ByVal _npwp9 As String, Optional ByVal nama_form As String = "", Optional ByVal nama_event As String = "") As Boolean
 
-        If _npwp9.Length < 9 Or Not IsNumeric(_npwp9) Or _npwp9 Like "*[!0-9]*" Then
+        If _npwp9.Length < 9 Or _npwp9 Like "*[!0-9]*" Then
             Return False
         ElseIf _npwp9 = "000000000" Then
             Return True
