@@ -118,9 +118,9 @@ Public Class frmImporBpA1
         Dim A(41) As String
         Dim strExec As String
         Dim Cmd As New OleDbCommand
-        Dim ic_total, ic_gagal As Long
+        Dim ic_berhasil, ic_gagal As Long
         Dim errorLogPath As String = My.Application.Info.DirectoryPath & "\errorlog\errorlog_bpA1_" & Now.Day.ToString & Now.Month.ToString & Now.Year.ToString & Now.Hour.ToString & Now.Minute.ToString & Now.Second.ToString & ".txt"
-        ic_total = 0
+        ic_berhasil = 0
         ic_gagal = 0
         Dim currentLine As String = 1
         Dim errorString As String = ""
@@ -402,7 +402,7 @@ Public Class frmImporBpA1
                 ' on insert is logged the same way, with the exception message.
                 If errorString = "" Then
                     Cmd.ExecuteNonQuery()
-                    ic_total += 1
+                    ic_berhasil += 1
 
                 Else
                     errorLogWriter.Write("Error inserting line number: " & currentLine & ". Exception: " & errorString)
@@ -435,9 +435,9 @@ Public Class frmImporBpA1
         End If
 
         If ic_gagal = 0 Then
-            System.Windows.Forms.MessageBox.Show("Impor " & ic_total & " record berhasil.", "Konfirmasi", MessageBoxButtons.OK, MessageBoxIcon.Information, MessageBoxDefaultButton.Button1)
+            System.Windows.Forms.MessageBox.Show("Impor " & ic_berhasil & " record berhasil.", "Konfirmasi", MessageBoxButtons.OK, MessageBoxIcon.Information, MessageBoxDefaultButton.Button1)
         Else
-            System.Windows.Forms.MessageBox.Show("Impor " & ic_total & " record berhasil, " & ic_gagal & " record gagal. Lihat errorlog untuk detailnya: " & errorLogPath, "Konfirmasi", MessageBoxButtons.OK, MessageBoxIcon.Information, MessageBoxDefaultButton.Button1)
+            System.Windows.Forms.MessageBox.Show("Impor " & ic_berhasil & " record berhasil, " & ic_gagal & " record gagal. Lihat errorlog untuk detailnya: " & errorLogPath, "Konfirmasi", MessageBoxButtons.OK, MessageBoxIcon.Information, MessageBoxDefaultButton.Button1)
         End If
         pbLoading.Visible = False
         btnGet.Enabled = True
