@@ -445,7 +445,7 @@ Public Class frmImporBpA1
 
     End Sub
 
-    Private Sub Button1_Click(ByVal sender As System.Object, _
+    Private Sub btnLog_Click(ByVal sender As System.Object, _
                               ByVal e As System.EventArgs) Handles btnLog.Click
         OpenLog()
     End Sub
