@@ -411,7 +411,7 @@ Public Class frmImporBpA1
                 End If
             Catch ex As Exception
                 ic_gagal += 1
-                errorLogWriter.Write("Error inserting line number: " & currentLine & ". Exception: " & ex.Message.ToString)
+                errorLogWriter.Write("Error inserting line number: " & currentLine & ". Exception: " & ex.Message)
                 errorLogWriter.WriteLine()
             End Try
 
