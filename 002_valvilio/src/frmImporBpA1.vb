@@ -116,7 +116,6 @@ Public Class frmImporBpA1
         Dim Headers As String
         Dim Rows As String
         Dim A(41) As String
-        Dim strExec As String
         Dim Cmd As New OleDbCommand
         Dim ic_berhasil, ic_gagal As Long
         Dim errorLogPath As String = My.Application.Info.DirectoryPath & "\errorlog\errorlog_bpA1_" & Now.Day.ToString & Now.Month.ToString & Now.Year.ToString & Now.Hour.ToString & Now.Minute.ToString & Now.Second.ToString & ".txt"
@@ -371,12 +370,11 @@ Public Class frmImporBpA1
                 A(40) = A(40).Replace("/", "-")
 
                 'insert to database
-                strExec = "insert into dat_1721a1 (masa,tahun,pembetulan,nomor_bp,masa_perolehan1,masa_perolehan2,npwp,nik,nama,alamat,sex,status_ptkp,jml_tanggung,nm_jabatan,wp_ln,kode_negara,kode_pajak,jml_1,jml_2,jml_3,jml_4,jml_5,jml_6,jml_7,jml_8,jml_9,jml_10,jml_11,jml_12,jml_13,jml_14,jml_15,jml_16,jml_17,jml_18,jml_19,jml_20,status_pindah,npwp_pot,nama_pot,tanggal_bp) " &
+                Cmd.CommandText = "insert into dat_1721a1 (masa,tahun,pembetulan,nomor_bp,masa_perolehan1,masa_perolehan2,npwp,nik,nama,alamat,sex,status_ptkp,jml_tanggung,nm_jabatan,wp_ln,kode_negara,kode_pajak,jml_1,jml_2,jml_3,jml_4,jml_5,jml_6,jml_7,jml_8,jml_9,jml_10,jml_11,jml_12,jml_13,jml_14,jml_15,jml_16,jml_17,jml_18,jml_19,jml_20,status_pindah,npwp_pot,nama_pot,tanggal_bp) " &
                             "values (?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?)"
 
                 ' OLE DB binds "?" placeholders by position, not by name, so the parameters must
                 ' be added in the same order as the column list above, index 0 through 40.
-                Cmd.CommandText = strExec
                 ' One command object serves every row, so the previous row's parameters are
                 ' dropped before this row's are added.
                 Cmd.Parameters.Clear()
