@@ -121,7 +121,7 @@ Public Class frmImporBpA1
         Dim errorLogPath As String = My.Application.Info.DirectoryPath & "\errorlog\errorlog_bpA1_" & Now.Day.ToString & Now.Month.ToString & Now.Year.ToString & Now.Hour.ToString & Now.Minute.ToString & Now.Second.ToString & ".txt"
         ic_berhasil = 0
         ic_gagal = 0
-        Dim currentLine As String = 1
+        Dim currentLine As Integer = 1
         Dim errorString As String = ""
 
         OpenCon()
