@@ -203,15 +203,12 @@ Public Class frmHome
     Private Sub frmHome_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         ' Version.ToString() gives all four parts (major.minor.build.revision), and all four
         ' appear in the title.
-        Dim version As String = My.Application.Info.Version.ToString()
-        Me.Text = "eSPT Masa 2126 - V." & version
-        ' CultureInfo.ToString() returns the culture name, for example "id-ID" or "en-US". The
-        ' second ToString() does not change the value.
-        Dim cultureTest As String = CultureInfo.CurrentCulture.ToString().ToString()
+        Me.Text = "eSPT Masa 2126 - V." & My.Application.Info.Version.ToString()
+        ' CultureInfo.ToString() returns the culture name, for example "id-ID" or "en-US".
         ' Option Compare Text at the top of the file makes this "=" case-insensitive, so "ID-id"
         ' would also pass. Only that exact name is accepted. A neutral "id", or any other region,
         ' fails the check.
-        If (Not cultureTest = "id-ID") Then
+        If (Not CultureInfo.CurrentCulture.ToString() = "id-ID") Then
             MessageBox.Show("Regional Setting pada OS Windows tidak ditetapkan pada pilihan Indonesia. Masuk pada [Control Panel]-[Region and Language] untuk memilih Indonesia sebagai Regional Setting pada OS anda.", "Konfirmasi", MessageBoxButtons.OK, MessageBoxIcon.Information, MessageBoxDefaultButton.Button1)
             ' Close is called from inside Load. The Return that follows is needed so that no child
             ' window is attached to a form that is already closing.
@@ -502,8 +499,7 @@ Public Class frmHome
     Private Sub ManualToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ManualToolStripMenuItem.Click
         ' The help file is resolved against the executable's folder, not the working directory, so
         ' it must sit next to the program under this exact file name.
-        Dim FILE_NAME As String = Combine(Application.StartupPath, "Help e-SPT Masa 21-26 2014.chm")
-        Help.ShowHelp(Me.ParentForm, FILE_NAME, HelpNavigator.TableOfContents)
+        Help.ShowHelp(Me.ParentForm, Combine(Application.StartupPath, "Help e-SPT Masa 21-26 2014.chm"), HelpNavigator.TableOfContents)
     End Sub
 
     Private Sub ImbalanPNSToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ImbalanPNSToolStripMenuItem.Click
