@@ -65,8 +65,7 @@ Module mdlFormat
     ''' Substring throw.
     ''' </summary>
     Public Function toYearDoubleDigit(ByVal num As Integer) As String
-        Dim str As String = num.ToString
-        Return str.Substring(2, 2)
+        Return num.ToString.Substring(2, 2)
     End Function
 
 

@@ -15,7 +15,7 @@ Module mdlRetrieve
         vdt = VCmd.ExecuteReader()
         vdt.Read()
         ' Columns are read by position, so the column order of ref_nomorbp must not change.
-        getNomorBpHead = vdt(1).ToString & "-" & toMonthDoubleDigit(V_CMASA) & "." & toYearDoubleDigit((V_CTAHUN))
+        getNomorBpHead = vdt(1).ToString & "-" & toMonthDoubleDigit(V_CMASA) & "." & toYearDoubleDigit(V_CTAHUN)
         vdt.Close()
     End Function
 
