@@ -11,12 +11,12 @@ Module mdlRetrieve
         Call OpenCon()
         Dim VCmd As New OleDb.OleDbCommand("SELECT * FROM ref_nomorbp where jenis = ?", V_CONN)
         VCmd.Parameters.AddWithValue("@jenis", If(bp, ""))
-        Dim vdt As OleDb.OleDbDataReader
-        vdt = VCmd.ExecuteReader()
-        vdt.Read()
+        Dim vrdr As OleDb.OleDbDataReader
+        vrdr = VCmd.ExecuteReader()
+        vrdr.Read()
         ' Columns are read by position, so the column order of ref_nomorbp must not change.
-        getNomorBpHead = vdt(1).ToString & "-" & toMonthDoubleDigit(V_CMASA) & "." & toYearDoubleDigit(V_CTAHUN)
-        vdt.Close()
+        getNomorBpHead = vrdr(1).ToString & "-" & toMonthDoubleDigit(V_CMASA) & "." & toYearDoubleDigit(V_CTAHUN)
+        vrdr.Close()
     End Function
 
     ''' <summary>
@@ -27,11 +27,11 @@ Module mdlRetrieve
         Call OpenCon()
         Dim VCmd As New OleDb.OleDbCommand("SELECT * FROM ref_nomorbp where jenis = ?", V_CONN)
         VCmd.Parameters.AddWithValue("@jenis", If(bp, ""))
-        Dim vdt As OleDb.OleDbDataReader
-        vdt = VCmd.ExecuteReader()
-        vdt.Read()
-        getNomorBp = sevenDigit(vdt(2).ToString)
-        vdt.Close()
+        Dim vrdr As OleDb.OleDbDataReader
+        vrdr = VCmd.ExecuteReader()
+        vrdr.Read()
+        getNomorBp = sevenDigit(vrdr(2).ToString)
+        vrdr.Close()
     End Function
     ''' <summary>
     ''' Base PTKP from the row whose awal..akhir range holds V_CTAHUN, with both ends inclusive. A
@@ -40,11 +40,11 @@ Module mdlRetrieve
     Public Function getPtkpMain() As Long
         Call OpenCon()
         Dim VCmd As New OleDb.OleDbCommand("SELECT ptkp FROM ref_ptkp where awal<=" & V_CTAHUN & " and akhir>=" & V_CTAHUN, V_CONN)
-        Dim vdt As OleDb.OleDbDataReader
-        vdt = VCmd.ExecuteReader()
-        vdt.Read()
-        getPtkpMain = vdt(0).ToString
-        vdt.Close()
+        Dim vrdr As OleDb.OleDbDataReader
+        vrdr = VCmd.ExecuteReader()
+        vrdr.Read()
+        getPtkpMain = vrdr(0).ToString
+        vrdr.Close()
     End Function
 
 
@@ -54,11 +54,11 @@ Module mdlRetrieve
     Public Function getPtkpPlus() As Long
         Call OpenCon()
         Dim VCmd As New OleDb.OleDbCommand("SELECT plus FROM ref_ptkp where awal<=" & V_CTAHUN & " and akhir>=" & V_CTAHUN, V_CONN)
-        Dim vdt As OleDb.OleDbDataReader
-        vdt = VCmd.ExecuteReader()
-        vdt.Read()
-        getPtkpPlus = vdt(0).ToString
-        vdt.Close()
+        Dim vrdr As OleDb.OleDbDataReader
+        vrdr = VCmd.ExecuteReader()
+        vrdr.Read()
+        getPtkpPlus = vrdr(0).ToString
+        vrdr.Close()
     End Function
 
     ''' <summary>
