@@ -29,7 +29,7 @@ Public Class frmTarifJab
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         Try
-            Dim sql_select As String
+            Dim sql_update As String
             ' An empty cell's value is Nothing, so ToString throws and the catch reloads the
             ' stored values.
             Dim tarif As String = dgjab.Item(1, 0).Value.ToString
@@ -38,19 +38,18 @@ Public Class frmTarifJab
             Dim maxpen As String = dgjab.Item(2, 1).Value.ToString
             ' OleDb binds ? markers by position, so the parameters must be added in this order.
             ' With no WHERE clause, every table row is updated.
-            sql_select = "update ref_tarifjab set tarif=?, tarifpen=?, maxi=?, maxpen=?"
+            sql_update = "update ref_tarifjab set tarif=?, tarifpen=?, maxi=?, maxpen=?"
             dgjab.Rows.Clear()
             Call OpenCon()
 
 
 
-            Dim cmdSELECT As New OleDbCommand(sql_select, V_CONN)
-            cmdSELECT.Parameters.AddWithValue("@tarif", tarif)
-            cmdSELECT.Parameters.AddWithValue("@tarifpen", tarifpen)
-            cmdSELECT.Parameters.AddWithValue("@maxi", maxi)
-            cmdSELECT.Parameters.AddWithValue("@maxpen", maxpen)
-            Dim inssel2 As Integer
-            inssel2 = cmdSELECT.ExecuteNonQuery
+            Dim cmdUPDATE As New OleDbCommand(sql_update, V_CONN)
+            cmdUPDATE.Parameters.AddWithValue("@tarif", tarif)
+            cmdUPDATE.Parameters.AddWithValue("@tarifpen", tarifpen)
+            cmdUPDATE.Parameters.AddWithValue("@maxi", maxi)
+            cmdUPDATE.Parameters.AddWithValue("@maxpen", maxpen)
+            cmdUPDATE.ExecuteNonQuery()
         Catch ex As Exception
             MessageBox.Show("Referensi biaya tidak dapat disimpan", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
             loadtarif()
