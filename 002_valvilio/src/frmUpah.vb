@@ -46,8 +46,8 @@ Public Class frmUpah
         dgptkp.Enabled = False
     End Sub
 
-    Private Sub frmPtkp_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
-        call loadPTKPlist()
+    Private Sub frmUpah_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
+        call loadUpahlist()
     End Sub
 
     ''' <summary>
@@ -55,7 +55,7 @@ Public Class frmUpah
     ''' brackets, start year and end year in that order. Delete, edit and save read the cells by
     ''' these indexes.
     ''' </summary>
-    Sub loadPTKPlist()
+    Sub loadUpahlist()
         Dim SQL As String = "select * from ref_lapisUpah order by ID"
         dgptkp.Rows.Clear()
         openCon()
@@ -86,7 +86,7 @@ Public Class frmUpah
         cmd.Parameters.AddWithValue("?", CInt(dgptkp.CurrentRow.Cells(0).Value.ToString))
         cmd.ExecuteNonQuery()
         MessageBox.Show("Lapis Upah sudah dihapus", "Konfirmasi", MessageBoxButtons.OK, MessageBoxIcon.Information, MessageBoxDefaultButton.Button1)
-        Call loadPTKPlist()
+        Call loadUpahlist()
 
     End Sub
 
@@ -198,17 +198,17 @@ Public Class frmUpah
         ' table.
         Call disableinput()
         Call enablelist()
-        Call loadPTKPlist()
+        Call loadUpahlist()
     End Sub
 
     ''' <summary>
     ''' On leaving the field, the amount is shown in rupiah format again.
     ''' </summary>
-    Private Sub txtptkp_Leave(sender As Object, e As System.EventArgs) Handles txtLapis1.Leave
+    Private Sub txtLapis1_Leave(sender As Object, e As System.EventArgs) Handles txtLapis1.Leave
         txtLapis1.Text = FORMAT_RUPIAH(txtLapis1.Text)
     End Sub
 
-    Private Sub txtptkp_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtLapis1.TextChanged
+    Private Sub txtLapis1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtLapis1.TextChanged
         Dim ST As String = txtLapis1.Text
         Dim ch As String
 
@@ -235,11 +235,11 @@ Public Class frmUpah
 
     End Sub
 
-    Private Sub txtptkp2_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtLapis3.Leave
+    Private Sub txtLapis3_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtLapis3.Leave
         txtLapis3.Text = FORMAT_RUPIAH(txtLapis3.Text)
     End Sub
 
-    Private Sub txtptkp2_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtLapis3.TextChanged
+    Private Sub txtLapis3_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtLapis3.TextChanged
         Dim ST As String = txtLapis3.Text
         Dim ch As String
 
@@ -261,11 +261,11 @@ Public Class frmUpah
         txtLapis3.Select(selStart - selDiff, 0)
     End Sub
 
-    Private Sub txtplus_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtLapis2.Leave
+    Private Sub txtLapis2_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtLapis2.Leave
         txtLapis2.Text = FORMAT_RUPIAH(txtLapis2.Text)
     End Sub
 
-    Private Sub txtplus_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtLapis2.TextChanged
+    Private Sub txtLapis2_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtLapis2.TextChanged
         Dim ST As String = txtLapis2.Text
         Dim ch As String
 
