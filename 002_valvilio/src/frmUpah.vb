@@ -149,7 +149,7 @@ Public Class frmUpah
         Call openCon()
         Dim cmd As New OleDbCommand(SQL, V_CONN)
         Dim dtra As OleDbDataReader = cmd.ExecuteReader
-        Dim tempval As String = ""
+        Dim SQLsimpan As String = ""
         Dim akhirterdaftar As Integer
         If dtra.Read() Then
             akhirterdaftar = CInt(dtra(0).ToString)
@@ -162,8 +162,8 @@ Public Class frmUpah
             ' overlap. For example, if the last entry ends in 2020, a new one must start in 2021
             ' or later.
             If CInt(txtawal.Text) > akhirterdaftar Then
-                tempval = "insert into ref_lapisUpah(lapis1,lapis2,lapis3,tahun_awal,tahun_akhir) values (?,?,?,?,?)"
-                Dim cmdinsert As New OleDbCommand(tempval, V_CONN)
+                SQLsimpan = "insert into ref_lapisUpah(lapis1,lapis2,lapis3,tahun_awal,tahun_akhir) values (?,?,?,?,?)"
+                Dim cmdinsert As New OleDbCommand(SQLsimpan, V_CONN)
                 ' Dots are removed before conversion, so "2.500.000" is stored as 2500000.
                 cmdinsert.Parameters.AddWithValue("?", CDec(Replace(txtLapis1.Text, ".", "")))
                 cmdinsert.Parameters.AddWithValue("?", CDec(Replace(txtLapis2.Text, ".", "")))
@@ -178,8 +178,8 @@ Public Class frmUpah
             End If
 
         Else
-            tempval = "update ref_lapisUpah set lapis1=?,lapis2=?,lapis3=?,tahun_awal=?,tahun_akhir=? where ID =?"
-            Dim cmdupdate As New OleDbCommand(tempval, V_CONN)
+            SQLsimpan = "update ref_lapisUpah set lapis1=?,lapis2=?,lapis3=?,tahun_awal=?,tahun_akhir=? where ID =?"
+            Dim cmdupdate As New OleDbCommand(SQLsimpan, V_CONN)
             cmdupdate.Parameters.AddWithValue("?", CDec(Replace(txtLapis1.Text, ".", "")))
             cmdupdate.Parameters.AddWithValue("?", CDec(Replace(txtLapis2.Text, ".", "")))
             cmdupdate.Parameters.AddWithValue("?", CDec(Replace(txtLapis3.Text, ".", "")))
