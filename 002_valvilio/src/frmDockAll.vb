@@ -97,7 +97,7 @@ Public Class frmDockAll
         Dim Row As DataRow
         Dim I As Integer = 0
         Dim jmlTTP As Long = 0
-        Dim jmlPph As Long = 0
+        Dim jmlBrutoB As Long = 0
         Dim jmlBrutoA As Long = 0
         Dim jmlPphA As Long = 0
 
@@ -172,14 +172,13 @@ Public Class frmDockAll
         ' Employee count B is jumlah_b plus pen_jumlah_b.
         txtJmlPegB.Text = FORMAT_RUPIAH(Convert.ToInt64(DataReader(0).ToString) + Convert.ToInt64(DataReader(2).ToString))
 
-        ' Despite its name, jmlPph holds gross B here, bruto_b plus pen_bruto_b.
-        jmlPph = Convert.ToInt64(DataReader(1).ToString) + Convert.ToInt64(DataReader(3).ToString)
-        txtJmlBrutoB.Text = FORMAT_RUPIAH(jmlPph)
+        jmlBrutoB = Convert.ToInt64(DataReader(1).ToString) + Convert.ToInt64(DataReader(3).ToString)
+        txtJmlBrutoB.Text = FORMAT_RUPIAH(jmlBrutoB)
 
         DataReader.Close()
         ' Total gross is list A plus B. Total tax comes from list A alone. For example, 10,000,000
         ' in A and 5,000,000 in B give 15,000,000.
-        txtJmlBruto.Text = FORMAT_RUPIAH(jmlBrutoA + jmlPph)
+        txtJmlBruto.Text = FORMAT_RUPIAH(jmlBrutoA + jmlBrutoB)
         txtJmlPph.Text = FORMAT_RUPIAH(jmlPphA)
 
         Report.SetDataSource(cr1721i.Tables("tbl1721i"))
@@ -235,7 +234,7 @@ Public Class frmDockAll
         Dim Row As DataRow
         Dim I As Integer = 0
         Dim jmlTTP As Long = 0
-        Dim jmlPph As Long = 0
+        Dim jmlBrutoB As Long = 0
         Dim jmlBrutoA As Long = 0
         Dim jmlPphA As Long = 0
 
@@ -324,10 +323,9 @@ Public Class frmDockAll
         DataReader.Read()
         txtJmlPegB.Text = FORMAT_RUPIAH(DataReader(0).ToString)
         txtJmlBrutoB.Text = FORMAT_RUPIAH(DataReader(1).ToString)
-        ' jmlPph again holds gross B, which is added to list A for the total gross.
-        jmlPph = Convert.ToInt64(DataReader(1).ToString)
+        jmlBrutoB = Convert.ToInt64(DataReader(1).ToString)
         DataReader.Close()
-        txtJmlBruto.Text = FORMAT_RUPIAH(jmlBrutoA + jmlPph)
+        txtJmlBruto.Text = FORMAT_RUPIAH(jmlBrutoA + jmlBrutoB)
         txtJmlPph.Text = FORMAT_RUPIAH(jmlPphA)
 
         Report.SetDataSource(cr1721i.Tables("tbl1721i"))
