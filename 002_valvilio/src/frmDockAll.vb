@@ -46,7 +46,6 @@ Public Class frmDockAll
     ''' </summary>
     Public Sub show1721i()											' INDUK PASAL 21
         Dim Report As Crystal_Report11721i = New Crystal_Report11721i
-        Dim dpv As CrystalDecisions.Shared.ParameterDiscreteValue = New CrystalDecisions.Shared.ParameterDiscreteValue
 
 
         ' These lookups are by object name, so each name must match an object in that section of
@@ -96,7 +95,6 @@ Public Class frmDockAll
         Dim tbl1721i As DataTable = cr1721i.Tables("tbl1721i")
         Dim Row As DataRow
         Dim I As Integer = 0
-        Dim jmlTTP As Long = 0
         Dim jmlBrutoB As Long = 0
         Dim jmlBrutoA As Long = 0
         Dim jmlPphA As Long = 0
@@ -190,7 +188,6 @@ Public Class frmDockAll
     ''' </summary>
     Public Sub show1721iy()								' LAMPIRAN INDUK TAHUNAN
         Dim Report As Crystal_Report11721i = New Crystal_Report11721i
-        Dim dpv As CrystalDecisions.Shared.ParameterDiscreteValue = New CrystalDecisions.Shared.ParameterDiscreteValue
 
 
         Dim txtMm As CrystalDecisions.CrystalReports.Engine.TextObject = Report.Section2.ReportObjects("txtMm")
@@ -233,7 +230,6 @@ Public Class frmDockAll
         Dim tbl1721i As DataTable = cr1721i.Tables("tbl1721i")
         Dim Row As DataRow
         Dim I As Integer = 0
-        Dim jmlTTP As Long = 0
         Dim jmlBrutoB As Long = 0
         Dim jmlBrutoA As Long = 0
         Dim jmlPphA As Long = 0
@@ -337,7 +333,6 @@ Public Class frmDockAll
     ''' </summary>
     Public Sub show1721ii()
         Dim Report As Crystal_Report11721ii = New Crystal_Report11721ii
-        Dim dpv As CrystalDecisions.Shared.ParameterDiscreteValue = New CrystalDecisions.Shared.ParameterDiscreteValue
 
 
         Dim txtMm As CrystalDecisions.CrystalReports.Engine.TextObject = Report.Section2.ReportObjects("txtMm")
@@ -430,7 +425,6 @@ Public Class frmDockAll
     ''' </summary>
     Public Sub show1721iii()
         Dim Report As Crystal_Report11721iii = New Crystal_Report11721iii
-        Dim dpv As CrystalDecisions.Shared.ParameterDiscreteValue = New CrystalDecisions.Shared.ParameterDiscreteValue
 
 
         Dim txtMm As CrystalDecisions.CrystalReports.Engine.TextObject = Report.Section2.ReportObjects("txtMm")
@@ -521,7 +515,6 @@ Public Class frmDockAll
     ''' </summary>
     Public Sub show1721iv()
         Dim Report As Crystal_Report11721iv = New Crystal_Report11721iv
-        Dim dpv As CrystalDecisions.Shared.ParameterDiscreteValue = New CrystalDecisions.Shared.ParameterDiscreteValue
 
 
         Dim txtMm As CrystalDecisions.CrystalReports.Engine.TextObject = Report.Section2.ReportObjects("txtMm")
