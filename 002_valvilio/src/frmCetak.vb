@@ -79,7 +79,6 @@ Public Class frmCetak
         If chkDirect.Checked = True Then
             Dim cryRpt As New Crystal_Report11721i
 
-            Dim crParameterValues As New CrystalDecisions.Shared.ParameterDiscreteValue
             ' These names must match text objects in the report's Section2 and Section5. Renaming
             ' a field in the report breaks the lookup here.
             Dim Masa As CrystalDecisions.CrystalReports.Engine.TextObject = DirectCast(cryRpt.Section2.ReportObjects("txtMm"), CrystalDecisions.CrystalReports.Engine.TextObject)
@@ -129,7 +128,6 @@ Public Class frmCetak
             Dim i As Integer = 0
 
             Dim sumBruto As Int64 = 0
-            Dim sumBrutoA As Int64 = 0
             Dim sumBrutoB As Int64 = 0
             Dim sumPph As Int64 = 0
 
@@ -228,7 +226,6 @@ Public Class frmCetak
         If chkDirect.Checked = True Then
             Dim cryRpt As New Crystal_Report11721i
 
-            Dim crParameterValues As New CrystalDecisions.Shared.ParameterDiscreteValue
             Dim Masa As CrystalDecisions.CrystalReports.Engine.TextObject = DirectCast(cryRpt.Section2.ReportObjects("txtMm"), CrystalDecisions.CrystalReports.Engine.TextObject)
             Dim Tahun As CrystalDecisions.CrystalReports.Engine.TextObject = DirectCast(cryRpt.Section2.ReportObjects("txtYyyy"), CrystalDecisions.CrystalReports.Engine.TextObject)
             Dim Npwp As CrystalDecisions.CrystalReports.Engine.TextObject = DirectCast(cryRpt.Section2.ReportObjects("txtNpwp9"), CrystalDecisions.CrystalReports.Engine.TextObject)
@@ -274,7 +271,6 @@ Public Class frmCetak
             Dim i As Integer = 0
 
             Dim sumBruto As Int64 = 0
-            Dim sumBrutoA As Int64 = 0
             Dim sumBrutoB As Int64 = 0
             Dim sumPph As Int64 = 0
 
@@ -387,7 +383,6 @@ Public Class frmCetak
         If chkDirect.Checked = True Then
             Dim cryRpt As New Crystal_Report11721ii
 
-            Dim crParameterValues As New CrystalDecisions.Shared.ParameterDiscreteValue
             Dim Masa As CrystalDecisions.CrystalReports.Engine.TextObject = DirectCast(cryRpt.Section2.ReportObjects("txtMm"), CrystalDecisions.CrystalReports.Engine.TextObject)
             Dim Tahun As CrystalDecisions.CrystalReports.Engine.TextObject = DirectCast(cryRpt.Section2.ReportObjects("txtYyyy"), CrystalDecisions.CrystalReports.Engine.TextObject)
             Dim Npwp As CrystalDecisions.CrystalReports.Engine.TextObject = DirectCast(cryRpt.Section2.ReportObjects("txtNpwp9"), CrystalDecisions.CrystalReports.Engine.TextObject)
@@ -484,7 +479,6 @@ Public Class frmCetak
         If chkDirect.Checked = True Then
             Dim cryRpt As New Crystal_Report11721iii
 
-            Dim crParameterValues As New CrystalDecisions.Shared.ParameterDiscreteValue
             Dim Masa As CrystalDecisions.CrystalReports.Engine.TextObject = DirectCast(cryRpt.Section2.ReportObjects("txtMm"), CrystalDecisions.CrystalReports.Engine.TextObject)
             Dim Tahun As CrystalDecisions.CrystalReports.Engine.TextObject = DirectCast(cryRpt.Section2.ReportObjects("txtYyyy"), CrystalDecisions.CrystalReports.Engine.TextObject)
             Dim Npwp As CrystalDecisions.CrystalReports.Engine.TextObject = DirectCast(cryRpt.Section2.ReportObjects("txtNpwp9"), CrystalDecisions.CrystalReports.Engine.TextObject)
@@ -580,7 +574,6 @@ Public Class frmCetak
     Private Sub btn1721iv_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn1721iv.Click
         If chkDirect.Checked = True Then
             Dim cryRpt As New Crystal_Report11721iv
-            Dim crParameterValues As New CrystalDecisions.Shared.ParameterDiscreteValue
             Dim Masa As CrystalDecisions.CrystalReports.Engine.TextObject = DirectCast(cryRpt.Section2.ReportObjects("txtMm"), CrystalDecisions.CrystalReports.Engine.TextObject)
             Dim Tahun As CrystalDecisions.CrystalReports.Engine.TextObject = DirectCast(cryRpt.Section2.ReportObjects("txtYyyy"), CrystalDecisions.CrystalReports.Engine.TextObject)
             Dim Npwp As CrystalDecisions.CrystalReports.Engine.TextObject = DirectCast(cryRpt.Section2.ReportObjects("txtNpwp9"), CrystalDecisions.CrystalReports.Engine.TextObject)
