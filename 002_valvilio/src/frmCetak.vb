@@ -616,31 +616,18 @@ Public Class frmCetak
             SetPeriodParameters(vCmd)
             vReader = vCmd.ExecuteReader
 
-            Dim xJenis As String
-            Dim xNo As String
-            Dim xTanggal As String
-            Dim xKet As String
-            Dim xNpwp As String
-
             While vReader.Read
                 i = i + 1
                 cryRow = cryTbl.NewRow
                 cryRow.Item(0) = i
 
-                xJenis = vReader.Item(3).ToString
-                xNo = vReader.Item(4).ToString
-                xTanggal = vReader.Item(5).ToString
-                xKet = vReader.Item(6).ToString
-                ' This NPWP is printed as stored, without FORMAT_NPWP, unlike the other lists.
-                xNpwp = vReader.Item(8).ToString
-
-
-                cryRow.Item(1) = xJenis
-                cryRow.Item(2) = xNo
-                cryRow.Item(3) = xTanggal
-                cryRow.Item(4) = xKet
+                cryRow.Item(1) = vReader.Item(3).ToString
+                cryRow.Item(2) = vReader.Item(4).ToString
+                cryRow.Item(3) = vReader.Item(5).ToString
+                cryRow.Item(4) = vReader.Item(6).ToString
                 cryRow.Item(5) = FORMAT_RUPIAH(vReader.Item(7).ToString)
-                cryRow.Item(6) = xNpwp
+                ' This NPWP is printed as stored, without FORMAT_NPWP, unlike the other lists.
+                cryRow.Item(6) = vReader.Item(8).ToString
                 cryTbl.Rows.Add(cryRow)
                 ' The row is added before the amount is converted. If the conversion throws, the
                 ' print stops anyway, so the extra row is never shown.
