@@ -33,7 +33,6 @@ Public Class frmCetakBp
     ''' </summary>
     Private Sub chkAll_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkAll.CheckedChanged
         Dim row As DataGridViewRow
-        Dim cell As New DataGridViewCheckBoxCell
         If chkAll.Checked Then
             For Each row In dgView.Rows
                 row.Cells(0).Value = True
