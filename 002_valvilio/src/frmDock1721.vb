@@ -58,37 +58,37 @@ Public Class frmDock1721
             ' position in the order shown below.
             Dim sql As String = "select * from dat_profile"
             Dim comm As New OleDbCommand(sql, V_CONN)
-            Dim data_comm As OleDbDataReader
-            data_comm = comm.ExecuteReader
+            Dim reader As OleDbDataReader
+            reader = comm.ExecuteReader
             ' If dat_profile has no row, the first column read below throws, and none of the
             ' report parameters from here on get a value.
-            data_comm.Read()
+            reader.Read()
             '-----------------------------------------------------------
-            v_dateVal.Value = data_comm(0).ToString.Substring(0, 2) + "." + data_comm(0).ToString.Substring(2, 3) + "." + data_comm(0).ToString.Substring(5, 3) + "." + data_comm(0).ToString.Substring(8, 1)
+            v_dateVal.Value = reader(0).ToString.Substring(0, 2) + "." + reader(0).ToString.Substring(2, 3) + "." + reader(0).ToString.Substring(5, 3) + "." + reader(0).ToString.Substring(8, 1)
             rpt17211.ParameterFields("parNpwp").CurrentValues.Add(v_dateVal)
 
-            v_dateVal.Value = data_comm(1).ToString
+            v_dateVal.Value = reader(1).ToString
             rpt17211.ParameterFields("parKodeKpp").CurrentValues.Add(v_dateVal)
 
-            v_dateVal.Value = data_comm(2).ToString
+            v_dateVal.Value = reader(2).ToString
             rpt17211.ParameterFields("parKodeCab").CurrentValues.Add(v_dateVal)
 
-            v_dateVal.Value = data_comm(3).ToString
+            v_dateVal.Value = reader(3).ToString
             rpt17211.ParameterFields("parNama").CurrentValues.Add(v_dateVal)
 
-            v_dateVal.Value = data_comm(4).ToString
+            v_dateVal.Value = reader(4).ToString
             rpt17211.ParameterFields("parAlamat").CurrentValues.Add(v_dateVal)
 
-            v_dateVal.Value = data_comm(5).ToString
+            v_dateVal.Value = reader(5).ToString
             rpt17211.ParameterFields("parTelp").CurrentValues.Add(v_dateVal)
 
 
-            v_dateVal.Value = data_comm(6).ToString
+            v_dateVal.Value = reader(6).ToString
             rpt17211.ParameterFields("parEmail").CurrentValues.Add(v_dateVal)
 
             ' The reader has to be closed before the same command is run again for the second
             ' query on this connection.
-            data_comm.Close()
+            reader.Close()
             ' OleDb binds the ? markers by position, not by name, so the three AddWithValue calls
             ' below must stay in the order masa, tahun, pembetulan to match the WHERE clause.
             sql = "select * from dat_spt where masa = ? and tahun = ? and pembetulan = ?"
@@ -99,238 +99,238 @@ Public Class frmDock1721
             ' Columns of dat_spt are read by ordinal from select *, so the table's column order
             ' decides which value lands in which report field. Inserting or reordering a column
             ' shifts every field after it. Columns 0 to 3 are not printed.
-            data_comm = comm.ExecuteReader
+            reader = comm.ExecuteReader
             ' Only the first matching row is used. If no row matches this period and correction,
             ' the first column read throws and the Catch stops filling every parameter after that
             ' point.
-            data_comm.Read()
+            reader.Read()
             '--------------------------------------------------------------------------------------------------------------------
-            v_dateVal.Value = data_comm(4).ToString
+            v_dateVal.Value = reader(4).ToString
             rpt17211.ParameterFields("parB1_4").CurrentValues.Add(v_dateVal)
 
             ' Fields ending in _5 and _6 pass through FORMAT_RUPIAH, while the _4 fields beside
             ' them are printed exactly as their stored text.
-            v_dateVal.Value = FORMAT_RUPIAH(data_comm(5).ToString)
+            v_dateVal.Value = FORMAT_RUPIAH(reader(5).ToString)
             rpt17211.ParameterFields("parB1_5").CurrentValues.Add(v_dateVal)
 
-            v_dateVal.Value = FORMAT_RUPIAH(data_comm(6).ToString)
+            v_dateVal.Value = FORMAT_RUPIAH(reader(6).ToString)
             rpt17211.ParameterFields("parB1_6").CurrentValues.Add(v_dateVal)
 
-            v_dateVal.Value = data_comm(7).ToString
+            v_dateVal.Value = reader(7).ToString
             rpt17211.ParameterFields("parB2_4").CurrentValues.Add(v_dateVal)
 
-            v_dateVal.Value = FORMAT_RUPIAH(data_comm(8).ToString)
+            v_dateVal.Value = FORMAT_RUPIAH(reader(8).ToString)
             rpt17211.ParameterFields("parB2_5").CurrentValues.Add(v_dateVal)
 
-            v_dateVal.Value = FORMAT_RUPIAH(data_comm(9).ToString)
+            v_dateVal.Value = FORMAT_RUPIAH(reader(9).ToString)
             rpt17211.ParameterFields("parB2_6").CurrentValues.Add(v_dateVal)
 
             '-------------------------------------------------------------Pencarian Pajak Penghasilan Pasal 21
-            v_dateVal.Value = data_comm(10).ToString
+            v_dateVal.Value = reader(10).ToString
             rpt17211.ParameterFields("parB3_4").CurrentValues.Add(v_dateVal)
 
-            v_dateVal.Value = FORMAT_RUPIAH(data_comm(11).ToString)
+            v_dateVal.Value = FORMAT_RUPIAH(reader(11).ToString)
             rpt17211.ParameterFields("parB3_5").CurrentValues.Add(v_dateVal)
 
-            v_dateVal.Value = FORMAT_RUPIAH(data_comm(12).ToString)
+            v_dateVal.Value = FORMAT_RUPIAH(reader(12).ToString)
             rpt17211.ParameterFields("parB3_6").CurrentValues.Add(v_dateVal)
 
             '---------------------------------------------------------------------------------------------Pajak Penghasilan Pasal 22
-            v_dateVal.Value = data_comm(13).ToString
+            v_dateVal.Value = reader(13).ToString
             rpt17211.ParameterFields("parB4a_4").CurrentValues.Add(v_dateVal)
 
-            v_dateVal.Value = FORMAT_RUPIAH(data_comm(14).ToString)
+            v_dateVal.Value = FORMAT_RUPIAH(reader(14).ToString)
             rpt17211.ParameterFields("parB4a_5").CurrentValues.Add(v_dateVal)
 
-            v_dateVal.Value = FORMAT_RUPIAH(data_comm(15).ToString)
+            v_dateVal.Value = FORMAT_RUPIAH(reader(15).ToString)
             rpt17211.ParameterFields("parB4a_6").CurrentValues.Add(v_dateVal)
 
             '---------------------------------------------------------------------------------------------Pajak Penghasilan Pasal 22 (barang)
-            v_dateVal.Value = data_comm(16).ToString
+            v_dateVal.Value = reader(16).ToString
             rpt17211.ParameterFields("parB4b_4").CurrentValues.Add(v_dateVal)
 
-            v_dateVal.Value = FORMAT_RUPIAH(data_comm(17).ToString)
+            v_dateVal.Value = FORMAT_RUPIAH(reader(17).ToString)
             rpt17211.ParameterFields("parB4b_5").CurrentValues.Add(v_dateVal)
 
-            v_dateVal.Value = FORMAT_RUPIAH(data_comm(18).ToString)
+            v_dateVal.Value = FORMAT_RUPIAH(reader(18).ToString)
             rpt17211.ParameterFields("parB4b_6").CurrentValues.Add(v_dateVal)
             '-------------------
-            v_dateVal.Value = data_comm(19).ToString
+            v_dateVal.Value = reader(19).ToString
             rpt17211.ParameterFields("parB4c_4").CurrentValues.Add(v_dateVal)
 
-            v_dateVal.Value = FORMAT_RUPIAH(data_comm(20).ToString)
+            v_dateVal.Value = FORMAT_RUPIAH(reader(20).ToString)
             rpt17211.ParameterFields("parB4c_5").CurrentValues.Add(v_dateVal)
 
-            v_dateVal.Value = FORMAT_RUPIAH(data_comm(21).ToString)
+            v_dateVal.Value = FORMAT_RUPIAH(reader(21).ToString)
             rpt17211.ParameterFields("parB4c_6").CurrentValues.Add(v_dateVal)
             '-------------------
-            v_dateVal.Value = data_comm(22).ToString
+            v_dateVal.Value = reader(22).ToString
             rpt17211.ParameterFields("parB4d_4").CurrentValues.Add(v_dateVal)
 
-            v_dateVal.Value = FORMAT_RUPIAH(data_comm(23).ToString)
+            v_dateVal.Value = FORMAT_RUPIAH(reader(23).ToString)
             rpt17211.ParameterFields("parB4d_5").CurrentValues.Add(v_dateVal)
 
-            v_dateVal.Value = FORMAT_RUPIAH(data_comm(24).ToString)
+            v_dateVal.Value = FORMAT_RUPIAH(reader(24).ToString)
             rpt17211.ParameterFields("parB4d_6").CurrentValues.Add(v_dateVal)
             '-------------------
-            v_dateVal.Value = data_comm(25).ToString
+            v_dateVal.Value = reader(25).ToString
             rpt17211.ParameterFields("parB4e_4").CurrentValues.Add(v_dateVal)
 
-            v_dateVal.Value = FORMAT_RUPIAH(data_comm(26).ToString)
+            v_dateVal.Value = FORMAT_RUPIAH(reader(26).ToString)
             rpt17211.ParameterFields("parB4e_5").CurrentValues.Add(v_dateVal)
 
-            v_dateVal.Value = FORMAT_RUPIAH(data_comm(27).ToString)
+            v_dateVal.Value = FORMAT_RUPIAH(reader(27).ToString)
             rpt17211.ParameterFields("parB4e_6").CurrentValues.Add(v_dateVal)
             '--------------------
-            v_dateVal.Value = data_comm(28).ToString
+            v_dateVal.Value = reader(28).ToString
             rpt17211.ParameterFields("parB4f_4").CurrentValues.Add(v_dateVal)
 
-            v_dateVal.Value = FORMAT_RUPIAH(data_comm(29).ToString)
+            v_dateVal.Value = FORMAT_RUPIAH(reader(29).ToString)
             rpt17211.ParameterFields("parB4f_5").CurrentValues.Add(v_dateVal)
 
-            v_dateVal.Value = FORMAT_RUPIAH(data_comm(30).ToString)
+            v_dateVal.Value = FORMAT_RUPIAH(reader(30).ToString)
             rpt17211.ParameterFields("parB4f_6").CurrentValues.Add(v_dateVal)
             '------------------------------------PENERIMAAN NEGERI SEHUBUNGAN HC/GS
-            v_dateVal.Value = data_comm(31).ToString
+            v_dateVal.Value = reader(31).ToString
             rpt17211.ParameterFields("parB5_4").CurrentValues.Add(v_dateVal)
 
-            v_dateVal.Value = FORMAT_RUPIAH(data_comm(32).ToString)
+            v_dateVal.Value = FORMAT_RUPIAH(reader(32).ToString)
             rpt17211.ParameterFields("parB5_5").CurrentValues.Add(v_dateVal)
 
-            v_dateVal.Value = FORMAT_RUPIAH(data_comm(33).ToString)
+            v_dateVal.Value = FORMAT_RUPIAH(reader(33).ToString)
             rpt17211.ParameterFields("parB5_6").CurrentValues.Add(v_dateVal)
 
             '-------------------------------------KREDIT PAJAK LUAR NEGERI
-            v_dateVal.Value = data_comm(34).ToString
+            v_dateVal.Value = reader(34).ToString
             rpt17211.ParameterFields("parB6_4").CurrentValues.Add(v_dateVal)
 
-            v_dateVal.Value = FORMAT_RUPIAH(data_comm(35).ToString)
+            v_dateVal.Value = FORMAT_RUPIAH(reader(35).ToString)
             rpt17211.ParameterFields("parB6_5").CurrentValues.Add(v_dateVal)
 
-            v_dateVal.Value = FORMAT_RUPIAH(data_comm(36).ToString)
+            v_dateVal.Value = FORMAT_RUPIAH(reader(36).ToString)
             rpt17211.ParameterFields("parB6_6").CurrentValues.Add(v_dateVal)
 
             '--------------------------------------PPh psl 23/26 (Deviden)
-            v_dateVal.Value = data_comm(37).ToString
+            v_dateVal.Value = reader(37).ToString
             rpt17211.ParameterFields("parB7_4").CurrentValues.Add(v_dateVal)
 
-            v_dateVal.Value = FORMAT_RUPIAH(data_comm(38).ToString)
+            v_dateVal.Value = FORMAT_RUPIAH(reader(38).ToString)
             rpt17211.ParameterFields("parB7_5").CurrentValues.Add(v_dateVal)
 
-            v_dateVal.Value = FORMAT_RUPIAH(data_comm(39).ToString)
+            v_dateVal.Value = FORMAT_RUPIAH(reader(39).ToString)
             rpt17211.ParameterFields("parB7_6").CurrentValues.Add(v_dateVal)
             '--------------------------------------PPh psl 23/26 (Royalty)
-            v_dateVal.Value = data_comm(40).ToString
+            v_dateVal.Value = reader(40).ToString
             rpt17211.ParameterFields("parB8_4").CurrentValues.Add(v_dateVal)
 
-            v_dateVal.Value = FORMAT_RUPIAH(data_comm(41).ToString)
+            v_dateVal.Value = FORMAT_RUPIAH(reader(41).ToString)
             rpt17211.ParameterFields("parB8_5").CurrentValues.Add(v_dateVal)
 
-            v_dateVal.Value = FORMAT_RUPIAH(data_comm(42).ToString)
+            v_dateVal.Value = FORMAT_RUPIAH(reader(42).ToString)
             rpt17211.ParameterFields("parB8_6").CurrentValues.Add(v_dateVal)
 
             '----------------------------------------Psl 24
-            v_dateVal.Value = data_comm(43).ToString
+            v_dateVal.Value = reader(43).ToString
             rpt17211.ParameterFields("parB9_4").CurrentValues.Add(v_dateVal)
 
-            v_dateVal.Value = FORMAT_RUPIAH(data_comm(44).ToString)
+            v_dateVal.Value = FORMAT_RUPIAH(reader(44).ToString)
             rpt17211.ParameterFields("parB9_5").CurrentValues.Add(v_dateVal)
 
-            v_dateVal.Value = FORMAT_RUPIAH(data_comm(45).ToString)
+            v_dateVal.Value = FORMAT_RUPIAH(reader(45).ToString)
             rpt17211.ParameterFields("parB9_6").CurrentValues.Add(v_dateVal)
 
             '----------------------------------------Pajak Penghasilan Lain-lain
-            v_dateVal.Value = data_comm(46).ToString
+            v_dateVal.Value = reader(46).ToString
             rpt17211.ParameterFields("parB10_4").CurrentValues.Add(v_dateVal)
 
-            v_dateVal.Value = FORMAT_RUPIAH(data_comm(47).ToString)
+            v_dateVal.Value = FORMAT_RUPIAH(reader(47).ToString)
             rpt17211.ParameterFields("parB10_5").CurrentValues.Add(v_dateVal)
 
-            v_dateVal.Value = FORMAT_RUPIAH(data_comm(48).ToString)
+            v_dateVal.Value = FORMAT_RUPIAH(reader(48).ToString)
             rpt17211.ParameterFields("parB10_6").CurrentValues.Add(v_dateVal)
 
             '-------------------------------faktor pengurang
-            v_dateVal.Value = data_comm(49).ToString
+            v_dateVal.Value = reader(49).ToString
             rpt17211.ParameterFields("parB11_4").CurrentValues.Add(v_dateVal)
 
-            v_dateVal.Value = FORMAT_RUPIAH(data_comm(50).ToString)
+            v_dateVal.Value = FORMAT_RUPIAH(reader(50).ToString)
             rpt17211.ParameterFields("parB11_5").CurrentValues.Add(v_dateVal)
 
-            v_dateVal.Value = FORMAT_RUPIAH(data_comm(51).ToString)
+            v_dateVal.Value = FORMAT_RUPIAH(reader(51).ToString)
             rpt17211.ParameterFields("parB11_6").CurrentValues.Add(v_dateVal)
 
             ' parB12 takes a single formatted amount with no _4 companion field.
-            v_dateVal.Value = FORMAT_RUPIAH(data_comm(52).ToString)
+            v_dateVal.Value = FORMAT_RUPIAH(reader(52).ToString)
             rpt17211.ParameterFields("parB12").CurrentValues.Add(v_dateVal)
 
             '---------------------------------------------pindah buku---------b13
-            If data_comm(53).ToString = "1" Then
+            If reader(53).ToString = "1" Then
                 v_dateVal.Value = "X"
             Else
                 v_dateVal.Value = ""
             End If
             rpt17211.ParameterFields("parB13m1").CurrentValues.Add(v_dateVal)
-            If data_comm(54).ToString = "1" Then
+            If reader(54).ToString = "1" Then
                 v_dateVal.Value = "X"
             Else
                 v_dateVal.Value = ""
             End If
             rpt17211.ParameterFields("parB13m2").CurrentValues.Add(v_dateVal)
-            If data_comm(55).ToString = "1" Then
+            If reader(55).ToString = "1" Then
                 v_dateVal.Value = "X"
             Else
                 v_dateVal.Value = ""
             End If
             rpt17211.ParameterFields("parB13m3").CurrentValues.Add(v_dateVal)
-            If data_comm(56).ToString = "1" Then
+            If reader(56).ToString = "1" Then
                 v_dateVal.Value = "X"
             Else
                 v_dateVal.Value = ""
             End If
             rpt17211.ParameterFields("parB13m4").CurrentValues.Add(v_dateVal)
-            If data_comm(57).ToString = "1" Then
+            If reader(57).ToString = "1" Then
                 v_dateVal.Value = "X"
             Else
                 v_dateVal.Value = ""
             End If
             rpt17211.ParameterFields("parB13m5").CurrentValues.Add(v_dateVal)
-            If data_comm(58).ToString = "1" Then
+            If reader(58).ToString = "1" Then
                 v_dateVal.Value = "X"
             Else
                 v_dateVal.Value = ""
             End If
             rpt17211.ParameterFields("parB13m6").CurrentValues.Add(v_dateVal)
-            If data_comm(59).ToString = "1" Then
+            If reader(59).ToString = "1" Then
                 v_dateVal.Value = "X"
             Else
                 v_dateVal.Value = ""
             End If
             rpt17211.ParameterFields("parB13m7").CurrentValues.Add(v_dateVal)
-            If data_comm(60).ToString = "1" Then
+            If reader(60).ToString = "1" Then
                 v_dateVal.Value = "X"
             Else
                 v_dateVal.Value = ""
             End If
             rpt17211.ParameterFields("parB13m8").CurrentValues.Add(v_dateVal)
-            If data_comm(61).ToString = "1" Then
+            If reader(61).ToString = "1" Then
                 v_dateVal.Value = "X"
             Else
                 v_dateVal.Value = ""
             End If
             rpt17211.ParameterFields("parB13m9").CurrentValues.Add(v_dateVal)
-            If data_comm(62).ToString = "1" Then
+            If reader(62).ToString = "1" Then
                 v_dateVal.Value = "X"
             Else
                 v_dateVal.Value = ""
             End If
             rpt17211.ParameterFields("parB13m10").CurrentValues.Add(v_dateVal)
-            If data_comm(63).ToString = "1" Then
+            If reader(63).ToString = "1" Then
                 v_dateVal.Value = "X"
             Else
                 v_dateVal.Value = ""
             End If
             rpt17211.ParameterFields("parB13m11").CurrentValues.Add(v_dateVal)
-            If data_comm(64).ToString = "1" Then
+            If reader(64).ToString = "1" Then
                 v_dateVal.Value = "X"
             Else
                 v_dateVal.Value = ""
@@ -338,153 +338,153 @@ Public Class frmDock1721
             rpt17211.ParameterFields("parB13m12").CurrentValues.Add(v_dateVal)
 
             ' The year beside the month flags is printed as stored, with no formatting.
-            v_dateVal.Value = data_comm(65).ToString
+            v_dateVal.Value = reader(65).ToString
             rpt17211.ParameterFields("parB13y").CurrentValues.Add(v_dateVal)
 
-            v_dateVal.Value = FORMAT_RUPIAH(data_comm(66).ToString)
+            v_dateVal.Value = FORMAT_RUPIAH(reader(66).ToString)
             rpt17211.ParameterFields("parB13").CurrentValues.Add(v_dateVal)
 
 
 
             '-------------------------------------pajak tangguhan
-            v_dateVal.Value = FORMAT_RUPIAH(data_comm(67).ToString)
+            v_dateVal.Value = FORMAT_RUPIAH(reader(67).ToString)
             rpt17211.ParameterFields("parB14").CurrentValues.Add(v_dateVal)
 
             '--------------------------------pajak kurang/lebih
-            v_dateVal.Value = FORMAT_RUPIAH(data_comm(68).ToString)
+            v_dateVal.Value = FORMAT_RUPIAH(reader(68).ToString)
             rpt17211.ParameterFields("parB15").CurrentValues.Add(v_dateVal)
 
-            v_dateVal.Value = FORMAT_RUPIAH(data_comm(69).ToString)
+            v_dateVal.Value = FORMAT_RUPIAH(reader(69).ToString)
             rpt17211.ParameterFields("parB16").CurrentValues.Add(v_dateVal)
 
-            v_dateVal.Value = FORMAT_RUPIAH(data_comm(70).ToString)
+            v_dateVal.Value = FORMAT_RUPIAH(reader(70).ToString)
             rpt17211.ParameterFields("parB17").CurrentValues.Add(v_dateVal)
 
             '-----------------------------------------
-            v_dateVal.Value = twoDigit(data_comm(71).ToString)
+            v_dateVal.Value = twoDigit(reader(71).ToString)
             ' A month whose two-digit form comes out as "00" prints as an empty box instead of
             ' zero; the year beside it is printed as stored.
             If v_dateVal.Value = "00" Then
                 v_dateVal.Value = ""
             End If
             rpt17211.ParameterFields("parB18m").CurrentValues.Add(v_dateVal)
-            v_dateVal.Value = data_comm(72).ToString
+            v_dateVal.Value = reader(72).ToString
             rpt17211.ParameterFields("parB18y").CurrentValues.Add(v_dateVal)
 
             '--------------------------------
-            v_dateVal.Value = data_comm(73).ToString
+            v_dateVal.Value = reader(73).ToString
             rpt17211.ParameterFields("parC1_4").CurrentValues.Add(v_dateVal)
 
-            v_dateVal.Value = FORMAT_RUPIAH(data_comm(74).ToString)
+            v_dateVal.Value = FORMAT_RUPIAH(reader(74).ToString)
             rpt17211.ParameterFields("parC1_5").CurrentValues.Add(v_dateVal)
 
-            v_dateVal.Value = FORMAT_RUPIAH(data_comm(75).ToString)
+            v_dateVal.Value = FORMAT_RUPIAH(reader(75).ToString)
             rpt17211.ParameterFields("parC1_6").CurrentValues.Add(v_dateVal)
             '----------------------
-            v_dateVal.Value = data_comm(76).ToString
+            v_dateVal.Value = reader(76).ToString
             rpt17211.ParameterFields("parC2_4").CurrentValues.Add(v_dateVal)
 
-            v_dateVal.Value = FORMAT_RUPIAH(data_comm(77).ToString)
+            v_dateVal.Value = FORMAT_RUPIAH(reader(77).ToString)
             rpt17211.ParameterFields("parC2_5").CurrentValues.Add(v_dateVal)
 
-            v_dateVal.Value = FORMAT_RUPIAH(data_comm(78).ToString)
+            v_dateVal.Value = FORMAT_RUPIAH(reader(78).ToString)
             rpt17211.ParameterFields("parC2_6").CurrentValues.Add(v_dateVal)
             '----------------------
-            v_dateVal.Value = data_comm(79).ToString
+            v_dateVal.Value = reader(79).ToString
             rpt17211.ParameterFields("parC3_4").CurrentValues.Add(v_dateVal)
 
-            v_dateVal.Value = FORMAT_RUPIAH(data_comm(80).ToString)
+            v_dateVal.Value = FORMAT_RUPIAH(reader(80).ToString)
             rpt17211.ParameterFields("parC3_5").CurrentValues.Add(v_dateVal)
 
-            v_dateVal.Value = FORMAT_RUPIAH(data_comm(81).ToString)
+            v_dateVal.Value = FORMAT_RUPIAH(reader(81).ToString)
             rpt17211.ParameterFields("parC3_6").CurrentValues.Add(v_dateVal)
             '----------------------
-            v_dateVal.Value = data_comm(82).ToString
+            v_dateVal.Value = reader(82).ToString
             rpt17211.ParameterFields("parC4_4").CurrentValues.Add(v_dateVal)
 
-            v_dateVal.Value = FORMAT_RUPIAH(data_comm(83).ToString)
+            v_dateVal.Value = FORMAT_RUPIAH(reader(83).ToString)
             rpt17211.ParameterFields("parC4_5").CurrentValues.Add(v_dateVal)
 
-            v_dateVal.Value = FORMAT_RUPIAH(data_comm(84).ToString)
+            v_dateVal.Value = FORMAT_RUPIAH(reader(84).ToString)
             rpt17211.ParameterFields("parC4_6").CurrentValues.Add(v_dateVal)
             '----------------------
-            v_dateVal.Value = data_comm(85).ToString
+            v_dateVal.Value = reader(85).ToString
             rpt17211.ParameterFields("parC5_4").CurrentValues.Add(v_dateVal)
 
-            v_dateVal.Value = FORMAT_RUPIAH(data_comm(86).ToString)
+            v_dateVal.Value = FORMAT_RUPIAH(reader(86).ToString)
             rpt17211.ParameterFields("parC5_5").CurrentValues.Add(v_dateVal)
 
-            v_dateVal.Value = FORMAT_RUPIAH(data_comm(87).ToString)
+            v_dateVal.Value = FORMAT_RUPIAH(reader(87).ToString)
             rpt17211.ParameterFields("parC5_6").CurrentValues.Add(v_dateVal)
             '----------------------------------d1c
-            If data_comm(88).ToString = "Y" Then
+            If reader(88).ToString = "Y" Then
                 v_dateVal.Value = "X"
             Else
                 v_dateVal.Value = ""
             End If
             rpt17211.ParameterFields("parD1c").CurrentValues.Add(v_dateVal)
 
-            v_dateVal.Value = data_comm(89).ToString
+            v_dateVal.Value = reader(89).ToString
             ' The value beside each D flag is printed whether or not its box is marked.
             rpt17211.ParameterFields("parD1n").CurrentValues.Add(v_dateVal)
             '----------------------------------d2c
-            If data_comm(90).ToString = "Y" Then
+            If reader(90).ToString = "Y" Then
                 v_dateVal.Value = "X"
             Else
                 v_dateVal.Value = ""
             End If
             rpt17211.ParameterFields("parD2c").CurrentValues.Add(v_dateVal)
 
-            v_dateVal.Value = data_comm(91).ToString
+            v_dateVal.Value = reader(91).ToString
             rpt17211.ParameterFields("parD2n").CurrentValues.Add(v_dateVal)
             '----------------------------------d3c
-            If data_comm(92).ToString = "Y" Then
+            If reader(92).ToString = "Y" Then
                 v_dateVal.Value = "X"
             Else
                 v_dateVal.Value = ""
             End If
             rpt17211.ParameterFields("parD3c").CurrentValues.Add(v_dateVal)
 
-            v_dateVal.Value = data_comm(93).ToString
+            v_dateVal.Value = reader(93).ToString
             rpt17211.ParameterFields("parD3n").CurrentValues.Add(v_dateVal)
             '----------------------------------d4c
-            If data_comm(94).ToString = "Y" Then
+            If reader(94).ToString = "Y" Then
                 v_dateVal.Value = "X"
             Else
                 v_dateVal.Value = ""
             End If
             rpt17211.ParameterFields("parD4c").CurrentValues.Add(v_dateVal)
 
-            v_dateVal.Value = data_comm(95).ToString
+            v_dateVal.Value = reader(95).ToString
             rpt17211.ParameterFields("parD4n").CurrentValues.Add(v_dateVal)
             '----------------------------------d5c
-            If data_comm(96).ToString = "Y" Then
+            If reader(96).ToString = "Y" Then
                 v_dateVal.Value = "X"
             Else
                 v_dateVal.Value = ""
             End If
             rpt17211.ParameterFields("parD5c").CurrentValues.Add(v_dateVal)
 
-            v_dateVal.Value = data_comm(97).ToString
+            v_dateVal.Value = reader(97).ToString
             rpt17211.ParameterFields("parD5n").CurrentValues.Add(v_dateVal)
             '----------------------------------d6c
-            If data_comm(98).ToString = "Y" Then
+            If reader(98).ToString = "Y" Then
                 v_dateVal.Value = "X"
             Else
                 v_dateVal.Value = ""
             End If
             rpt17211.ParameterFields("parD6c").CurrentValues.Add(v_dateVal)
             '----------------------------------d7c
-            If data_comm(99).ToString = "Y" Then
+            If reader(99).ToString = "Y" Then
                 v_dateVal.Value = "X"
             Else
                 v_dateVal.Value = ""
             End If
             rpt17211.ParameterFields("parD7c").CurrentValues.Add(v_dateVal)
-            v_dateVal.Value = data_comm(100).ToString
+            v_dateVal.Value = reader(100).ToString
             rpt17211.ParameterFields("parD7n").CurrentValues.Add(v_dateVal)
             '----------------------------------d8c
-            If data_comm(101).ToString = "Y" Then
+            If reader(101).ToString = "Y" Then
                 v_dateVal.Value = "X"
             Else
                 v_dateVal.Value = ""
@@ -494,50 +494,50 @@ Public Class frmDock1721
             ' Option Compare Text makes these string tests case-insensitive, so "pemotong" or
             ' "kuasa" also mark a box. Any other value, including null, leaves both signer boxes
             ' blank, and the two boxes are never marked together.
-            If data_comm(102).ToString = "PEMOTONG" Then
+            If reader(102).ToString = "PEMOTONG" Then
                 v_dateVal.Value = "X"
             Else
                 v_dateVal.Value = ""
             End If
             rpt17211.ParameterFields("parE1c1").CurrentValues.Add(v_dateVal)
 
-            If data_comm(102).ToString = "KUASA" Then
+            If reader(102).ToString = "KUASA" Then
                 v_dateVal.Value = "X"
             Else
                 v_dateVal.Value = ""
             End If
             rpt17211.ParameterFields("parE1c2").CurrentValues.Add(v_dateVal)
 
-            v_dateVal.Value = data_comm(103).ToString.Substring(0, 2) + "." + data_comm(103).ToString.Substring(2, 3) + "." + data_comm(103).ToString.Substring(5, 3) + "." + data_comm(103).ToString.Substring(8, 1)
+            v_dateVal.Value = reader(103).ToString.Substring(0, 2) + "." + reader(103).ToString.Substring(2, 3) + "." + reader(103).ToString.Substring(5, 3) + "." + reader(103).ToString.Substring(8, 1)
             rpt17211.ParameterFields("parE2npwp").CurrentValues.Add(v_dateVal)
 
             ' These offsets assume the branch code follows the office code directly, with no
             ' separators in column 103.
-            v_dateVal.Value = data_comm(103).ToString.Substring(9, 3)
+            v_dateVal.Value = reader(103).ToString.Substring(9, 3)
             rpt17211.ParameterFields("parE2kpp").CurrentValues.Add(v_dateVal)
 
-            v_dateVal.Value = data_comm(103).ToString.Substring(12, 3)
+            v_dateVal.Value = reader(103).ToString.Substring(12, 3)
             rpt17211.ParameterFields("parE2cab").CurrentValues.Add(v_dateVal)
 
-            v_dateVal.Value = data_comm(104).ToString
+            v_dateVal.Value = reader(104).ToString
             rpt17211.ParameterFields("parE3").CurrentValues.Add(v_dateVal)
 
             ' Column 105 is cut by position into day, month and year at offsets 0, 3 and 6. Its
             ' text must be at least ten characters with one-character separators, in the form
             ' dd/mm/yyyy.
-            v_dateVal.Value = data_comm(105).ToString.Substring(0, 2)
+            v_dateVal.Value = reader(105).ToString.Substring(0, 2)
             rpt17211.ParameterFields("parE4d").CurrentValues.Add(v_dateVal)
 
-            v_dateVal.Value = data_comm(105).ToString.Substring(3, 2)
+            v_dateVal.Value = reader(105).ToString.Substring(3, 2)
             rpt17211.ParameterFields("parE4m").CurrentValues.Add(v_dateVal)
 
-            v_dateVal.Value = data_comm(105).ToString.Substring(6, 4)
+            v_dateVal.Value = reader(105).ToString.Substring(6, 4)
             rpt17211.ParameterFields("parE4y").CurrentValues.Add(v_dateVal)
 
-            v_dateVal.Value = data_comm(106).ToString
+            v_dateVal.Value = reader(106).ToString
             rpt17211.ParameterFields("parE5").CurrentValues.Add(v_dateVal)
 
-            data_comm.Close()
+            reader.Close()
         Catch ex As Exception
             MessageBox.Show("Data laporan tidak lengkap. " & ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
         End Try
