@@ -349,8 +349,6 @@ Public Class frmDaftarPotong
 
 
     Private Sub chkAll_CheckedChanged(sender As System.Object, e As System.EventArgs) Handles chkAll.CheckedChanged
-        Dim chk As New DataGridViewCheckBoxCell()
-
         If Me.chkAll.Checked Then
             For Each row As DataGridViewRow In Me.dgBp.Rows
                 row.Cells(0).Value = True

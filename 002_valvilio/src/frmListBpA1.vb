@@ -182,7 +182,6 @@ Public Class frmListBpA1
     End Sub
 
     Private Sub chkAll_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkAll.CheckedChanged
-        Dim cek As New DataGridViewCheckBoxCell
         If chkAll.Checked = True Then
             For Each row As DataGridViewRow In dgBp.Rows
                 row.Cells(0).Value = True

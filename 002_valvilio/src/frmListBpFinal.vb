@@ -179,7 +179,6 @@ Public Class frmListBpFinal
     End Sub
 
     Private Sub chkAll_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkAll.CheckedChanged
-        Dim chkBox As New DataGridViewCheckBoxCell
         If chkAll.Checked Then
             For Each row As DataGridViewRow In dgBp.Rows
                 row.Cells(0).Value = True

@@ -199,7 +199,6 @@ Public Class frmListBpTidakFinal
     End Sub
 
     Private Sub chkAll_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkAll.CheckedChanged
-        Dim dr As New DataGridViewCheckBoxCell
         If chkAll.Checked = True Then
             For Each row As DataGridViewRow In dgBp.Rows
                 row.Cells(0).Value = True
