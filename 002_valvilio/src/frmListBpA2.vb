@@ -24,11 +24,11 @@ Public Class frmListBpA2
     End Sub
 
     Sub loadbplist()
-        Dim A As Integer
+        Dim baris As Integer
         Dim sqlStr As String
         Dim bruto As Long = 0
         Dim pph As Long = 0
-        A = 1
+        baris = 1
         ' Reloading clears the search text so the box matches the unfiltered list.
         txtFilterValue.Text = ""
         sqlStr = "select npwp,nama,nomor_bp,tanggal_bp,kode_pajak,jml_11,jml_23,masa_perolehan1,masa_perolehan2 from dat_1721a2 where masa=" & V_CMASA & " and tahun =" & V_CTAHUN & " and pembetulan =" & V_CFIX
@@ -37,15 +37,15 @@ Public Class frmListBpA2
         Dim cmd As OleDbCommand = New OleDbCommand(sqlStr, V_CONN)
         Dim drTmp As OleDbDataReader = cmd.ExecuteReader
         Do While drTmp.Read
-            ' The leading 0 leaves the check box unchecked and A numbers the rows from 1. Cell 4
+            ' The leading 0 leaves the check box unchecked and baris numbers the rows from 1. Cell 4
             ' holds nomor_bp, which delete and edit use as the key. Masa perolehan joins two
             ' two-digit parts, e.g. 1 and 12 give "0112".
-            dgBp.Rows.Add(0, A, FORMAT_NPWP(drTmp(0).ToString()), drTmp(1).ToString(), drTmp(2).ToString(), drTmp(3).ToString(), drTmp(4).ToString(), FORMAT_RUPIAH(drTmp(5).ToString()), FORMAT_RUPIAH(drTmp(6).ToString()), twoDigit(drTmp(7).ToString()) & twoDigit(drTmp(8).ToString))
+            dgBp.Rows.Add(0, baris, FORMAT_NPWP(drTmp(0).ToString()), drTmp(1).ToString(), drTmp(2).ToString(), drTmp(3).ToString(), drTmp(4).ToString(), FORMAT_RUPIAH(drTmp(5).ToString()), FORMAT_RUPIAH(drTmp(6).ToString()), twoDigit(drTmp(7).ToString()) & twoDigit(drTmp(8).ToString))
             ' The value is read as text and converted implicitly before adding, so the totals sum
             ' the stored amounts, not the formatted grid text.
             bruto = bruto + drTmp(5).ToString()
             pph = pph + drTmp(6).ToString()
-            A = A + 1
+            baris = baris + 1
         Loop
         txtJmlBruto.Text = FORMAT_RUPIAH(bruto)
         txtJmlPph.Text = FORMAT_RUPIAH(pph)
@@ -57,7 +57,7 @@ Public Class frmListBpA2
     End Sub
     
     Private Sub btnExecuteFilter_Click(sender As System.Object, e As System.EventArgs) Handles btnExecuteFilter.Click
-        Dim A As Integer
+        Dim baris As Integer
         Dim sqlStr As String
         Dim bruto As Long = 0
         Dim pph As Long = 0
@@ -67,7 +67,7 @@ Public Class frmListBpA2
             MessageBox.Show("Nilai yang dicari belum diisi", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
         Else
 
-            A = 1
+            baris = 1
             sqlStr = "select npwp,nama,nomor_bp,tanggal_bp,kode_pajak,jml_11,jml_23,masa_perolehan1,masa_perolehan2 from dat_1721a2 where masa=" & V_CMASA & " and tahun =" & V_CTAHUN & " and pembetulan =" & V_CFIX
             If cmbFilterField.Text = "NPWP" Then
                 sqlStr = sqlStr & " and npwp like ?"
@@ -87,10 +87,10 @@ Public Class frmListBpA2
             cmd.Parameters.AddWithValue("@filter", "%" & txtFilterValue.Text & "%")
             Dim drTmp As OleDbDataReader = cmd.ExecuteReader
             Do While drTmp.Read
-                dgBp.Rows.Add(0, A, FORMAT_NPWP(drTmp(0).ToString()), drTmp(1).ToString(), drTmp(2).ToString(), drTmp(3).ToString(), drTmp(4).ToString(), FORMAT_RUPIAH(drTmp(5).ToString()), FORMAT_RUPIAH(drTmp(6).ToString()), twoDigit(drTmp(7).ToString()) & twoDigit(drTmp(8).ToString))
+                dgBp.Rows.Add(0, baris, FORMAT_NPWP(drTmp(0).ToString()), drTmp(1).ToString(), drTmp(2).ToString(), drTmp(3).ToString(), drTmp(4).ToString(), FORMAT_RUPIAH(drTmp(5).ToString()), FORMAT_RUPIAH(drTmp(6).ToString()), twoDigit(drTmp(7).ToString()) & twoDigit(drTmp(8).ToString))
                 bruto = bruto + drTmp(5).ToString()
                 pph = pph + drTmp(6).ToString()
-                A = A + 1
+                baris = baris + 1
             Loop
             txtJmlBruto.Text = FORMAT_RUPIAH(bruto)
             txtJmlPph.Text = FORMAT_RUPIAH(pph)
