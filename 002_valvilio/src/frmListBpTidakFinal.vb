@@ -24,14 +24,14 @@ Public Class frmListBpTidakFinal
     End Sub
 
     Sub loadbplist()
-        Dim X As Integer
+        Dim baris As Integer
         Dim TOT_BRUTO As Int64
         Dim TOT_PPH As Int64
         Dim strsql As String
 
         TOT_BRUTO = 0
         TOT_PPH = 0
-        X = 1
+        baris = 1
         ' The search box is emptied so that a full reload never sits beside a search value that no
         ' longer applies.
         txtFilterValue.Text = ""
@@ -45,9 +45,9 @@ Public Class frmListBpTidakFinal
         Dim cmdCariList As New OleDbCommand(strsql, V_CONN)
         Dim readCariList As OleDbDataReader = cmdCariList.ExecuteReader()
         While readCariList.Read
-            ' The leading 0 leaves the checkbox unticked and X numbers rows from 1. Cell 4 holds
+            ' The leading 0 leaves the checkbox unticked and baris numbers rows from 1. Cell 4 holds
             ' the slip number, which delete and edit read back as the key.
-            dgBp.Rows.Add(0, X, FORMAT_NPWP(readCariList.Item(0).ToString), _
+            dgBp.Rows.Add(0, baris, FORMAT_NPWP(readCariList.Item(0).ToString), _
                           readCariList.Item(1).ToString(), _
                           readCariList.Item(2).ToString(), _
                           readCariList.Item(3).ToString(), _
@@ -59,7 +59,7 @@ Public Class frmListBpTidakFinal
             ' whole numbers. The Int64 totals are formatted only after the last row.
             TOT_BRUTO = TOT_BRUTO + readCariList.Item(5).ToString
             TOT_PPH = TOT_PPH + readCariList.Item(6).ToString
-            X = X + 1
+            baris = baris + 1
         End While
         txtTotBruto.Text = FORMAT_RUPIAH(TOT_BRUTO)
         txtTotPph.Text = FORMAT_RUPIAH(TOT_PPH)
@@ -72,7 +72,7 @@ Public Class frmListBpTidakFinal
 
     Private Sub btnExecuteFilter_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnExecuteFilter.Click
         Dim strsql As String
-        Dim X As Integer
+        Dim baris As Integer
         Dim TOT_BRUTO As Int64
         Dim TOT_PPH As Int64
 
@@ -87,7 +87,7 @@ Public Class frmListBpTidakFinal
         End If
         TOT_BRUTO = 0
         TOT_PPH = 0
-        X = 1
+        baris = 1
         strsql = "select npwp,nama,nomor_bp,tanggal_bp,kode_pajak,jml_bruto,jml_pph,kode_negara from dat_1721vi where masa=" & V_CMASA & _
                     " and tahun =" & V_CTAHUN & " and pembetulan =" & V_CFIX
 
@@ -110,7 +110,7 @@ Public Class frmListBpTidakFinal
         cmdCariList.Parameters.AddWithValue("@nilai", "%" & txtFilterValue.Text & "%")
         Dim readCariList As OleDbDataReader = cmdCariList.ExecuteReader()
         While readCariList.Read
-            dgBp.Rows.Add(0, X, FORMAT_NPWP(readCariList.Item(0).ToString), _
+            dgBp.Rows.Add(0, baris, FORMAT_NPWP(readCariList.Item(0).ToString), _
                           readCariList.Item(1).ToString(), _
                           readCariList.Item(2).ToString(), _
                           readCariList.Item(3).ToString(), _
@@ -120,7 +120,7 @@ Public Class frmListBpTidakFinal
                           readCariList.Item(7).ToString())
             TOT_BRUTO = TOT_BRUTO + readCariList.Item(5).ToString
             TOT_PPH = TOT_PPH + readCariList.Item(6).ToString
-            X = X + 1
+            baris = baris + 1
         End While
         txtTotBruto.Text = FORMAT_RUPIAH(TOT_BRUTO)
         txtTotPph.Text = FORMAT_RUPIAH(TOT_PPH)
