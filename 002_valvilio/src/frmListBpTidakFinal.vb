@@ -152,10 +152,10 @@ Public Class frmListBpTidakFinal
                 If row.Cells(0).Value = True Then
                     strsql = "delete from dat_1721vi where masa =" & V_CMASA & " and tahun =" & V_CTAHUN & " and pembetulan =" & V_CFIX & _
                         " and nomor_bp = ?"
-                    Dim cmdSn As New OleDbCommand(strsql, V_CONN)
-                    cmdSn.Parameters.AddWithValue("@nomor_bp", row.Cells(4).Value.ToString)
+                    Dim cmdHapus As New OleDbCommand(strsql, V_CONN)
+                    cmdHapus.Parameters.AddWithValue("@nomor_bp", row.Cells(4).Value.ToString)
                     Try
-                        cmdSn.ExecuteNonQuery()
+                        cmdHapus.ExecuteNonQuery()
                     Catch ex As Exception
                         MessageBox.Show("Tidak dapat menghapus Bukti Potong" & row.Cells(4).Value.ToString, ex.Message, MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
                         ' Rows deleted before the failure stay deleted, and the grid is not
