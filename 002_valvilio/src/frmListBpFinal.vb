@@ -173,9 +173,9 @@ Public Class frmListBpFinal
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         ' GLOBALPRINT is set before frmDockAll is created.
         GLOBALPRINT = "1721-III"
-        Dim lBpFinal As frmDockAll = New frmDockAll()
-        lBpFinal.MdiParent = frmHome
-        lBpFinal.Show()
+        Dim dock As frmDockAll = New frmDockAll()
+        dock.MdiParent = frmHome
+        dock.Show()
     End Sub
 
     Private Sub chkAll_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkAll.CheckedChanged
