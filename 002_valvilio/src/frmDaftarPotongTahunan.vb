@@ -180,7 +180,7 @@ Public Class frmDaftarPotongTahunan
     End Sub
 
     Private Sub txtJmlPeg_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtJmlPeg.TextChanged
-        Dim oldText As String = txtJmlPeg.Text
+        Dim newText As String = txtJmlPeg.Text
         Dim strchar As String
         Dim previousSelectionStart As Integer = txtJmlPeg.SelectionStart
         Dim adjustment As Integer
@@ -188,19 +188,19 @@ Public Class frmDaftarPotongTahunan
         For intCounter As Integer = 0 To txtJmlPeg.Text.Length - 1
             strchar = txtJmlPeg.Text.Substring(intCounter, 1)
             If allowedChars.Contains(strchar) = False Then
-                oldText = oldText.Replace(strchar, String.Empty)
+                newText = newText.Replace(strchar, String.Empty)
                 adjustment = 1
             End If
         Next
         ' Setting Text raises TextChanged again; the second pass finds nothing to strip, so the
         ' recursion stops there.
-        txtJmlPeg.Text = oldText
+        txtJmlPeg.Text = newText
         ' The caret moves back by at most one place, however many characters were removed.
         txtJmlPeg.Select((previousSelectionStart - adjustment), 0)
     End Sub
 
     Private Sub txtJmlBruto2_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtJmlBruto2.TextChanged
-        Dim oldText As String = txtJmlBruto2.Text
+        Dim newText As String = txtJmlBruto2.Text
         Dim strchar As String
         Dim previousSelectionStart As Integer = txtJmlBruto2.SelectionStart
         Dim adjustment As Integer
@@ -208,11 +208,11 @@ Public Class frmDaftarPotongTahunan
         For intCounter As Integer = 0 To txtJmlBruto2.Text.Length - 1
             strchar = txtJmlBruto2.Text.Substring(intCounter, 1)
             If allowedChars.Contains(strchar) = False Then
-                oldText = oldText.Replace(strchar, String.Empty)
+                newText = newText.Replace(strchar, String.Empty)
                 adjustment = 1
             End If
         Next
-        txtJmlBruto2.Text = oldText
+        txtJmlBruto2.Text = newText
         txtJmlBruto2.Select((previousSelectionStart - adjustment), 0)
     End Sub
 
