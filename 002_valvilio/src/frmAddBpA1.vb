@@ -98,7 +98,7 @@ Public Class frmAddBpA1
     End Sub
 
     ''' <summary>
-    ''' The slip's lines [domain], n being the months of the masa perolehan:
+    ''' The slip's lines, n being the months of the masa perolehan:
     ''' 8 = 1 to 7; 9 = biaya jabatan (biaya pensiun for 21-100-02): its percentage of 8, at most the
     ''' maximum of ref_tarifjab, which is yearly and so is taken for n/12 of it on a part-year slip;
     ''' 11 = 9 + 10; 12 = 8 - 11; 13 and 18 (a previous employer's neto and PPh) only for a

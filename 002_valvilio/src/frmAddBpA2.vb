@@ -104,7 +104,7 @@ Public Class frmAddBpA2
     End Sub
 
     ''' <summary>
-    ''' The slip's lines [domain], n being the months of the masa perolehan:
+    ''' The slip's lines, n being the months of the masa perolehan:
     ''' 4 = 1 + 2 + 3; 11 = 4 to 10; 12 = biaya jabatan (biaya pensiun for 21-100-02): its
     ''' percentage of 11, at most the maximum of ref_tarifjab, which is yearly and so is taken for
     ''' n/12 of it on a part-year slip; 14 = 12 + 13; 15 = 11 - 14; 16 and 21 (a previous post's neto
