@@ -47,7 +47,7 @@ Module mdlImpor
         Dim rows As List(Of String()) = BacaCsv(file, header)
         If rows Is Nothing Then Exit Sub
         Dim errorLogPath As String = My.Application.Info.DirectoryPath & "\errorlog\errorlog_" & nama & "_" & Now.Day.ToString & Now.Month.ToString & Now.Year.ToString & Now.Hour.ToString & Now.Minute.ToString & Now.Second.ToString & ".txt"
-        Dim ic_total, ic_gagal As Long
+        Dim ic_berhasil, ic_gagal As Long
         Dim marks As String = "?"
         For i As Integer = 2 To header.Split(";"c).Length
             marks = marks & ",?"
@@ -80,7 +80,7 @@ Module mdlImpor
                         End If
                     Next
                     cmd.ExecuteNonQuery()
-                    ic_total += 1
+                    ic_berhasil += 1
                 Else
                     errorLogWriter.WriteLine("Error inserting line number: " & (line + 2) & ". Exception: " & errorString)
                     ic_gagal += 1
@@ -93,9 +93,9 @@ Module mdlImpor
         errorLogWriter.Close()
         If ic_gagal = 0 Then
             System.IO.File.Delete(errorLogPath)
-            MessageBox.Show("Impor " & ic_total & " record berhasil.", "Konfirmasi", MessageBoxButtons.OK, MessageBoxIcon.Information, MessageBoxDefaultButton.Button1)
+            MessageBox.Show("Impor " & ic_berhasil & " record berhasil.", "Konfirmasi", MessageBoxButtons.OK, MessageBoxIcon.Information, MessageBoxDefaultButton.Button1)
         Else
-            MessageBox.Show("Impor " & ic_total & " record berhasil, " & ic_gagal & " record gagal. Lihat errorlog untuk detailnya: " & errorLogPath, "Konfirmasi", MessageBoxButtons.OK, MessageBoxIcon.Information, MessageBoxDefaultButton.Button1)
+            MessageBox.Show("Impor " & ic_berhasil & " record berhasil, " & ic_gagal & " record gagal. Lihat errorlog untuk detailnya: " & errorLogPath, "Konfirmasi", MessageBoxButtons.OK, MessageBoxIcon.Information, MessageBoxDefaultButton.Button1)
         End If
     End Sub
 
