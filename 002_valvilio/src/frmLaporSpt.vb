@@ -375,8 +375,8 @@ Public Class frmLaporSpt
             reader.Read()
 
             ' Adds each base column to its pen_ counterpart, so bruto_b 5000000 and pen_bruto_b
-            ' 1000000 give 6000000. Nothing catches errors here, so a missing header row or a NULL
-            ' value throws.
+            ' 1000000 give 6000000. A missing header row or a NULL value throws, and the Catch below
+            ' ends the export.
             sw.Write((";" + (Convert.ToInt64(reader.Item(0).ToString) + Convert.ToInt64(reader.Item(2).ToString)).ToString + ";" + (Convert.ToInt64(reader.Item(1).ToString) + Convert.ToInt64(reader.Item(3).ToString)).ToString))
             ' Only gross is added to the control totals; ctrl2 stays the detail tax. With a detail
             ' gross of 10000000 and the 6000000 above, ctrl1 becomes 16000000.
@@ -441,7 +441,7 @@ Public Class frmLaporSpt
                 reader.Read()
                 sw.Write((";" + reader.Item(0).ToString + ";" + reader.Item(1).ToString))
                 ' In December, dat_1721i_year must have a row for this return; unlike the sums above,
-                ' nothing catches a missing one.
+                ' a missing one ends the export.
                 ctrl1 += reader.Item(1).ToString
                 reader.Close()
 
