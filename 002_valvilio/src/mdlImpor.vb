@@ -48,8 +48,9 @@ Module mdlImpor
         If rows Is Nothing Then Exit Sub
         Dim errorLogPath As String = My.Application.Info.DirectoryPath & "\errorlog\errorlog_" & nama & "_" & Now.Day.ToString & Now.Month.ToString & Now.Year.ToString & Now.Hour.ToString & Now.Minute.ToString & Now.Second.ToString & ".txt"
         Dim ic_berhasil, ic_gagal As Long
+        Dim kolom() As String = header.Split(";"c)
         Dim marks As String = "?"
-        For i As Integer = 2 To header.Split(";"c).Length
+        For i As Integer = 2 To kolom.Length
             marks = marks & ",?"
         Next
         OpenCon()
@@ -58,13 +59,13 @@ Module mdlImpor
             Dim A() As String = rows(line)
             Dim errorString As String = cek(A)
             For Each i As Integer In bulat
-                If Not IsNumeric(A(i)) Then errorString = errorString & header.Split(";"c)(i) & " tidak valid. "
+                If Not IsNumeric(A(i)) Then errorString = errorString & kolom(i) & " tidak valid. "
             Next
             For Each i As Integer In angka
                 If IsNumeric(A(i).Replace(".", ",")) Then
                     A(i) = Math.Floor(Convert.ToDouble(A(i).Replace(".", ",")))
                 Else
-                    errorString = errorString & header.Split(";"c)(i) & " tidak valid. "
+                    errorString = errorString & kolom(i) & " tidak valid. "
                 End If
             Next
             Try
@@ -166,9 +167,10 @@ Module mdlImpor
         Dim reader As OleDbDataReader = cmd.ExecuteReader
         Dim sw As New StreamWriter(file)
         sw.WriteLine(header)
+        Dim n As Integer = header.Split(";"c).Length
         While reader.Read
             Dim baris As String = ""
-            For i As Integer = 0 To header.Split(";"c).Length - 1
+            For i As Integer = 0 To n - 1
                 If i > 0 Then baris = baris & ";"
                 baris = baris & reader(i).ToString.Replace(";", "").Replace("'", "").Replace(vbCr, " ").Replace(vbLf, " ")
             Next
